@@ -1,0 +1,11 @@
+using System.Collections.Generic;
+
+namespace CysaTro.BLL.Collection 
+{
+    /// <summary>
+    /// Typed list of finish records, with no behaviour beyond List.
+    /// </summary>
+    public class tblFinishesCollection : List<tblFinishes> 
+    {
+    }
+}

@@ -1,0 +1,299 @@
+Option Strict On
+Option Explicit On
+
+Partial Public Class CreateTypicalDoor
+	Inherits System.Windows.Forms.Form
+
+#Region " Handle Stop "
+    ''' <summary>
+    ''' This shows the finishes panel for a real stop and hides everything for None. It copies the
+    ''' selection and its costs into dalHardwareShared so the current door keeps them.
+    ''' </summary>
+    Private Sub hrdStop_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+        Dim tmpHrdItem As New dalItem
+        Try
+            If hrdStop.SelectedIndex <> -1 Then
+                ' UCase makes the None test case-insensitive, so "None" and "none" both match.
+                If UCase(hrdStop.Text) = "NONE" Then
+                    pnlStopCost.Visible = False
+                    pnlStopFinishes.Visible = False
+                    pnlStopAdjustment.Visible = False
+                    hrdstopCost.Text = CStr(0)
+                    hrdstopLabor.Text = CStr(0)
+                    stopCompl.Text = String.Empty
+                    dalHardwareShared.hwStopsFinishes = Nothing
+                    dalHardwareShared.hwStopCompliance = Nothing
+                    dalHardwareShared.hwStopsCompl = Nothing
+                    dalHardwareShared.hwStopsAdjustment = Nothing
+                    dalHardwareShared.hwStopsCost = Nothing
+                    dalHardwareShared.hwStopsLabor = Nothing
+                    SetHwStopNone()
+                Else
+                    pnlStopFinishes.Visible = True
+                    pnlStopCost.Visible = False
+                    If hrdStop.SelectedIndex <> -1 Then
+                        stopCompl.Visible = False
+                        cmbStopCompliance.Visible = True
+                    Else
+                        stopCompl.Visible = False
+                        cmbStopCompliance.Visible = False
+                    End If
+                    If cmbStopCompliance.SelectedIndex <> -1 Then
+                        If cmbStopCompliance.SelectedItem.ToString.Equals("Comp", StringComparison.OrdinalIgnoreCase) Then
+                            stopCompl.Visible = False
+                        End If
+                    End If
+
+                End If
+
+                ' The item lookup also runs when None is chosen. A Nothing result leaves the boxes
+                ' untouched.
+                tmpHrdItem = _ItemDA.GetByAssosiacId(CStr(hrdStop.SelectedValue))
+                ' Costs load only when the compliance combo's second entry is selected. Otherwise
+                ' the cost and labour boxes keep their previous values, and those values are what
+                ' gets stored.
+                If stopCompl.SelectedIndex = 1 Then
+                    pnlStopCost.Visible = True
+                    If Not IsNothing(tmpHrdItem) Then
+                        hrdstopCost.Text = tmpHrdItem.itemMaterialCost
+                        hrdstopLabor.Text = tmpHrdItem.itemLaborCost
+                    End If
+                End If
+                ' The store reads the text boxes after the cost lookup, so it keeps the freshly
+                ' loaded costs. After a None choice it puts "0" into cost and labour, replacing
+                ' the Nothing assigned above, because the boxes were zeroed.
+                If Not IsNothing(hrdStop.SelectedValue) Then
+                    dalHardwareShared.hwStopsAdj = hrdStop.SelectedValue.ToString
+                    dalHardwareShared.hwStopsCost = hrdstopCost.Text
+                    dalHardwareShared.hwStopsLabor = hrdstopLabor.Text
+                End If
+            Else
+                ' With no selection, all three stop panels are hidden, but the stored shared
+                ' values are left unchanged.
+                pnlStopCost.Visible = False
+                pnlStopFinishes.Visible = False
+                pnlStopAdjustment.Visible = False
+            End If
+        Catch
+            ' Errors are only reported to the user and never rethrown, so a failed lookup leaves
+            ' the panels and stored values partly updated.
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Handle DoorBottom "
+    ''' <summary>
+    ''' This is the door-bottom counterpart of the stop handler. The panel toggling and the cost and
+    ''' store step run in separate Try blocks.
+    ''' </summary>
+    Private Sub hrdDoorBottom_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+        Dim tmpHrdItem As New dalItem
+        Try
+            ' There is no -1 check here, so an empty selection takes the non-None branch and shows
+            ' the finishes panel.
+            If UCase(hrdDoorBottom.Text) = "NONE" Then
+                pnlDoorBottomAdjustment.Visible = False
+                pnlDBFinishes.Visible = False
+                pnlHWDBCost.Visible = False
+                hrdDrBtmCost.Text = CStr(0)
+                hrdDrBtmLabor.Text = CStr(0)
+                drbtmCompl.Text = String.Empty
+                dalHardwareShared.hwDoorBottomCompliance = Nothing
+                dalHardwareShared.hwDrBottomFinishes = Nothing
+                dalHardwareShared.hwDrBottomCompl = Nothing
+                dalHardwareShared.hwDoorBottomAdjustment = Nothing
+                dalHardwareShared.hwDrBottomCost = Nothing
+                dalHardwareShared.hwDrBottomLabor = Nothing
+                SetHwDoorBottomNone()
+            Else
+                pnlDBFinishes.Visible = True
+                pnlHWDBCost.Visible = False
+                If drbtmCompl.Text = String.Empty Then
+                    drbtmCompl.Text = String.Empty
+
+                End If
+
+            End If
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        Finally
+
+        End Try
+        ' This is a separate Try so that an error while toggling panels still lets the cost lookup
+        ' and the store run.
+        Try
+            If drbtmCompl.SelectedIndex = 1 Then
+                pnlHWDBCost.Visible = True
+                tmpHrdItem = _ItemDA.GetByAssosiacId(CStr(hrdDoorBottom.SelectedValue))
+                If Not IsNothing(tmpHrdItem) Then
+                    hrdDrBtmCost.Text = tmpHrdItem.itemMaterialCost
+                    hrdDrBtmLabor.Text = tmpHrdItem.itemLaborCost
+                End If
+            End If
+            If Not IsNothing(hrdDoorBottom.SelectedValue) Then
+                dalHardwareShared.hwDrBottomAdj = hrdDoorBottom.SelectedValue.ToString
+                dalHardwareShared.hwDrBottomCost = hrdDrBtmCost.Text
+                dalHardwareShared.hwDrBottomLabor = hrdDrBtmLabor.Text
+            End If
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Handle PairHW "
+    ''' <summary>
+    ''' This is the pair-hardware handler. Panels change only when a row is selected.
+    ''' </summary>
+    Private Sub hrdPair_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+        Dim tmpHrdItem As New dalItem
+        Try
+            If hrdPair.SelectedIndex <> -1 Then
+                If UCase(hrdPair.Text) = "NONE" Then
+                    pnlPairHardwareAdjustment.Visible = False
+                    pnlHWPairFinishes.Visible = False
+                    pnlHWPairCost.Visible = False
+                    hrdpairCost.Text = CStr(0)
+                    hrdpairLabor.Text = CStr(0)
+                    pairCompl.Text = String.Empty
+                    ' For None, the selected value is still kept as the pair adjustment, while the
+                    ' finish, compliance, cost and labour entries are cleared.
+                    dalHardwareShared.hwPairHWAdj = CStr(hrdPair.SelectedValue)
+                    dalHardwareShared.hwPairHWFinishes = Nothing
+                    dalHardwareShared.hwPairHardwareCompliance = Nothing
+                    dalHardwareShared.hwPairHardwareAdjustment = Nothing
+                    dalHardwareShared.hwPairHWCompl = Nothing
+                    dalHardwareShared.hwPairHWCost = Nothing
+                    dalHardwareShared.hwPairHWLabor = Nothing
+                    SetHwPairHwNone()
+                Else
+                    pnlHWPairFinishes.Visible = True
+                    pnlHWPairCost.Visible = False
+                    If pairCompl.Text = String.Empty Then
+                        pairCompl.Text = String.Empty
+
+                    End If
+                    dalHardwareShared.hwPairHWAdj = CStr(hrdPair.SelectedValue)
+
+                End If
+            End If
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        Finally
+
+        End Try
+        Try
+            ' Unlike the other handlers, pair hardware stores nothing until its compliance combo
+            ' has a selection.
+            If pairCompl.SelectedIndex <> -1 Then
+                If pairCompl.SelectedIndex = 1 Then
+                    pnlHWPairCost.Visible = True
+                    tmpHrdItem = _ItemDA.GetByAssosiacId(CStr(hrdPair.SelectedValue))
+                    If Not IsNothing(tmpHrdItem) Then
+                        hrdpairCost.Text = tmpHrdItem.itemMaterialCost
+                        hrdpairLabor.Text = tmpHrdItem.itemLaborCost
+                    End If
+                End If
+                If Not IsNothing(hrdPair.SelectedValue) Then
+                    dalHardwareShared.hwPairHWAdj = hrdPair.SelectedValue.ToString
+                    dalHardwareShared.hwPairHWCost = hrdpairCost.Text
+                    dalHardwareShared.hwPairHWLabor = hrdpairLabor.Text
+                End If
+            End If
+
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Exit Device"
+
+    ''' <summary>
+    ''' This is the exit-device handler. It also controls the thru-bolt panel, the quantity combo
+    ''' and the repair lock text.
+    ''' </summary>
+    Private Sub hrdDevice_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+        Dim tmpHrdItem As New dalItem
+        Try
+            If UCase(hrdDevice.Text) = "NONE" Then
+                pnlHWExitDeviceFinishes.Visible = False
+                pnlHWExitDeviceCost.Visible = False
+                pnlExitDeviceAdjustment.Visible = False
+                pnlExitDeviceThruBolt.Visible = False
+                exitCompl.Visible = False
+                cmbExitDeviceQty.Text = CStr(0)
+                hrddeviceCost.Text = CStr(0)
+                hrddeviceLabor.Text = CStr(0)
+                exitCompl.Text = String.Empty
+                dalHardwareShared.hwExitDeviceFinishes = Nothing
+                dalHardwareShared.hwExitDeviceCompliance = Nothing
+                dalHardwareShared.hwExitDeviceCompl = Nothing
+                dalHardwareShared.hwExitDeviceAdjustment = Nothing
+                dalHardwareShared.hwExitDeviceCost = Nothing
+                dalHardwareShared.hwExitDeviceLabor = Nothing
+                SetExitDeviceNone()
+                pnlHWExitDeviceCost.Visible = False
+                cmbExitDeviceQty.Visible = False
+
+            Else
+                pnlHWExitDeviceFinishes.Visible = True
+                pnlHWExitDeviceCost.Visible = False
+                ' Choosing any exit device resets the repair lock combo to "None".
+                hrdRepairLock.Text = "None"
+                If exitCompl.Text = String.Empty Then
+                    exitCompl.Text = String.Empty
+
+                End If
+
+                If hrdDevice.SelectedIndex <> -1 Then
+                    exitCompl.Visible = False
+                    cmbExitDeviceCompliance.Visible = True
+                    ' The match is a case-sensitive prefix test on the displayed text, so only
+                    ' names beginning exactly with this phrase show the thru-bolt panel.
+                    If hrdDevice.Text.StartsWith("Surface Vert Rod") Then
+                        pnlExitDeviceThruBolt.Visible = True
+                    Else
+
+                    End If
+                Else
+                    exitCompl.Visible = False
+                    cmbExitDeviceCompliance.Visible = False
+                End If
+            End If
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        Finally
+
+        End Try
+        Try
+            ' Setting the quantity index runs on every device change, including None, so it
+            ' replaces the "0" text set above. If the list is empty it throws, and the catch then
+            ' skips the cost lookup and the store.
+            cmbExitDeviceQty.SelectedIndex = 0
+            If exitCompl.SelectedIndex = 1 Then
+                pnlHWExitDeviceCost.Visible = True
+                tmpHrdItem = _ItemDA.GetByAssosiacId(CStr(hrdDevice.SelectedValue))
+                If Not IsNothing(tmpHrdItem) Then
+                    hrddeviceCost.Text = tmpHrdItem.itemMaterialCost
+                    hrddeviceLabor.Text = tmpHrdItem.itemLaborCost
+                End If
+            End If
+            If Not IsNothing(hrdDevice.SelectedValue) Then
+                dalHardwareShared.hwExitDeviceAdj = hrdDevice.SelectedValue.ToString
+                dalHardwareShared.hwExitDeviceCost = hrddeviceCost.Text
+                dalHardwareShared.hwExitDeviceLabor = hrddeviceLabor.Text
+            End If
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        End Try
+
+    End Sub
+
+#End Region
+
+End Class

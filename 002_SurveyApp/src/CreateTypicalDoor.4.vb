@@ -1,0 +1,440 @@
+Imports System.Data
+Imports AFDSLM
+Imports System.Windows.Forms
+
+
+Partial Public Class CreateTypicalDoor
+    Inherits System.Windows.Forms.Form
+
+#Region "Private Methods"
+
+    ''' <summary>
+    ''' Copies the current opening from dalFacilityShared and dalFrameShared into the frame section.
+    ''' Any exception inside the Try silently ends the remaining steps, so later fields keep
+    ''' whatever they held before.
+    ''' </summary>
+    Private Sub SetFrameValues()
+        Try
+
+#Region "Facility Information"
+
+            Me.txtFacility.Text = dalFacilityShared.Facility
+            Me.txtCompanyName.Text = dalFacilityShared.CompanyName
+            Me.txtFacilityName.Text = dalFacilityShared.FacilityName
+            Me.txtFloor.Text = dalFacilityShared.Floor
+            Dim Alpha As String
+            Dim Doorno As String
+            Doorno = dalFacilityShared.Door.ToString
+            Alpha = dalFacilityShared.DoorAlpha
+            ' The door number and alpha suffix are joined. For example, 12 and "B" give "12B".
+            Me.txtDoor.Text = Doorno + Alpha
+            Me.lblDoorNo.Text = "Opening #:" + Doorno + Alpha
+            Me.txtPhase.Text = dalFacilityShared.PhaseId
+
+#End Region
+
+#Region "Frame Information"
+
+            ' VB compares Nothing as equal to an empty string, so the second test alone already
+            ' rejects Nothing. The And operator evaluates both sides.
+            If Not IsNothing(dalFrameShared.frmType) And dalFrameShared.frmType <> String.Empty Then
+                Dim frameType As New dalFrameType()
+                Dim frameTypePresentation As New dalFrameTypeDA()
+                frameType = frameTypePresentation.GetByAssosiacId(dalFrameShared.frmType)
+                If Not IsNothing(frameType) Then
+                    ' Single and Dutch frames get the single-door recert list, while Pair and Dual
+                    ' Egress get the full list. Any other description leaves both recert lists
+                    ' bound as they were.
+                    If frameType.Description.Equals("Single", StringComparison.OrdinalIgnoreCase) Or frameType.Description.Equals("Dutch", StringComparison.OrdinalIgnoreCase) Then
+
+                        ' The handler is detached so that rebinding the list and clearing the
+                        ' selection do not run it. It is attached again once the list is in place.
+                        RemoveHandler frmRecert.SelectedIndexChanged, AddressOf frmRecert_SelectedIndexChanged
+
+                        ' Frame Recert
+                        Dim dtFrmRecert As New DataTable("frmRecert")
+                        Dim frmCoordinatorDA1 As New dalRecertDA()
+                        dtFrmRecert = frmCoordinatorDA1.GetAllForSingleDoor()
+                        Me.frmRecert.DataSource = dtFrmRecert
+                        Me.frmRecert.DisplayMember = "Description"
+                        Me.frmRecert.ValueMember = "AssosiacId"
+                        Me.frmRecert.SelectedIndex = -1
+                        AddHandler frmRecert.SelectedIndexChanged, AddressOf frmRecert_SelectedIndexChanged
+
+                        RemoveHandler drRecert.SelectedIndexChanged, AddressOf drRecert_SelectedIndexChanged
+
+                        ' Door Recert
+                        Dim dtDoorRecert As New DataTable("drRecertTable")
+                        Dim frmCoordinatorDA2 As New dalRecertDA()
+                        dtDoorRecert = frmCoordinatorDA2.GetAllForSingleDoor()
+                        Me.drRecert.DataSource = dtDoorRecert
+                        Me.drRecert.DisplayMember = "Description"
+                        Me.drRecert.ValueMember = "AssosiacId"
+                        Me.drRecert.SelectedIndex = -1
+                        AddHandler drRecert.SelectedIndexChanged, AddressOf drRecert_SelectedIndexChanged
+
+                    ElseIf frameType.Description.Equals("Pair", StringComparison.OrdinalIgnoreCase) Then
+                        RemoveHandler frmRecert.SelectedIndexChanged, AddressOf frmRecert_SelectedIndexChanged
+
+                        ' Frame Recert
+                        Dim dtFrmRecert As New DataTable("frmRecert")
+                        Dim frmCoordinatorDA1 As New dalRecertDA()
+                        dtFrmRecert = frmCoordinatorDA1.GetAll
+                        Me.frmRecert.DataSource = dtFrmRecert
+                        Me.frmRecert.DisplayMember = "Description"
+                        Me.frmRecert.ValueMember = "AssosiacId"
+                        Me.frmRecert.SelectedIndex = -1
+                        AddHandler frmRecert.SelectedIndexChanged, AddressOf frmRecert_SelectedIndexChanged
+
+                        RemoveHandler drRecert.SelectedIndexChanged, AddressOf drRecert_SelectedIndexChanged
+                        ' Door Recert
+                        Dim dtDoorRecert As New DataTable("drRecertTable")
+                        Dim frmCoordinatorDA2 As New dalRecertDA()
+                        dtDoorRecert = frmCoordinatorDA2.GetAll
+                        Me.drRecert.DataSource = dtDoorRecert
+                        Me.drRecert.DisplayMember = "Description"
+                        Me.drRecert.ValueMember = "AssosiacId"
+                        Me.drRecert.SelectedIndex = -1
+                        AddHandler drRecert.SelectedIndexChanged, AddressOf drRecert_SelectedIndexChanged
+                    ElseIf frameType.Description.Equals("Dual Egress", StringComparison.OrdinalIgnoreCase) Then
+                        ' Only Dual Egress hides the door-handling panel. This method never makes
+                        ' that panel visible again.
+                        Me.pnlDoorHandling.Visible = False
+                        RemoveHandler frmRecert.SelectedIndexChanged, AddressOf frmRecert_SelectedIndexChanged
+
+                        ' Frame Recert
+                        Dim dtFrmRecert As New DataTable("frmRecert")
+
+                        Dim frmCoordinatorDA1 As New dalRecertDA()
+                        dtFrmRecert = frmCoordinatorDA1.GetAll
+                        Me.frmRecert.DataSource = dtFrmRecert
+                        Me.frmRecert.DisplayMember = "Description"
+                        Me.frmRecert.ValueMember = "AssosiacId"
+                        Me.frmRecert.SelectedIndex = -1
+
+                        AddHandler frmRecert.SelectedIndexChanged, AddressOf frmRecert_SelectedIndexChanged
+
+                        RemoveHandler drRecert.SelectedIndexChanged, AddressOf drRecert_SelectedIndexChanged
+                        ' Door Recert
+                        Dim dtDoorRecert As New DataTable("drRecertTable")
+                        Dim frmCoordinatorDA2 As New dalRecertDA()
+                        dtDoorRecert = frmCoordinatorDA2.GetAll
+                        Me.drRecert.DataSource = dtDoorRecert
+                        Me.drRecert.DisplayMember = "Description"
+                        Me.drRecert.ValueMember = "AssosiacId"
+                        Me.drRecert.SelectedIndex = -1
+                        AddHandler drRecert.SelectedIndexChanged, AddressOf drRecert_SelectedIndexChanged
+
+                    End If
+                End If
+
+                ' The frame type is selected only after both recert lists are bound for it.
+                Me.frmType.SelectedValue = dalFrameShared.frmType
+
+
+                ' The coordinator panel is shown only when a frame type is stored.
+                Me.pnlFrameCoordinator.Visible = True
+
+            Else
+                ' With no stored frame type, all coordinator panels are hidden. The coordinator
+                ' section below still sets cmbCoordinator.
+                Me.frmType.SelectedIndex = -1
+                Me.pnlFrameCoordinator.Visible = False
+                Me.pnlCoordinatorCompl.Visible = False
+                Me.pnlCoordinatorCost.Visible = False
+            End If
+
+
+            If Not IsNothing(dalFrameShared.frmSideLightCompl) And dalFrameShared.frmSideLightCompl <> String.Empty Then
+                Me.cmbSideLightComp.SelectedItem = dalFrameShared.frmSideLightCompl
+            Else
+                Me.cmbSideLightComp.SelectedIndex = -1
+            End If
+
+            If Not IsNothing(dalFrameShared.frmTransomCompl) And dalFrameShared.frmTransomCompl <> String.Empty Then
+                Me.cmbTransomComp.SelectedItem = dalFrameShared.frmTransomCompl
+            Else
+                Me.cmbTransomComp.SelectedIndex = -1
+            End If
+
+            If Not IsNothing(dalFrameShared.frmMaterials) And dalFrameShared.frmMaterials <> String.Empty Then
+                Me.frmMater.SelectedValue = dalFrameShared.frmMaterials
+            Else
+                Me.frmMater.SelectedIndex = -1
+            End If
+
+
+            If Not IsNothing(dalFrameShared.frmLabel) And dalFrameShared.frmLabel <> String.Empty Then
+                Me.frmLabel.SelectedValue = dalFrameShared.frmLabel
+                ' An empty Text means the stored label was not found in the list, so the condition
+                ' panel is hidden just as it is for "N/R".
+                If Me.frmLabel.Text.Equals("N/R") Or Me.frmLabel.Text.Equals(String.Empty) Then
+                    Me.pnlFrameLabelCondition.Visible = False
+                End If
+            Else
+                Me.frmLabel.SelectedIndex = -1
+            End If
+
+            ' The selection is cleared first so that nothing picked during list binding survives
+            ' when no recert is stored.
+            Me.frmRecert.SelectedIndex = -1
+            If Not IsNothing(dalFrameShared.frmRecert) And dalFrameShared.frmRecert <> String.Empty Then
+                Dim recert As New dalRecert()
+                Dim recertPre As New dalRecertDA()
+                recert = recertPre.GetByAssosiacId(dalFrameShared.frmRecert)
+                If Not IsNothing(recert) Then
+                    Me.frmRecert.SelectedText = recert.Description
+
+                End If
+                Me.frmRecert.SelectedValue = dalFrameShared.frmRecert
+            Else
+                Me.frmRecert.SelectedIndex = -1
+            End If
+
+
+            If Not IsNothing(dalFrameShared.frmTransomWireGlass) And dalFrameShared.frmTransomWireGlass <> String.Empty Then
+                Me.cmbTransomMaterialType.SelectedValue = dalFrameShared.frmTransomWireGlass
+            End If
+
+            ' The sidelight material panel is shown only when a material type is stored.
+            If Not IsNothing(dalFrameShared.frmSideLightType) And dalFrameShared.frmSideLightType <> String.Empty Then
+                Me.cmbSideLightMaterialType.SelectedValue = dalFrameShared.frmSideLightType
+                Me.pnlSideLightMaterial.Visible = True
+            Else
+                Me.pnlSideLightMaterial.Visible = False
+            End If
+
+            ' The list order is assumed to be index 0 for having a transom and index 1 for none.
+            If dalFrameShared.frmTransom = False Then
+                Me.pnlFrameTransomRow.Visible = False
+                frmTrans.SelectedIndex = 1
+            Else
+                frmTrans.SelectedIndex = 0
+                Me.pnlFrameTransomRow.Visible = True
+            End If
+
+            ' The same order applies here: index 0 means a sidelight is present and index 1 means
+            ' none.
+            If dalFrameShared.frmSideLight = False Then
+                Me.pnlFrameSideLightRow.Visible = False
+                frmSideLight.SelectedIndex = 1
+            Else
+                frmSideLight.SelectedIndex = 0
+                Me.pnlFrameSideLightRow.Visible = True
+            End If
+
+
+#Region "Hide the frame damage cost on loading the page"
+
+            ' This runs before the damage block, so a stored "Yes" with a description still shows
+            ' the damage panels again for a new door.
+            If AppUtility.IsNewDoor = True Or AppUtility.IsNewDoor1 = True Then
+                Me.pnlFrameDamageCost.Visible = False
+                Me.pnlFrameDamageCost.Visible = False
+                Me.pnlFrameDamage.Visible = False
+            End If
+
+#End Region
+
+
+            ' The handler is detached so that restoring the stored description does not run it. It
+            ' is attached again only after the damage, no and replace branches finish.
+            RemoveHandler frmDmgDescription.SelectedIndexChanged, AddressOf frmDmgDescription_SelectedIndexChanged
+
+            ' This is an exact, case-sensitive match. Any value other than "Yes", "No" or
+            ' "Replace" leaves frmDamage and its panels unchanged.
+            If dalFrameShared.frmDamage = "Yes" Then
+
+                Me.frmDamage.SelectedIndex = 0
+                If Not IsNothing(dalFrameShared.frmDamageDescr) And dalFrameShared.frmDamageDescr <> String.Empty Then
+                    Me.pnlFrameDamage.Visible = True
+                    Me.pnlFrameDamageCost.Visible = True
+                    Dim dmgCost As New dalDamageCost()
+                    Dim dmgCostPre As New dalDamageCostDA()
+                    dmgCost = dmgCostPre.GetByAssosiacId(dalFrameShared.frmDamageDescr)
+                    If Not IsNothing(dmgCost) Then
+                        Me.frmDmgDescription.SelectedText = dmgCost.Description
+                    End If
+                    ' The stored id is applied after the text, so the bound value decides the
+                    ' selection.
+                    Me.frmDmgDescription.SelectedValue = dalFrameShared.frmDamageDescr
+                    Me.frmDmgMaterialCost.Text = dalFrameShared.frmDamageMaterial
+                    Me.frmDmgLaborCost.Text = dalFrameShared.frmDamageLabor
+                    ' CInt needs numeric text. For example, "120" and "45" show "Total : 165".
+                    ' Empty or non-numeric text throws, and the Catch then skips every step after
+                    ' this one.
+                    Me.frmDamagedTotalCost.Text = "Total : " + (CInt(dalFrameShared.frmDamageMaterial) + CInt(dalFrameShared.frmDamageLabor)).ToString()
+                Else
+                    Me.pnlFrameDamageCost.Visible = False
+                End If
+
+
+            ElseIf dalFrameShared.frmDamage = "No" Then
+                Me.pnlFrameDamage.Visible = False
+                Me.frmDamage.SelectedIndex = 1
+            ElseIf dalFrameShared.frmDamage = "Replace" Then
+                Me.pnlFrameDamage.Visible = False
+                Me.frmDamage.SelectedIndex = 2
+            End If
+
+            AddHandler frmDmgDescription.SelectedIndexChanged, AddressOf frmDmgDescription_SelectedIndexChanged
+
+            ' The holes panels are shown even when no description is stored. The total below then
+            ' needs numeric material and labor text, just as the damage total does.
+            If dalFrameShared.frmExHoles = True Then
+                Me.frmHoles.SelectedIndex = 0
+                Me.pnlExcessiveHoles.Visible = True
+                Me.pnlExcessiveHolesCost.Visible = True
+                Dim cost As New dalExcessiveCost()
+                Dim costPre As New dalExcessiveCostDA()
+                cost = costPre.GetByAssosiacId(dalFrameShared.frmExHolesDescr)
+                If Not IsNothing(cost) Then
+                    Me.frmHolesDescription.SelectedText = cost.Description
+                End If
+
+                Me.frmHolesDescription.SelectedValue = dalFrameShared.frmExHolesDescr
+                Me.frmExcMaterialCost.Text = dalFrameShared.frmExHolesMaterial
+                Me.frmExcLaborCost.Text = dalFrameShared.frmExHolesLabor
+                ' For example, "30" and "10" show "Total : 40".
+                Me.frmExcTotalCost.Text = "Total : " + (CInt(dalFrameShared.frmExHolesMaterial) + CInt(dalFrameShared.frmExHolesLabor)).ToString()
+            Else
+                Me.frmHoles.SelectedIndex = 1
+                Me.pnlExcessiveHoles.Visible = False
+                Me.pnlExcessiveHolesCost.Visible = False
+
+            End If
+
+            ' This runs after the holes block, so for a new door the holes choice is always
+            ' cleared, even though its panels may remain visible from the stored value.
+            If AppUtility.IsNewDoor = True Or AppUtility.IsNewDoor1 = True Then
+                Me.frmHoles.SelectedIndex = -1
+            End If
+
+            ' The change handler is attached again before the branches below set frmPenetration,
+            ' so those later assignments do raise it; only the clear to -1 here is silent.
+            RemoveHandler frmPenetration.SelectedIndexChanged, AddressOf frmPenetration_SelectedIndexChanged
+            Me.frmPenetration.SelectedIndex = -1
+            AddHandler frmPenetration.SelectedIndexChanged, AddressOf frmPenetration_SelectedIndexChanged
+
+            ' frmDW must not be Nothing, because ToLower on it throws and the rest of the Try is
+            ' skipped. The indexes assume the list order yes = 0, no = 1, Drawing Required = 2.
+            If dalFrameShared.frmDW.ToLower = "yes" Then
+                Me.pnlDryWallCost.Visible = False
+                frmPenetration.SelectedIndex = 0
+                flagextdes = 1
+                flag1 = 1
+                Me.pnlDryWall.Visible = False
+            ElseIf dalFrameShared.frmDW.ToLower = "no" Then
+                frmPenetration.SelectedIndex = 1
+                flagextdes = 1
+                Me.pnlDryWall.Visible = True
+                RemoveHandler frmPenetrationDescription.SelectedIndexChanged, _
+                        AddressOf frmPenetrationDescription_SelectedIndexChanged
+
+                Me.frmPenetrationDescription.SelectedIndex = -1
+
+                ' In this branch the description handler is attached again before the stored value
+                ' is set below, so that assignment raises it. The Drawing Required branch keeps
+                ' the handler detached until its end.
+                AddHandler frmPenetrationDescription.SelectedIndexChanged, _
+                       AddressOf frmPenetrationDescription_SelectedIndexChanged
+
+                If Not IsNothing(dalFrameShared.frmDWDescr) And dalFrameShared.frmDWDescr <> String.Empty Then
+                    Me.pnlDryWallCost.Visible = True
+                    Dim cost As New dalDrywallCost()
+                    Dim costPre As New dalDrywallCostDA()
+                    ' The cost boxes are filled after the selection is set, so the looked-up costs
+                    ' are the last values written here.
+                    Me.frmPenetrationDescription.SelectedValue = dalFrameShared.frmDWDescr
+                    cost = costPre.GetByAssosiacId(dalFrameShared.frmDWDescr)
+                    If Not IsNothing(cost) Then
+                        Me.txtDWMaterial.Text = cost.MaterialCost
+                        Me.txtDWLabor.Text = cost.LaborCost
+                    End If
+
+                Else
+                    Me.pnlDryWallCost.Visible = False
+
+                End If
+
+
+            ElseIf dalFrameShared.frmDW.Equals("Drawing Required", StringComparison.OrdinalIgnoreCase) Then
+                frmPenetration.SelectedIndex = 2
+                flagextdes = 1
+                Me.pnlDryWall.Visible = True
+                RemoveHandler frmPenetrationDescription.SelectedIndexChanged, _
+                        AddressOf frmPenetrationDescription_SelectedIndexChanged
+
+
+                If Not IsNothing(dalFrameShared.frmDWDescr) And dalFrameShared.frmDWDescr <> String.Empty Then
+                    Me.pnlDryWallCost.Visible = True
+                    Dim cost As New dalDrywallCost()
+                    Dim costPre As New dalDrywallCostDA()
+
+                    Me.frmPenetrationDescription.SelectedValue = dalFrameShared.frmDWDescr
+
+
+                    cost = costPre.GetByAssosiacId(dalFrameShared.frmDWDescr)
+                    If Not IsNothing(cost) Then
+                        Me.txtDWMaterial.Text = cost.MaterialCost
+                        Me.txtDWLabor.Text = cost.LaborCost
+                    End If
+                Else
+                    Me.frmPenetrationDescription.SelectedIndex = -1
+                    Me.pnlDryWallCost.Visible = False
+
+                End If
+                AddHandler frmPenetrationDescription.SelectedIndexChanged, _
+                        AddressOf frmPenetrationDescription_SelectedIndexChanged
+            Else
+                ' An unrecognised or empty frmDW value clears the penetration choice and hides the
+                ' drywall and custom panels.
+                frmPenetration.SelectedIndex = -1
+                Me.pnlDryWall.Visible = False
+                Me.pnlDryWallCost.Visible = False
+
+                Me.pnlFrameCustom.Visible = False
+            End If
+
+            Me.frmNotes.Text = dalFrameShared.frmNotes
+
+#End Region
+
+#Region "Frame Coordination Contacted"
+
+            ' Index 0 stands for a contacted coordinator and index 1 for none. Only the "not
+            ' contacted" path hides the completion and cost panels.
+            If dalFrameShared.frmCoordinator = True Then
+
+                cmbCoordinator.SelectedIndex = 0
+
+
+                If Not IsNothing(dalFrameShared.frmCoordinatorCompl) And dalFrameShared.frmCoordinatorCompl <> String.Empty Then
+
+                    Me.cmbCoordinatorCompl.SelectedItem = dalFrameShared.frmCoordinatorCompl
+                Else
+                    Me.cmbCoordinatorCompl.SelectedIndex = -1
+                End If
+
+            Else
+                cmbCoordinator.SelectedIndex = 1
+                Me.pnlCoordinatorCompl.Visible = False
+                Me.pnlCoordinatorCost.Visible = False
+            End If
+
+#End Region
+        Catch ex As Exception
+        End Try
+
+        ' This sits outside the Try, so it runs even after an earlier step fails, and an exception
+        ' here is not caught by this method.
+        If Not IsNothing(dalFrameShared.frmCustomFrameExtension) And dalFrameShared.frmCustomFrameExtension <> String.Empty Then
+            Me.cmbCustomFrameExtension.SelectedItem = dalFrameShared.frmCustomFrameExtension
+        End If
+
+    End Sub
+
+#End Region
+
+
+End Class

@@ -1,0 +1,17 @@
+Public Class DoorRow5SelectExcessiveUnderCut
+
+    ''' <summary>
+    ''' Yes selects index 0 and No index 1, so drUndercut's items must keep that order.
+    ''' </summary>
+    Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click
+        Survey_Detail_Form.drUndercut.SelectedIndex = 0
+        Me.Dispose()
+        Me.Close()
+    End Sub
+
+    Private Sub btnNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNo.Click
+        Survey_Detail_Form.drUndercut.SelectedIndex = 1
+        Me.Dispose()
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,103 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class HardwareFinishes
+    Inherits System.Windows.Forms.Form
+
+    'Form overrides dispose to clean up the component list.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Required by the Windows Form Designer
+    Private components As System.ComponentModel.IContainer
+
+    'NOTE: The following procedure is required by the Windows Form Designer
+    'It can be modified using the Windows Form Designer.  
+    'Do not modify it using the code editor.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(HardwareFinishes))
+        Me.btnCancel = New System.Windows.Forms.Button
+        Me.btnSave = New System.Windows.Forms.Button
+        Me.lblFinishes = New System.Windows.Forms.Label
+        Me.txtFinishes = New System.Windows.Forms.TextBox
+        Me.SupportInfo1 = New SupportInfo
+        Me.SuspendLayout()
+        '
+        'btnCancel
+        '
+        Me.btnCancel.Location = New System.Drawing.Point(157, 65)
+        Me.btnCancel.Name = "btnCancel"
+        Me.btnCancel.Size = New System.Drawing.Size(75, 23)
+        Me.btnCancel.TabIndex = 7
+        Me.btnCancel.Text = "Close"
+        Me.btnCancel.UseVisualStyleBackColor = True
+        '
+        'btnSave
+        '
+        Me.btnSave.Location = New System.Drawing.Point(51, 65)
+        Me.btnSave.Name = "btnSave"
+        Me.btnSave.Size = New System.Drawing.Size(75, 23)
+        Me.btnSave.TabIndex = 6
+        Me.btnSave.Text = "Save"
+        Me.btnSave.UseVisualStyleBackColor = True
+        '
+        'lblFinishes
+        '
+        Me.lblFinishes.AutoSize = True
+        Me.lblFinishes.Location = New System.Drawing.Point(33, 32)
+        Me.lblFinishes.Name = "lblFinishes"
+        Me.lblFinishes.Size = New System.Drawing.Size(60, 13)
+        Me.lblFinishes.TabIndex = 5
+        Me.lblFinishes.Text = "Desctiption"
+        '
+        'txtFinishes
+        '
+        Me.txtFinishes.Location = New System.Drawing.Point(116, 29)
+        Me.txtFinishes.Name = "txtFinishes"
+        Me.txtFinishes.Size = New System.Drawing.Size(134, 20)
+        Me.txtFinishes.TabIndex = 4
+        '
+        'SupportInfo1
+        '
+        Me.SupportInfo1.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.SupportInfo1.Location = New System.Drawing.Point(21, 96)
+        Me.SupportInfo1.Name = "SupportInfo1"
+        Me.SupportInfo1.Size = New System.Drawing.Size(250, 60)
+        Me.SupportInfo1.TabIndex = 8
+        '
+        'HardwareFinishes
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
+        Me.ClientSize = New System.Drawing.Size(292, 164)
+        Me.ControlBox = False
+        Me.Controls.Add(Me.SupportInfo1)
+        Me.Controls.Add(Me.btnCancel)
+        Me.Controls.Add(Me.btnSave)
+        Me.Controls.Add(Me.lblFinishes)
+        Me.Controls.Add(Me.txtFinishes)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedSingle
+        Me.Icon = CType(resources.GetObject("$this.Icon"), System.Drawing.Icon)
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "HardwareFinishes"
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Hardware Finishes"
+        Me.ResumeLayout(False)
+        Me.PerformLayout()
+
+    End Sub
+    Friend WithEvents SupportInfo1 As SupportInfo
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnSave As System.Windows.Forms.Button
+    Friend WithEvents lblFinishes As System.Windows.Forms.Label
+    Friend WithEvents txtFinishes As System.Windows.Forms.TextBox
+End Class

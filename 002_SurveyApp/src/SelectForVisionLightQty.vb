@@ -1,0 +1,8 @@
+Public Class SelectForVisionLightQty
+
+    Private Sub btn1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btn2.Click, btn1.Click
+        ' Shared by both buttons; the Tag string is written to cmbLockQty.
+        Survey_Detail_Form.cmbLockQty.SelectedItem = CType(sender, System.Windows.Forms.Button).Tag
+        Me.Close()
+    End Sub
+End Class

@@ -1,0 +1,66 @@
+Partial Class Survey_Detail_Form
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents drVision As System.Windows.Forms.ComboBox
+    Friend WithEvents Label28 As System.Windows.Forms.Label
+    Friend WithEvents drPressure As System.Windows.Forms.ComboBox
+    Friend WithEvents Label27 As System.Windows.Forms.Label
+    Friend WithEvents drHand As System.Windows.Forms.ComboBox
+    Friend WithEvents Label25 As System.Windows.Forms.Label
+    Friend WithEvents Label36 As System.Windows.Forms.Label
+    Friend WithEvents Label37 As System.Windows.Forms.Label
+    Friend WithEvents Label38 As System.Windows.Forms.Label
+    Friend WithEvents Label39 As System.Windows.Forms.Label
+    Friend WithEvents drLabel As System.Windows.Forms.ComboBox
+    Friend WithEvents Label41 As System.Windows.Forms.Label
+    Friend WithEvents drMater As System.Windows.Forms.ComboBox
+    Friend WithEvents Label42 As System.Windows.Forms.Label
+    Friend WithEvents GroupBox1 As System.Windows.Forms.GroupBox
+    Friend WithEvents frmExcLaborCost As System.Windows.Forms.TextBox
+    Friend WithEvents frmExcMaterialCost As System.Windows.Forms.TextBox
+    Friend WithEvents frmDmgLaborCost As System.Windows.Forms.TextBox
+    Friend WithEvents frmDmgMaterialCost As System.Windows.Forms.TextBox
+    Friend WithEvents frmHolesDescription As System.Windows.Forms.ComboBox
+    Friend WithEvents lblfrmHolesDescription As System.Windows.Forms.Label
+    Friend WithEvents frmSideLight As System.Windows.Forms.ComboBox
+    Friend WithEvents Label57 As System.Windows.Forms.Label
+    Friend WithEvents frmDmgDescription As System.Windows.Forms.ComboBox
+    Friend WithEvents lblfrmDmgdescription As System.Windows.Forms.Label
+    Friend WithEvents frmPenetrationlbl As System.Windows.Forms.Label
+    Friend WithEvents frmExcTotalCost As System.Windows.Forms.Label
+    Friend WithEvents frmExcLabor As System.Windows.Forms.Label
+    Friend WithEvents frmExcMaterial As System.Windows.Forms.Label
+    Friend WithEvents frmDamagedTotalCost As System.Windows.Forms.Label
+    Friend WithEvents frmDmgLabor As System.Windows.Forms.Label
+    Friend WithEvents frmDmgMaterial As System.Windows.Forms.Label
+    Friend WithEvents frmPenetration As System.Windows.Forms.ComboBox
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents frmHoles As System.Windows.Forms.ComboBox
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents frmDamage As System.Windows.Forms.ComboBox
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents cmbTransomMaterialType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents frmTrans As System.Windows.Forms.ComboBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents frmLabel As System.Windows.Forms.ComboBox
+    Friend WithEvents lblframelabel As System.Windows.Forms.Label
+    Friend WithEvents frmMater As System.Windows.Forms.ComboBox
+    Friend WithEvents Label7 As System.Windows.Forms.Label
+    Friend WithEvents Label6 As System.Windows.Forms.Label
+    Friend WithEvents frmType As System.Windows.Forms.ComboBox
+    Friend WithEvents Label2 As System.Windows.Forms.Label
+    Friend WithEvents Label3 As System.Windows.Forms.Label
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents txtFacility As System.Windows.Forms.TextBox
+    Friend WithEvents txtBldg As System.Windows.Forms.TextBox
+    Friend WithEvents txtFloor As System.Windows.Forms.TextBox
+    Friend WithEvents Label5 As System.Windows.Forms.Label
+    Friend WithEvents txtDoor As System.Windows.Forms.TextBox
+    Friend WithEvents StartStep1 As WizardBase.StartStep
+    Friend WithEvents WizardControl1 As WizardBase.WizardControl
+    Friend WithEvents hingeCompl As System.Windows.Forms.ComboBox
+    Friend WithEvents stopCompl As System.Windows.Forms.ComboBox
+    Friend WithEvents protectionCompl As System.Windows.Forms.ComboBox
+
+End Class

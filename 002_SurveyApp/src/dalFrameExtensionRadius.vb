@@ -1,0 +1,7 @@
+Public Class dalFrameExtensionRadius
+
+    Public Property id As Integer
+    Public Property Description As String
+    Public Property AssosiacId As String
+
+End Class

@@ -1,0 +1,7 @@
+Public Class dalFrameGlassType
+
+    Public Property id As Integer
+    Public Property Description As String
+    Public Property AssosiacId As String
+
+End Class
