@@ -151,8 +151,8 @@ namespace CysaTro.DALSync
                 htValues.Add(tblFrameField.FRMDAMAGEDESCR, Item.frmDamageDescr);
                 htValues.Add(tblFrameField.FRMDAMAGEMATERIAL, Item.frmDamageMaterial);
                 htValues.Add(tblFrameField.FRMDAMAGELABOR, Item.frmDamageLabor);
-                htValues.Add(tblFrameField.FRMEXTHOLES, Item.frmExHoles);
-                htValues.Add(tblFrameField.FRMEXHOLESMATERIAL, Item.frmExHolesMaterial);
+                htValues.Add(tblFrameField.FRMEXHOLES, Item.frmExHoles);
+                htValues.Add(tblFrameField.FRMEXHOLESMaterial, Item.frmExHolesMaterial);
                 // These two columns are named by literal strings; they must match the table's
                 // column names exactly, since no field constant backs them.
                 htValues.Add("frmextholesdescr", Item.frmExHolesDescr);
@@ -218,8 +218,8 @@ namespace CysaTro.DALSync
                 htValues.Add(tblFrameField.FRMDAMAGEDESCR, Item.frmDamageDescr);
                 htValues.Add(tblFrameField.FRMDAMAGEMATERIAL, Item.frmDamageMaterial);
                 htValues.Add(tblFrameField.FRMDAMAGELABOR, Item.frmDamageLabor);
-                htValues.Add(tblFrameField.FRMEXTHOLES, Item.frmExHoles);
-                htValues.Add(tblFrameField.FRMEXHOLESMATERIAL, Item.frmExHolesMaterial);
+                htValues.Add(tblFrameField.FRMEXHOLES, Item.frmExHoles);
+                htValues.Add(tblFrameField.FRMEXHOLESMaterial, Item.frmExHolesMaterial);
                 // These literal column names must stay in step with the plain insert and the
                 // update, which use the same strings.
                 htValues.Add("frmextholesdescr", Item.frmExHolesDescr);
@@ -294,8 +294,8 @@ namespace CysaTro.DALSync
                 htValues.Add(tblFrameField.FRMDAMAGEDESCR, Item.frmDamageDescr);
                 htValues.Add(tblFrameField.FRMDAMAGEMATERIAL, Item.frmDamageMaterial);
                 htValues.Add(tblFrameField.FRMDAMAGELABOR, Item.frmDamageLabor);
-                htValues.Add(tblFrameField.FRMEXTHOLES, Item.frmExHoles);
-                htValues.Add(tblFrameField.FRMEXHOLESMATERIAL, Item.frmExHolesMaterial);
+                htValues.Add(tblFrameField.FRMEXHOLES, Item.frmExHoles);
+                htValues.Add(tblFrameField.FRMEXHOLESMaterial, Item.frmExHolesMaterial);
                 // These literal column names must stay in step with the two inserts, which use the
                 // same strings.
                 htValues.Add("frmextholesdescr", Item.frmExHolesDescr);
