@@ -295,8 +295,8 @@ n:
     Private Shared Function SaveDoor(ByVal pId As Integer, ByVal pSqlceID As Integer, ByVal pMode As Integer) As Integer
         Dim message As Integer = 0
         Dim _tblDoor As New CysaTro.BLL.tblDoor
-        Dim _dalDoorDA As New CysaTro.DAL.dalDoorDA
-        Dim _dalDoor As New CysaTro.DAL.dalDoor
+        Dim _dalDoorDA As New dalDoorDA
+        Dim _dalDoor As New dalDoor
         Dim _door As New CysaTro.BLL.tblDoor
         Dim _errors As New CysaTro.Common.Errors
         Try
@@ -402,9 +402,9 @@ n:
     ''' </summary>
     Private Shared Function SaveHardware(ByVal pId As Integer, ByVal pSqlceID As Integer, ByVal pMode As Integer) As Integer
         Dim message As Integer = 0
-        Dim _dalHardware As New CysaTro.DAL.dalHardware
+        Dim _dalHardware As New dalHardware
         Dim _tblHardware As New CysaTro.BLL.tblHardware
-        Dim _dalHardwareDA As New CysaTro.DAL.dalHardwareDA
+        Dim _dalHardwareDA As New dalHardwareDA
         Dim _hardware As New CysaTro.BLL.tblHardware
         Dim _errors As New CysaTro.Common.Errors
         Try
@@ -551,9 +551,9 @@ n:
     ''' </summary>
     Private Shared Function SavePairHardware(ByVal pId As Integer, ByVal pSqlceID As Integer, ByVal pMode As Integer) As Integer
         Dim message As Integer = 0
-        Dim _dalPairHardware As New CysaTro.DAL.dalPairHardware
+        Dim _dalPairHardware As New dalPairHardware
         Dim _tblPairHardware As New CysaTro.BLL.tblPairHardware
-        Dim _dalPairHardwareDA As New CysaTro.DAL.dalPairHardwareDA
+        Dim _dalPairHardwareDA As New dalPairHardwareDA
         Dim _dataTable As New DataTable
         Dim _pairHW As New CysaTro.BLL.tblPairHardware
         Dim _errors As New CysaTro.Common.Errors
@@ -616,9 +616,9 @@ n:
     ''' </summary>
     Private Shared Function SaveProtection(ByVal pId As Integer, ByVal pSqlceID As Integer, ByVal pMode As Integer) As Integer
         Dim message As Integer = 0
-        Dim _dalProtection As New CysaTro.DAL.dalProtection
+        Dim _dalProtection As New dalProtection
         Dim _tblProtection As New CysaTro.BLL.tblProtection
-        Dim _dalProtectionDA As New CysaTro.DAL.dalProtectionDA
+        Dim _dalProtectionDA As New dalProtectionDA
         Dim _dataTable As New DataTable
         Dim _protection As New CysaTro.BLL.tblProtection
         Dim _errors As New CysaTro.Common.Errors
@@ -680,10 +680,10 @@ n:
     Private Shared Function SyncFinishes() As Integer
         Dim message As Integer = 0
         Dim collection As New CysaTro.BLL.Collection.tblFinishesCollection
-        Dim _DALfinishes As New CysaTro.DAL.dalFinishes
+        Dim _DALfinishes As New dalFinishes
         Dim _tblFinishes As New CysaTro.BLL.tblFinishes
         Dim _finishes As New CysaTro.BLL.tblFinishes
-        Dim _dalfinishesda As New CysaTro.DAL.dalFinishesDA
+        Dim _dalfinishesda As New dalFinishesDA
         Dim _dataTable As New DataTable
         Dim _errors As New CysaTro.Common.Errors
 
@@ -738,10 +738,10 @@ n:
     Private Shared Function SyncItems() As Integer
         Dim message As Integer = 0
         Dim collection As New CysaTro.BLL.Collection.tblItemCollection
-        Dim _DALitems As New CysaTro.DAL.dalItem
+        Dim _DALitems As New dalItem
         Dim _tblItem As New CysaTro.BLL.tblItem
         Dim _item As New CysaTro.BLL.tblItem
-        Dim _dalItemDA As New CysaTro.DAL.dalItemDA
+        Dim _dalItemDA As New dalItemDA
         Dim _dataTable As New DataTable
         Dim _errors As New CysaTro.Common.Errors
 
@@ -797,10 +797,10 @@ n:
     Private Shared Function SyncAdjustment() As Integer
         Dim message As Integer = 0
         Dim collection As New CysaTro.BLL.Collection.tblAdjustmentCollection
-        Dim _DALadjustment As New CysaTro.DAL.dalAdjustment
+        Dim _DALadjustment As New dalAdjustment
         Dim _tblAdjustment As New CysaTro.BLL.tblAdjustment
         Dim _adjustment As New CysaTro.BLL.tblAdjustment
-        Dim _dalAdjustmentda As New CysaTro.DAL.dalAdjustmentDA
+        Dim _dalAdjustmentda As New dalAdjustmentDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -854,10 +854,10 @@ n:
     Private Shared Function SyncDamageCost() As Integer
         Dim message As Integer = 0
         Dim collection As New CysaTro.BLL.Collection.tblDamageCostCollection
-        Dim _DALdamageCost As New CysaTro.DAL.dalDamageCost
+        Dim _DALdamageCost As New dalDamageCost
         Dim _tblDamageCost As New CysaTro.BLL.tblDamageCost
         Dim _damageCost As New CysaTro.BLL.tblDamageCost
-        Dim _dalDamageCostda As New CysaTro.DAL.dalDamageCostDA
+        Dim _dalDamageCostda As New dalDamageCostDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -912,10 +912,10 @@ n:
     Private Shared Function SyncDoorBottomCost() As Integer
         Dim message As Integer = 0
         Dim collection As New CysaTro.BLL.Collection.tblDoorBottomCostCollection
-        Dim _DALDoorBottomCost As New CysaTro.DAL.dalDoorBottomCost
+        Dim _DALDoorBottomCost As New dalDoorBottomCost
         Dim _tblDoorBottomCost As New CysaTro.BLL.tblDoorBottomCost
         Dim _DoorBottomCost As New CysaTro.BLL.tblDoorBottomCost
-        Dim _dalDoorBottomCostda As New CysaTro.DAL.dalDoorBottomCostDA
+        Dim _dalDoorBottomCostda As New dalDoorBottomCostDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -969,10 +969,10 @@ n:
     Private Shared Function SyncDoorDamageCost() As Integer
         Dim message As Integer = 0
         Dim collection As New CysaTro.BLL.Collection.tblDoorDamageCostCollection
-        Dim _DALDoorDamageCost As New CysaTro.DAL.dalDoorDamageCost
+        Dim _DALDoorDamageCost As New dalDoorDamageCost
         Dim _tblDoorDamageCost As New CysaTro.BLL.tblDoorDamageCost
         Dim _DoorDamageCost As New CysaTro.BLL.tblDoorDamageCost
-        Dim _dalDoorDamageCostda As New CysaTro.DAL.dalDoorDamageCostDA
+        Dim _dalDoorDamageCostda As New dalDoorDamageCostDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1026,10 +1026,10 @@ n:
     Private Shared Function SyncDoorHandling() As Integer
         Dim message As Integer = 0
         Dim collection As New CysaTro.BLL.Collection.tblDoorHandlingCollection
-        Dim _DALDoorHandling As New CysaTro.DAL.dalDoorHandling
+        Dim _DALDoorHandling As New dalDoorHandling
         Dim _tblDoorHandling As New CysaTro.BLL.tblDoorHandling
         Dim _DoorHandling As New CysaTro.BLL.tblDoorHandling
-        Dim _dalDoorHandlingda As New CysaTro.DAL.dalDoorHandlingDA
+        Dim _dalDoorHandlingda As New dalDoorHandlingDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1080,10 +1080,10 @@ n:
     ''' </summary>
     Private Shared Function SyncDoorLabel() As Integer
         Dim message As Integer = 0
-        Dim _DALdoorlabel As New CysaTro.DAL.dalDoorLabel
+        Dim _DALdoorlabel As New dalDoorLabel
         Dim _tblDoorLabel As New CysaTro.BLL.tblDoorLabel
         Dim _doorlabel As New CysaTro.BLL.tblDoorLabel
-        Dim _dalDoorLabelda As New CysaTro.DAL.dalDoorLabelDA
+        Dim _dalDoorLabelda As New dalDoorLabelDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1132,10 +1132,10 @@ n:
     ''' </summary>
     Private Shared Function SyncDoorMaterial() As Integer
         Dim message As Integer = 0
-        Dim _dalDoorMaterial As New CysaTro.DAL.dalDoorMaterial
+        Dim _dalDoorMaterial As New dalDoorMaterial
         Dim _tblDoorMaterial As New CysaTro.BLL.tblDoorMaterial
         Dim _doorMaterial As New CysaTro.BLL.tblDoorMaterial
-        Dim _dalDoorMaterialda As New CysaTro.DAL.dalDoorMaterialDA
+        Dim _dalDoorMaterialda As New dalDoorMaterialDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1185,10 +1185,10 @@ n:
     ''' </summary>
     Private Shared Function SyncDryWallCost() As Integer
         Dim message As Integer = 0
-        Dim _dalDrywallCost As New CysaTro.DAL.dalDrywallCost
+        Dim _dalDrywallCost As New dalDrywallCost
         Dim _tblDrywallCost As New CysaTro.BLL.tblDrywallCost
         Dim _drywallcost As New CysaTro.BLL.tblDrywallCost
-        Dim _dalDrywallCostda As New CysaTro.DAL.dalDrywallCostDA
+        Dim _dalDrywallCostda As New dalDrywallCostDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1240,10 +1240,10 @@ n:
     ''' </summary>
     Private Shared Function SyncExcessiveCost() As Integer
         Dim message As Integer = 0
-        Dim _DALExcessiveCost As New CysaTro.DAL.dalExcessiveCost
+        Dim _DALExcessiveCost As New dalExcessiveCost
         Dim _tblExcessiveCost As New CysaTro.BLL.tblExcessiveCost
         Dim _ExcessiveCost As New CysaTro.BLL.tblExcessiveCost
-        Dim _DALExcessiveCostda As New CysaTro.DAL.dalExcessiveCostDA
+        Dim _DALExcessiveCostda As New dalExcessiveCostDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1294,10 +1294,10 @@ n:
     ''' </summary>
     Private Shared Function SyncExcessiveMarginCost() As Integer
         Dim message As Integer = 0
-        Dim _DALExcessiveMarginCost As New CysaTro.DAL.dalExcessiveMarginCost
+        Dim _DALExcessiveMarginCost As New dalExcessiveMarginCost
         Dim _tblExcessiveMarginCost As New CysaTro.BLL.tblExcessiveMarginCost
         Dim _ExcessiveMarginCost As New CysaTro.BLL.tblExcessiveMarginCost
-        Dim _DALExcessiveMarginCostda As New CysaTro.DAL.dalExcessiveMarginCostDA
+        Dim _DALExcessiveMarginCostda As New dalExcessiveMarginCostDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1350,10 +1350,10 @@ n:
     ''' </summary>
     Private Shared Function SyncFrameExtension() As Integer
         Dim message As Integer = 0
-        Dim _DALFrameExtension As New CysaTro.DAL.dalFrameExtension
+        Dim _DALFrameExtension As New dalFrameExtension
         Dim _tblFrameExtension As New CysaTro.BLL.tblFrameExtension
         Dim _FrameExtension As New CysaTro.BLL.tblFrameExtension
-        Dim _DALFrameExtensionda As New CysaTro.DAL.dalFrameExtensionDA
+        Dim _DALFrameExtensionda As New dalFrameExtensionDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1405,10 +1405,10 @@ n:
     ''' </summary>
     Private Shared Function SyncFrameLabel() As Integer
         Dim message As Integer = 0
-        Dim _DALFrameLabel As New CysaTro.DAL.dalFrameLabel
+        Dim _DALFrameLabel As New dalFrameLabel
         Dim _tblFrameLabel As New CysaTro.BLL.tblFrameLabel
         Dim _FrameLabel As New CysaTro.BLL.tblFrameLabel
-        Dim _dalFrameLabelda As New CysaTro.DAL.dalFrameLabelDA
+        Dim _dalFrameLabelda As New dalFrameLabelDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1458,10 +1458,10 @@ n:
     ''' </summary>
     Private Shared Function SyncFrameMaterial() As Integer
         Dim message As Integer = 0
-        Dim _dalFrameMaterial As New CysaTro.DAL.dalFrameMaterial
+        Dim _dalFrameMaterial As New dalFrameMaterial
         Dim _tblFrameMaterial As New CysaTro.BLL.tblFrameMaterial
         Dim _frameMaterial As New CysaTro.BLL.tblFrameMaterial
-        Dim _dalFrameMaterialda As New CysaTro.DAL.dalFrameMaterialDA
+        Dim _dalFrameMaterialda As New dalFrameMaterialDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1511,10 +1511,10 @@ n:
     ''' </summary>
     Private Shared Function SyncFrameType() As Integer
         Dim message As Integer = 0
-        Dim _DALFrameType As New CysaTro.DAL.dalFrameType
+        Dim _DALFrameType As New dalFrameType
         Dim _tblFrameType As New CysaTro.BLL.tblFrameType
         Dim _FrameType As New CysaTro.BLL.tblFrameType
-        Dim _dalFrameTypeda As New CysaTro.DAL.dalFrameTypeDA
+        Dim _dalFrameTypeda As New dalFrameTypeDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1565,10 +1565,10 @@ n:
     ''' </summary>
     Private Shared Function SyncInstallationCost() As Integer
         Dim message As Integer = 0
-        Dim _DALInstallationCost As New CysaTro.DAL.dalInstallationCost
+        Dim _DALInstallationCost As New dalInstallationCost
         Dim _tblInstallationCost As New CysaTro.BLL.tblInstallationCost
         Dim _InstallationCost As New CysaTro.BLL.tblInstallationCost
-        Dim _DALInstallationCostda As New CysaTro.DAL.dalInstallationCostDA
+        Dim _DALInstallationCostda As New dalInstallationCostDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 
@@ -1620,10 +1620,10 @@ n:
     ''' </summary>
     Private Shared Function SyncRecert() As Integer
         Dim message As Integer = 0
-        Dim _dalRecert As New CysaTro.DAL.dalRecert
+        Dim _dalRecert As New dalRecert
         Dim _tblRecert As New CysaTro.BLL.tblRecert
         Dim _recert As New CysaTro.BLL.tblRecert
-        Dim _dalRecertda As New CysaTro.DAL.dalRecertDA
+        Dim _dalRecertda As New dalRecertDA
         Dim _dataTable As New DataTable
         Dim _error As New CysaTro.Common.Errors
 

@@ -28,7 +28,7 @@ Public Class TypicalDoor
         dgvDoorList.Columns.Clear()
         ' The table must contain the FacilityId, Facility and DoorName columns, because they are
         ' looked up by name below.
-        dt = facilityDA.GetAllForTypicalDoors(Facility)
+        dt = facilityDA.GetAllForTypicalDoors(AppUtility.Facility)
         dgvDoorList.DataSource = dt
         dgvDoorList.Columns("FacilityId").Visible = False
         dgvDoorList.Columns("Facility").Width = 60

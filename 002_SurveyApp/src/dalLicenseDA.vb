@@ -206,7 +206,7 @@ Public Class dalLicenseDA
 			Dim strConnString As String
 			Dim SelectComand As SqlCommand = New SqlCommand()
 			Dim myDataSet As DataSet = New DataSet()
-			strConnString = "Data Source=203.0.113.10;Initial Catalog=AFDS;User Id=AFDS; Password=YOUR_PASSWORD"
+			strConnString = "Data Source=" & My.Settings.LicenseServer & ";Initial Catalog=AFDS;User Id=AFDS; Password=YOUR_PASSWORD"
 			myConnection = New SqlConnection(strConnString)
 			myConnection.Open()
 
@@ -236,7 +236,7 @@ Public Class dalLicenseDA
 			Dim strConnString As String
 			Dim updateComand As SqlCommand = New SqlCommand()
 			Dim myDataSet As DataSet = New DataSet()
-			strConnString = "Data Source=203.0.113.10;Initial Catalog=AFDS;User Id=AFDS; Password=YOUR_PASSWORD"
+			strConnString = "Data Source=" & My.Settings.LicenseServer & ";Initial Catalog=AFDS;User Id=AFDS; Password=YOUR_PASSWORD"
 			myConnection = New SqlConnection(strConnString)
 			myConnection.Open()
 
@@ -271,7 +271,7 @@ Public Class dalLicenseDA
 			Dim strConnString As String
 			Dim updateComand As SqlCommand = New SqlCommand()
 			Dim myDataSet As DataSet = New DataSet()
-			strConnString = "Data Source=203.0.113.10;Initial Catalog=AFDS;User Id=AFDS; Password=YOUR_PASSWORD"
+			strConnString = "Data Source=" & My.Settings.LicenseServer & ";Initial Catalog=AFDS;User Id=AFDS; Password=YOUR_PASSWORD"
 			myConnection = New SqlConnection(strConnString)
 			myConnection.Open()
 

@@ -1,0 +1,17 @@
+Imports System.Diagnostics
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>Gives each test a fresh desktop database at the path the settings name (relative to the test folder).</summary>
+Public Module TestDb
+    Public Sub Fresh()
+        Directory.SetCurrentDirectory(Path.GetDirectoryName(GetType(TestDb).Assembly.Location))
+        Dim pristine = Path.GetFullPath("pristine.mdb")
+        If Not File.Exists(pristine) Then
+            Dim p = Process.Start(New ProcessStartInfo("sqlite3", """" & pristine & """ "".read SurveyData.sql""") With {.UseShellExecute = False})
+            p.WaitForExit()
+        End If
+        Directory.CreateDirectory("SurveyData")
+        File.Copy(pristine, "SurveyData/SurveyData.mdb", True)
+    End Sub
+End Module
