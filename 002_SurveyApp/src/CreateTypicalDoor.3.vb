@@ -4,6 +4,96 @@ Option Explicit On
 Partial Public Class CreateTypicalDoor
 	Inherits System.Windows.Forms.Form
 
+#Region " Handle Hinge "
+    ''' <summary>
+    ''' "None" clears and hides the hinge entries; any other hinge shows its finishes and stores it
+    ''' with its catalogue costs.
+    ''' </summary>
+    Private Sub HrdHinge_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+        Try
+            If UCase(HrdHinge.Text) = "NONE" Then
+                pnlHingeFinishes.Visible = False
+                pnlHingeCost.Visible = False
+                pnlHingeAdjustment.Visible = False
+                pnlHingeQty.Visible = False
+                txtHingeCost.Text = CStr(0)
+                hingeLabor.Text = CStr(0)
+                hingeCompl.Text = String.Empty
+                If Not IsNothing(HrdHinge.SelectedValue) Then dalHardwareShared.hwHingeAdj = HrdHinge.SelectedValue.ToString
+                dalHardwareShared.hwHingeAdjustment = Nothing
+                dalHardwareShared.hwHingeCompliance = Nothing
+                dalHardwareShared.hwHingeCompl = Nothing
+                dalHardwareShared.hwHingeFinishes = Nothing
+                dalHardwareShared.hwHingeLabor = Nothing
+                dalHardwareShared.hwHingeCost = Nothing
+                SetHwHingeNone()
+            Else
+                pnlHingeFinishes.Visible = True
+                If formLoaded Then cmbHingeCompliance.Visible = True
+                If Not IsNothing(HrdHinge.SelectedValue) Then
+                    Dim item As dalItem = New dalItemDA().GetByAssosiacId(HrdHinge.SelectedValue.ToString)
+                    If Not IsNothing(item) Then
+                        txtHingeCost.Text = item.itemMaterialCost
+                        hingeLabor.Text = item.itemLaborCost
+                    End If
+                    dalHardwareShared.hwHingeAdj = HrdHinge.SelectedValue.ToString
+                    dalHardwareShared.hwHingeCost = txtHingeCost.Text
+                    dalHardwareShared.hwHingeLabor = hingeLabor.Text
+                End If
+            End If
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        End Try
+    End Sub
+#End Region
+
+#Region " Handle Protection "
+    ''' <summary>
+    ''' Same pattern as the hinge; the catalogue costs load when the compliance asks for a
+    ''' replacement (its second entry).
+    ''' </summary>
+    Private Sub hrdProtection_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+        Try
+            If UCase(hrdProtection.Text) = "NONE" Then
+                pnlProtectionFinishes.Visible = False
+                pnlHWProtectionCost.Visible = False
+                pnlProtectionAdjustment.Visible = False
+                pnlProtectionLabelQty.Visible = False
+                cmbProtectionLabelQty.SelectedIndex = 0
+                protectionCompl.Text = String.Empty
+                protectionCost.Text = CStr(0)
+                protectionLabor.Text = CStr(0)
+                dalHardwareShared.hwProtectionFinishes = Nothing
+                dalHardwareShared.hwProtectionCompliance = Nothing
+                dalHardwareShared.hwProtectionAdjustment = Nothing
+                dalHardwareShared.hwProtectionCompl = Nothing
+                dalHardwareShared.hwProtectionCost = Nothing
+                dalHardwareShared.hwProtectionLabor = Nothing
+                SetHwProtectionNone()
+            Else
+                pnlHWProtectionCost.Visible = False
+                pnlProtectionFinishes.Visible = True
+                If formLoaded Then cmbProtectionCompliance.Visible = True
+            End If
+            If protectionCompl.SelectedIndex = 1 Then
+                pnlHWProtectionCost.Visible = True
+                Dim item As dalItem = New dalItemDA().GetByAssosiacId(CStr(hrdProtection.SelectedValue))
+                If Not IsNothing(item) Then
+                    protectionCost.Text = item.itemMaterialCost
+                    protectionLabor.Text = item.itemLaborCost
+                End If
+            End If
+            If Not IsNothing(hrdProtection.SelectedValue) Then
+                dalHardwareShared.hwProtectionAdj = hrdProtection.SelectedValue.ToString
+                dalHardwareShared.hwProtectionCost = protectionCost.Text
+                dalHardwareShared.hwProtectionLabor = protectionLabor.Text
+            End If
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        End Try
+    End Sub
+#End Region
+
 #Region " Handle Stop "
     ''' <summary>
     ''' This shows the finishes panel for a real stop and hides everything for None. It copies the

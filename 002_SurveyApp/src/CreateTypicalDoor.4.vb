@@ -434,6 +434,210 @@ Partial Public Class CreateTypicalDoor
 
     End Sub
 
+    ''' <summary>
+    ''' Saves the typical opening: the dal*Shared holders go to its tblFacility, tblFrame, tblDoor and
+    ''' tblHardware rows, made when it was created and keyed by the ids SearchLoad.LoadData set. The
+    ''' answers no handler copies into the holders are read from their combos first. Throws when a row
+    ''' was not written, so callers do not report a save.
+    ''' </summary>
+    Public Sub SaveData()
+        dalFrameShared.frmTransom = frmTrans.SelectedIndex = 0
+        dalFrameShared.frmSideLight = frmSideLight.SelectedIndex = 0
+        dalFrameShared.frmExHoles = frmHoles.SelectedIndex = 0
+        dalFrameShared.frmDamage = frmDamage.Text
+        dalDoorShared.drExMargin = drExcessive.Text
+        dalDoorShared.drExUnderCut = drUndercut.Text
+        dalHardwareShared.hwSelfClosing = HrdSelfClose.Text
+        dalHardwareShared.hwSelfLatching = HrdSelfLatching.Text
+        dalHardwareShared.hwMissingScrews = HrdScrews.Text
+        dalHardwareShared.hwFirePen = HrdPin.Text
+        dalHardwareShared.hwULLabel = HrdULLabel.Text
+        dalHardwareShared.hwThruBolt = HrdThrubolts.SelectedValue
+        Dim saved As Integer = New dalFacilityDA().Update(FromShared(Of dalFacility)(GetType(dalFacilityShared))) + _
+            New dalFrameDA().Update(FromShared(Of dalFrame)(GetType(dalFrameShared))) + _
+            New dalDoorDA().Update(FromShared(Of dalDoor)(GetType(dalDoorShared))) + _
+            New dalHardwareDA().Update(FromShared(Of dalHardware)(GetType(dalHardwareShared)))
+        If saved < 4 Then Throw New ApplicationException("The typical opening could not be saved.")
+    End Sub
+
+    ''' <summary>A new record whose properties hold the like-named shared properties of the holder.</summary>
+    Private Shared Function FromShared(Of T As New)(ByVal holder As Type) As T
+        Dim record As New T
+        For Each p As Reflection.PropertyInfo In GetType(T).GetProperties()
+            p.SetValue(record, holder.GetProperty(p.Name).GetValue(Nothing, Nothing), Nothing)
+        Next
+        Return record
+    End Function
+
+    ''' <summary>
+    ''' Fills the form from the dal*Shared holders, as Survey_Detail_Form.Bind_Data does. The lists are
+    ''' bound on the first call so the stored ids can be selected; formLoaded stays False meanwhile so
+    ''' no prompt opens. The compliance combos go before the Set* pieces, which read them.
+    ''' </summary>
+    Public Sub Bind_Data()
+        formLoaded = False
+        Try
+            If IsNothing(_ItemDA) Then
+                _ItemDA = New dalItemDA
+                LoadLists()
+            End If
+            SetFrameValues()
+            SetDoorValues()
+            SetCombo(cmbHingeCompliance, dalHardwareShared.hwHingeCompliance)
+            SetCombo(cmbCloserCompliance, dalHardwareShared.hwCloserCompliance)
+            SetCombo(cmbLockCompliance, dalHardwareShared.hwLockCompliance)
+            SetCombo(cmbProtectionCompliance, dalHardwareShared.hwProtectionCompliance)
+            SetCombo(cmbStopCompliance, dalHardwareShared.hwStopCompliance)
+            SetCombo(cmbDBCompliance, dalHardwareShared.hwDoorBottomCompliance)
+            SetCombo(cmbPairHWCompliance, dalHardwareShared.hwPairHardwareCompliance)
+            SetCombo(cmbExitDeviceCompliance, dalHardwareShared.hwExitDeviceCompliance)
+            SetHWHinge()
+            SetHWCloser()
+            SetHWLocks()
+            SetHWProtection()
+            SetHWStops()
+            SetHWSealIntegrity()
+            SetHWHss2000()
+            ' Door bottom, pair hardware, exit device and the fixed answers have no Set* piece.
+            SetCombo(drbtmCompl, dalHardwareShared.hwDrBottomCompl)
+            SetCombo(pairCompl, dalHardwareShared.hwPairHWCompl)
+            SetCombo(exitCompl, dalHardwareShared.hwExitDeviceCompl)
+            SetCombo(hrdDoorBottom, dalHardwareShared.hwDrBottomAdj)
+            SetCombo(cmbDoorBottomQty, dalHardwareShared.hwDoorBottomQty)
+            SetCombo(cmbDoorBottomAdjustment, dalHardwareShared.hwDoorBottomAdjustment)
+            SetCombo(hrdPair, dalHardwareShared.hwPairHWAdj)
+            SetCombo(cmbPairHardwareAdjustment, dalHardwareShared.hwPairHardwareAdjustment)
+            SetCombo(hrdDevice, dalHardwareShared.hwExitDeviceAdj)
+            SetCombo(cmbExitDeviceQty, dalHardwareShared.hwExitDeviceQty)
+            SetCombo(cmbExitDeviceAdjustment, dalHardwareShared.hwExitDeviceAdjustment)
+            SetCombo(cmbExitDeviceThruBoltCost, dalHardwareShared.hwExitDeviceThruBolt)
+            SetCombo(HrdSelfClose, dalHardwareShared.hwSelfClosing)
+            SetCombo(HrdSelfLatching, dalHardwareShared.hwSelfLatching)
+            SetCombo(HrdScrews, dalHardwareShared.hwMissingScrews)
+            SetCombo(HrdThrubolts, dalHardwareShared.hwThruBolt)
+            SetCombo(HrdPin, dalHardwareShared.hwFirePen)
+            SetCombo(cmbFirePinIntegrity, dalHardwareShared.hwFirePinIntegrity)
+            SetCombo(HrdULLabel, dalHardwareShared.hwULLabel)
+            SetCombo(cmbAuxHardwareCategory, dalHardwareShared.hwAuxHardwareCategory)
+            HrdNotes.Text = dalHardwareShared.hwNotes
+        Catch ex As Exception
+            MsgBox(Err.Number & " " & Err.Description)
+        End Try
+        formLoaded = True
+    End Sub
+
+    ''' <summary>Selects a saved value: by AssosiacId in a bound list, by text in a fixed one.</summary>
+    Private Sub SetCombo(ByVal combo As ComboBox, ByVal value As Object)
+        If CStr(value) = String.Empty Then
+            combo.SelectedIndex = -1
+        ElseIf IsNothing(combo.DataSource) Then
+            combo.SelectedIndex = combo.FindStringExact(CStr(value))
+        Else
+            combo.SelectedValue = value
+        End If
+    End Sub
+
+    Private Sub LoadLists()
+        BindList(frmType, New dalFrameTypeDA().GetAll())
+        BindList(frmMater, New dalFrameMaterialDA().GetAll())
+        BindList(frmLabel, New dalFrameLabelDA().GetAll())
+        BindList(frmDmgDescription, New dalDamageCostDA().GetAll())
+        BindList(frmHolesDescription, New dalExcessiveCostDA().GetAll())
+        BindList(frmPenetrationDescription, New dalDrywallCostDA().GetAll())
+        BindList(cmbTransomMaterialType, New dalFrameGlassTypeDA().GetAll())
+        BindList(cmbSideLightMaterialType, New dalFrameSideLightTypeDA().GetAll())
+        BindList(drMater, New dalDoorMaterialDA().GetAll())
+        BindList(drHand, New dalDoorHandlingDA().GetAll())
+        BindList(drLabel, New dalDoorLabelDA().GetAll())
+        BindList(cmbDoorHeight, New dalDoorHeightDA().GetAll())
+        BindList(DoorDmgDescription, New dalDoorDamageCostDA().GetAll())
+        BindList(DoorbtmDescription, New dalDoorBottomCostDA().GetAll())
+        BindList(ExcMrgndescription, New dalExcessiveMarginCostDA().GetAll())
+        BindList(cmbDoorMaterialType, New dalDoorMaterialTypeDA().GetAll())
+        BindList(cmbSignageDescription, New dalDoorSignageDA().GetAll())
+        BindList(drCompl, New dalDoorVisionCostDA().GetAll())
+        cmbDoorSize.Items.AddRange(New dalDoorSizeDA().GetAllList().Values.ToArray())
+        cmbExMarginSize.Items.AddRange(New dalDoorExcessiveMarginSizeDA().GetAllList().Values.ToArray())
+        cmbExUnderCutSize.Items.AddRange(New dalDoorExcessiveUnderCutSizeDA().GetAllList().Values.ToArray())
+        ' Hardware rows in Item.ItemType order (Hinge = 1 ... FirePin = 11); adjustments share the number.
+        Dim items() As ComboBox = {HrdHinge, hrdCloser, hrdRepairLock, hrdProtection, hrdStop, hrdDoorBottom, hrdPair, hrdDevice, cmbSealIntegrity, cmbHss2000, cmbFirePinIntegrity}
+        Dim adjustments() As ComboBox = {cmbHingeAdjustment, cmbCloserAdjustment, cmbLockAdjustment, cmbProtectionAdjustment, cmbStopAdjustment, cmbDoorBottomAdjustment, cmbPairHardwareAdjustment, cmbExitDeviceAdjustment}
+        For i As Integer = 0 To items.Length - 1
+            BindList(items(i), _ItemDA.GetAllByItemType(i + 1), "itemDescription")
+            If i < adjustments.Length Then BindList(adjustments(i), New dalAdjustmentDA().GetAllByType(i + 1))
+        Next
+        BindList(cmbAuxHardwareCategory, New dalAuxHardwareDA().GetAll())
+        BindList(HrdThrubolts, New dalThruBoltCostDA().GetAll())
+    End Sub
+
+    Private Sub BindList(ByVal combo As ComboBox, ByVal table As DataTable, Optional ByVal display As String = "Description")
+        combo.DataSource = table
+        combo.DisplayMember = display
+        combo.ValueMember = "AssosiacId"
+        combo.SelectedIndex = -1
+    End Sub
+
+    ''' <summary>
+    ''' Empties the frame, door and hardware entries before another opening is loaded, as
+    ''' Survey_Detail_Form.ClearFormValues does; Bind_Data refills the facility fields.
+    ''' </summary>
+    Public Sub ClearFormValues()
+        Try
+            For Each wizardStep As Control In WizardControl1.WizardSteps
+                ClearEntries(wizardStep)
+            Next
+            For Each total As Label In {frmDamagedTotalCost, frmExcTotalCost, drDmgTotalCost, drBtmTotalCost, ExcMrgnTotalCost, drSignageTotalCost, lblVisionLightCostTotal}
+                total.Text = String.Empty
+            Next
+        Catch ex As Exception
+            MsgBox(Err.Number & " " & Err.Description)
+        End Try
+    End Sub
+
+    Private Sub ClearEntries(ByVal parent As Control)
+        For Each c As Control In parent.Controls
+            If TypeOf c Is ComboBox Then CType(c, ComboBox).SelectedIndex = -1
+            If TypeOf c Is ComboBox Or TypeOf c Is TextBox Then c.Text = String.Empty
+            ClearEntries(c)
+        Next
+    End Sub
+
+    Private Sub frmRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not IsNothing(frmRecert.SelectedValue) Then dalFrameShared.frmRecert = frmRecert.SelectedValue.ToString()
+    End Sub
+
+    ''' <summary>Shows and stores the cost of the chosen frame damage.</summary>
+    Private Sub frmDmgDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If IsNothing(frmDmgDescription.SelectedValue) Then Exit Sub
+        Dim cost As dalDamageCost = New dalDamageCostDA().GetByAssosiacId(frmDmgDescription.SelectedValue.ToString())
+        If IsNothing(cost) Then Exit Sub
+        pnlFrameDamageCost.Visible = True
+        frmDmgMaterialCost.Text = cost.MaterialCost.ToString()
+        frmDmgLaborCost.Text = cost.LaborCost.ToString()
+        frmDamagedTotalCost.Text = "Total : " & (cost.MaterialCost + cost.LaborCost).ToString()
+        dalFrameShared.frmDamageDescr = frmDmgDescription.SelectedValue.ToString()
+        dalFrameShared.frmDamageMaterial = frmDmgMaterialCost.Text
+        dalFrameShared.frmDamageLabor = frmDmgLaborCost.Text
+    End Sub
+
+    ''' <summary>Yes (index 0) needs no drywall work; No and Drawing Required show its description row.</summary>
+    Private Sub frmPenetration_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If frmPenetration.SelectedIndex = -1 Then Exit Sub
+        dalFrameShared.frmDW = frmPenetration.SelectedItem.ToString()
+        pnlDryWall.Visible = frmPenetration.SelectedIndex > 0
+        If frmPenetration.SelectedIndex = 0 Then pnlDryWallCost.Visible = False : dalFrameShared.frmDWDescr = Nothing
+    End Sub
+
+    Private Sub frmPenetrationDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If IsNothing(frmPenetrationDescription.SelectedValue) Then Exit Sub
+        Dim cost As dalDrywallCost = New dalDrywallCostDA().GetByAssosiacId(frmPenetrationDescription.SelectedValue.ToString())
+        If IsNothing(cost) Then Exit Sub
+        pnlDryWallCost.Visible = True
+        txtDWMaterial.Text = cost.MaterialCost.ToString()
+        txtDWLabor.Text = cost.LaborCost.ToString()
+        dalFrameShared.frmDWDescr = frmPenetrationDescription.SelectedValue.ToString()
+    End Sub
+
 #End Region
 
 

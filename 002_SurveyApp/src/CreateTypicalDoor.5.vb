@@ -429,6 +429,68 @@ Partial Public Class CreateTypicalDoor
 
         End Try
     End Sub
+
+    Private Sub drRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If Not IsNothing(drRecert.SelectedValue) Then dalDoorShared.drRecert = drRecert.SelectedValue.ToString()
+    End Sub
+
+    ''' <summary>Positive pressure brings up hardware row 10 (intumescent seal).</summary>
+    Private Sub drPressure_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        If drPressure.SelectedIndex = -1 Then Exit Sub
+        dalDoorShared.drPressureLabel = drPressure.SelectedItem.ToString()
+        pnlHwRow10.Visible = dalDoorShared.drPressureLabel.Equals("Positive Pressure", StringComparison.OrdinalIgnoreCase)
+    End Sub
+
+    ''' <summary>
+    ''' Shows the cost of the chosen undercut repair; a "Door Bottom" is counted by the undercut
+    ''' quantity (none counts as one) and shows that quantity.
+    ''' </summary>
+    Private Sub DoorbtmDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            pnlDoorRow5Cost.Visible = Not IsNothing(DoorbtmDescription.SelectedValue)
+            If IsNothing(DoorbtmDescription.SelectedValue) Then Exit Sub
+            Dim btm As dalDoorBottomCost = New dalDoorBottomCostDA().GetByAssosiacId(DoorbtmDescription.SelectedValue)
+            If IsNothing(btm) Then Exit Sub
+            Dim isDoorBottom As Boolean = btm.Description.Equals("Door Bottom", StringComparison.OrdinalIgnoreCase)
+            Dim qty As Integer = If(isDoorBottom, Math.Max(dalDoorShared.drExcessiveUndercutQty, 1), 1)
+            pnlExcessiveUnercutQty.Visible = isDoorBottom
+            drBtmMaterialCost.Text = (btm.MaterialCost * qty).ToString()
+            drBtmLaborCost.Text = (btm.LaborCost * qty).ToString()
+            drBtmTotalCost.Text = "Total :  " & ((btm.MaterialCost + btm.LaborCost) * qty).ToString()
+            dalDoorShared.drExUnderCutDescr = DoorbtmDescription.SelectedValue
+        Catch ex As Exception
+            MsgBox(Err.Number & Err.Description)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Prices the vision light for a "Yes" vision light that is not "Comp", by the light quantity
+    ''' (none counts as one). Also called after the quantity changes.
+    ''' </summary>
+    Private Sub drCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Try
+            If Not IsNothing(cmbDoorVisionCompliance.SelectedItem) Then
+                If cmbDoorVisionCompliance.SelectedItem.ToString().Equals("Comp", StringComparison.OrdinalIgnoreCase) Or drVision.SelectedIndex <> 0 Then Exit Sub
+            End If
+            pnlVisionLightQty.Visible = Not IsNothing(drCompl.SelectedItem)
+            pnlVisionLightCost.Visible = Not IsNothing(drCompl.SelectedItem)
+            If IsNothing(drCompl.SelectedItem) Then Exit Sub
+            Dim replaceGlass As Boolean = drCompl.Text.Equals("Replace Glass", StringComparison.OrdinalIgnoreCase)
+            pnlDoorGlass.Visible = replaceGlass
+            ' Replace Glass is kept even without a cost entry; other choices only with one.
+            If replaceGlass Then dalDoorShared.drVisionCompl = drCompl.SelectedValue
+            Dim cost As dalDoorVisionCost = New dalDoorVisionCostDA().GetByAssosiacId(drCompl.SelectedValue.ToString())
+            If IsNothing(cost) Then Exit Sub
+            Dim qty As Integer = Math.Max(dalDoorShared.drVisionLightQty, 1)
+            drTxtMaterial.Text = (cost.MaterialCost * qty).ToString()
+            drTxtLabour.Text = (cost.LaborCost * qty).ToString()
+            lblVisionLightCostTotal.Text = "Total :  " & ((cost.MaterialCost + cost.LaborCost) * qty).ToString()
+            dalDoorShared.drVisionCompl = drCompl.SelectedValue
+        Catch ex As Exception
+            MsgBox(Err.Number & Err.Description)
+        End Try
+    End Sub
+
 #Region "Door Hardware"
 
 

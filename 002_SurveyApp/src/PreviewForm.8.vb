@@ -163,4 +163,41 @@ Partial Public Class PreviewForm
 
     End Sub
 
+    ''' <summary>
+    ''' Lists the openings matching the search fields; a blank facility lists every facility. Public
+    ''' because the survey forms run it after opening the hub on their facility.
+    ''' </summary>
+    Public Sub btnList_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnList.Click
+        selectedFacility = txtFacility.Text.Trim
+        GetGridDetails()
+    End Sub
+
+    ''' <summary>
+    ''' Fills dgvDetails with the openings (not the typical ones) of selectedFacility, narrowed by the
+    ''' phase, door and door-letter fields, plus the unticked Checkbox column the report buttons read.
+    ''' </summary>
+    Private Sub GetGridDetails()
+        Dim sql As String = "SELECT Line AS Survey_Order, Facility, (Cstr(Door) & DoorAlpha) AS Door, CompanyName, FacilityName, Building, Floor, FacilityId" & _
+            " FROM tblFacility WHERE (DoorName IS NULL OR DoorName='')"
+        Dim columns() As String = {"Facility", "Cstr(PhaseId)", "Cstr(tblFacility.Door)", "DoorAlpha"}
+        Dim texts() As String = {selectedFacility, txtPhase.Text.Trim, txtDoor.Text.Trim, txtDoorAplha.Text.Trim}
+        Dim values As New List(Of Object)
+        For i As Integer = 0 To columns.Length - 1
+            If texts(i) <> String.Empty Then
+                sql &= " AND " & columns(i) & "=?"
+                values.Add(texts(i))
+            End If
+        Next
+        Dim dt As DataTable = GetOpeningRows(sql & " ORDER BY Facility, Line", values.ToArray())
+        If IsNothing(dt) Then Exit Sub
+        dt.Columns.Add("Checkbox", GetType(Boolean)).SetOrdinal(0)
+        For Each row As DataRow In dt.Rows
+            row("Checkbox") = False
+        Next
+        dgvDetails.DataSource = dt
+        dgvDetails.BringToFront()
+        lblRows.Text = "Total rows : " & dt.Rows.Count
+        lblSelectedRows.Text = "0 row(s) selected"
+    End Sub
+
 End Class

@@ -1,7 +1,7 @@
 Imports System.Windows.Forms.Form
 
 
-Public Class SelectForHwCloser1
+Public Class SelectForHwCloser
 
     Private Sub btnPivot_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPivot.Click
         SelectCloserItem("Pivot")

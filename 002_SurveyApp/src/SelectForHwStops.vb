@@ -1,4 +1,4 @@
-Public Class SelectForHwStops1
+Public Class SelectForHwStops
 
     ''' <summary>
     ''' Looks up the item with this exact description and type 5, then selects its AssosiacId in

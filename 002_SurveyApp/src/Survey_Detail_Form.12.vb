@@ -399,7 +399,7 @@ Partial Public Class Survey_Detail_Form
         formLoaded = True
     End Sub
 
-    Private Sub cmbExitDeviceQty_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbExitDeviceQty_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
         If cmbExitDeviceQty.SelectedIndex <> -1 Then
             dalHardwareShared.hwExitDeviceQty = cmbExitDeviceQty.SelectedItem.ToString
         End If

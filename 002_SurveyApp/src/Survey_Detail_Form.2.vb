@@ -137,4 +137,52 @@ Partial Public Class Survey_Detail_Form
 
     End Sub
 
+    ''' <summary>
+    ''' Writes the current opening's tblFacility, tblFrame, tblDoor and tblHardware rows from the
+    ''' shared holders (the reverse of SearchLoad.LoadData). The answers no handler copies into the
+    ''' holders are read from their combos first.
+    ''' </summary>
+    Public Sub SaveData()
+        Try
+            dalFrameShared.frmTransom = frmTrans.SelectedIndex = 0
+            dalFrameShared.frmSideLight = frmSideLight.SelectedIndex = 0
+            dalFrameShared.frmExHoles = frmHoles.SelectedIndex = 0
+            dalFrameShared.frmDamage = frmDamage.SelectedItem
+            dalDoorShared.drExMargin = drExcessive.SelectedItem
+            dalDoorShared.drExUnderCut = drUndercut.SelectedItem
+            dalHardwareShared.hwSelfClosing = HrdSelfClose.SelectedItem
+            dalHardwareShared.hwSelfLatching = HrdSelfLatching.SelectedItem
+            dalHardwareShared.hwMissingScrews = HrdScrews.SelectedItem
+            dalHardwareShared.hwFirePen = HrdPin.SelectedItem
+            dalHardwareShared.hwULLabel = HrdULLabel.SelectedItem
+            dalHardwareShared.hwThruBolt = HrdThrubolts.SelectedValue
+            SaveFacility()
+            Call New dalFrameDA().Update(FromShared(GetType(dalFrameShared), New dalFrame))
+            Call New dalDoorDA().Update(FromShared(GetType(dalDoorShared), New dalDoor))
+            Call New dalHardwareDA().Update(FromShared(GetType(dalHardwareShared), New dalHardware))
+        Catch ex As Exception
+            MsgBox(Err.Number & " " & Err.Description)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Writes the facility row and returns its FacilityId, or 0 when no row was updated. A door
+    ''' number already in use is refused before this, by ChangeDoor.
+    ''' </summary>
+    Public Function SaveFacility() As Integer
+        If New dalFacilityDA().Update(FromShared(GetType(dalFacilityShared), New dalFacility)) > 0 Then Return dalFacilityShared.FacilityId
+        Return 0
+    End Function
+
+    ''' <summary>
+    ''' Copies every shared property of a holder into the same-named property of the row object;
+    ''' the names match one to one, as SearchLoad's copies show.
+    ''' </summary>
+    Private Function FromShared(ByVal pHolder As Type, ByVal pRow As Object) As Object
+        For Each p As Reflection.PropertyInfo In pHolder.GetProperties(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+            pRow.GetType().GetProperty(p.Name).SetValue(pRow, p.GetValue(Nothing, Nothing), Nothing)
+        Next
+        Return pRow
+    End Function
+
 End Class

@@ -616,4 +616,45 @@ Partial Public Class Survey_Detail_Form
 
     End Sub
 
+    ''' <summary>
+    ''' Binds the hardware lists like the frame and door lists: the items of types 1 to 11 (the
+    ''' eight components, then seal, HSS2000 and fire pin integrity), the adjustments of types 1 to
+    ''' 8, the aux hardware categories and the thru-bolt answers.
+    ''' </summary>
+    Private Sub LoadHardwareData()
+        Dim itemDA As New dalItemDA
+        Dim adjDA As New dalAdjustmentDA
+        Dim items() As ComboBox = {HrdHinge, hrdCloser, hrdRepairLock, hrdProtection, hrdStop, hrdDoorBottom, hrdPair, hrdDevice, cmbSealIntegrity, cmbHss2000, cmbFirePinIntegrity}
+        Dim itemHandlers() As EventHandler = {AddressOf HrdHinge_SelectedIndexChanged, AddressOf hrdCloser_SelectedIndexChanged, AddressOf hrdRepairLock_SelectedIndexChanged, _
+            AddressOf hrdProtection_SelectedIndexChanged, AddressOf hrdStop_SelectedIndexChanged, AddressOf hrdDoorBottom_SelectedIndexChanged, AddressOf hrdPair_SelectedIndexChanged, _
+            AddressOf hrdDevice_SelectedIndexChanged, AddressOf cmbSealIntegrity_SelectedIndexChanged, AddressOf cmbHss2000_SelectedIndexChanged, AddressOf cmbFirePinIntegrity_SelectedIndexChanged}
+        Dim adjustments() As ComboBox = {cmbHingeAdjustment, cmbCloserAdjustment, cmbLockAdjustment, cmbProtectionAdjustment, cmbStopAdjustment, cmbDoorBottomAdjustment, cmbPairHardwareAdjustment, cmbExitDeviceAdjustment}
+        Dim adjustmentHandlers() As EventHandler = {AddressOf cmbHingeAdjustment_SelectedIndexChanged, AddressOf cmbCloserAdjustment_SelectedIndexChanged, AddressOf cmbLockAdjustment_SelectedIndexChanged, _
+            AddressOf cmbProtectionAdjustment_SelectedIndexChanged, AddressOf cmbStopAdjustment_SelectedIndexChanged, AddressOf cmbDoorBottomAdjustment_SelectedIndexChanged, _
+            AddressOf cmbPairHardwareAdjustment_SelectedIndexChanged, AddressOf cmbExitDeviceAdjustment_SelectedIndexChanged}
+        For i As Integer = 0 To items.Length - 1
+            BindList(items(i), itemDA.GetAllByItemType(i + 1), "itemDescription", itemHandlers(i))
+        Next
+        For i As Integer = 0 To adjustments.Length - 1
+            BindList(adjustments(i), adjDA.GetAllByType(i + 1), "Description", adjustmentHandlers(i))
+        Next
+        BindList(cmbAuxHardwareCategory, New dalAuxHardwareDA().GetAll(), "Description", AddressOf cmbAuxHardwareCategory_SelectedIndexChanged)
+        BindList(HrdThrubolts, New dalThruBoltCostDA().GetAll(), "Description", Nothing)
+        RemoveHandler cmbExitDeviceQty.SelectedIndexChanged, AddressOf cmbExitDeviceQty_SelectedIndexChanged
+        AddHandler cmbExitDeviceQty.SelectedIndexChanged, AddressOf cmbExitDeviceQty_SelectedIndexChanged
+    End Sub
+
+    ''' <summary>
+    ''' Detaches the list's handler, binds the table by AssosiacId with nothing selected, then
+    ''' reattaches it, so binding does not overwrite the loaded values.
+    ''' </summary>
+    Private Sub BindList(ByVal pCombo As ComboBox, ByVal pTable As DataTable, ByVal pDisplay As String, ByVal pHandler As EventHandler)
+        RemoveHandler pCombo.SelectedIndexChanged, pHandler
+        pCombo.DataSource = pTable
+        pCombo.DisplayMember = pDisplay
+        pCombo.ValueMember = "AssosiacId"
+        pCombo.SelectedIndex = -1
+        AddHandler pCombo.SelectedIndexChanged, pHandler
+    End Sub
+
 End Class

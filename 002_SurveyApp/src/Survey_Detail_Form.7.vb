@@ -3,6 +3,85 @@ Imports CrystalDecisions.CrystalReports.Engine
 Partial Public Class Survey_Detail_Form
     Inherits System.Windows.Forms.Form
 
+    Private Sub Survey_Detail_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Bind_Data()
+    End Sub
+
+    ''' <summary>
+    ''' Fills the form from the shared holders that SearchLoad.LoadData filled. The lists are bound
+    ''' afresh before the Set* pieces select in them; the frame comes first because the door and
+    ''' hardware pieces read the frame type, and each hardware piece reads its compliance combo.
+    ''' </summary>
+    Public Sub Bind_Data()
+        Try
+            _ItemDA = New dalItemDA
+            cmbDoorSize.Items.Clear()
+            cmbExMarginSize.Items.Clear()
+            cmbExUnderCutSize.Items.Clear()
+            frmRecert.DataSource = Nothing
+            drRecert.DataSource = Nothing
+            LoadFrameData()
+            LoadDOORDATA()
+            LoadHardwareData()
+            SetFrameValues()
+            SetDoorValues()
+            SetCombo(cmbHingeCompliance, dalHardwareShared.hwHingeCompliance)
+            SetCombo(cmbCloserCompliance, dalHardwareShared.hwCloserCompliance)
+            SetCombo(cmbLockCompliance, dalHardwareShared.hwLockCompliance)
+            SetCombo(cmbProtectionCompliance, dalHardwareShared.hwProtectionCompliance)
+            SetCombo(cmbStopCompliance, dalHardwareShared.hwStopCompliance)
+            SetCombo(cmbDBCompliance, dalHardwareShared.hwDoorBottomCompliance)
+            SetCombo(cmbPairHWCompliance, dalHardwareShared.hwPairHardwareCompliance)
+            SetCombo(cmbExitDeviceCompliance, dalHardwareShared.hwExitDeviceCompliance)
+            SetHWHinge()
+            SetHWCloser()
+            SetHWLocks()
+            SetHWProtection()
+            SetHWStops()
+            SetHWSealIntegrity()
+            SetHWHss2000()
+            ' Door bottom, pair hardware and exit device have no Set* piece.
+            SetCombo(drbtmCompl, dalHardwareShared.hwDrBottomCompl)
+            SetCombo(pairCompl, dalHardwareShared.hwPairHWCompl)
+            SetCombo(exitCompl, dalHardwareShared.hwExitDeviceCompl)
+            SetCombo(hrdDoorBottom, dalHardwareShared.hwDrBottomAdj)
+            SetCombo(cmbDoorBottomQty, dalHardwareShared.hwDoorBottomQty)
+            SetCombo(cmbDoorBottomAdjustment, dalHardwareShared.hwDoorBottomAdjustment)
+            SetCombo(hrdPair, dalHardwareShared.hwPairHWAdj)
+            SetCombo(cmbPairHardwareAdjustment, dalHardwareShared.hwPairHardwareAdjustment)
+            SetCombo(hrdDevice, dalHardwareShared.hwExitDeviceAdj)
+            SetCombo(cmbExitDeviceQty, dalHardwareShared.hwExitDeviceQty)
+            SetCombo(cmbExitDeviceAdjustment, dalHardwareShared.hwExitDeviceAdjustment)
+            SetCombo(cmbExitDeviceThruBoltCost, dalHardwareShared.hwExitDeviceThruBolt)
+            SetCombo(HrdSelfClose, dalHardwareShared.hwSelfClosing)
+            SetCombo(HrdSelfLatching, dalHardwareShared.hwSelfLatching)
+            SetCombo(HrdScrews, dalHardwareShared.hwMissingScrews)
+            SetCombo(HrdThrubolts, dalHardwareShared.hwThruBolt)
+            SetCombo(HrdPin, dalHardwareShared.hwFirePen)
+            SetCombo(cmbFirePinIntegrity, dalHardwareShared.hwFirePinIntegrity)
+            SetCombo(HrdULLabel, dalHardwareShared.hwULLabel)
+            SetCombo(cmbAuxHardwareCategory, dalHardwareShared.hwAuxHardwareCategory)
+            HrdNotes.Text = dalHardwareShared.hwNotes
+        Catch ex As Exception
+            MsgBox(Err.Number & " " & Err.Description)
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Selects a saved value: by AssosiacId in a bound list, by text in a fixed one; an empty value
+    ''' or one not in the list leaves nothing selected.
+    ''' </summary>
+    Private Sub SetCombo(ByVal pCombo As ComboBox, ByVal pValue As Object)
+        If IsNothing(pCombo.DataSource) Then
+            pCombo.SelectedIndex = -1
+            pCombo.SelectedIndex = pCombo.FindStringExact(CStr(pValue))
+        ElseIf CStr(pValue) = String.Empty Then
+            pCombo.SelectedIndex = -1
+        Else
+            pCombo.SelectedValue = pValue
+        End If
+    End Sub
+
     ''' <summary>
     ''' Fills the form from the shared facility and frame records. Any exception inside the Try is
     ''' swallowed, so the form can be left partly filled with no message; only the custom frame

@@ -1,0 +1,26 @@
+Public Class DoorRow1SelectHandling
+
+    ''' <summary>
+    ''' One button per row of tblDoorHandling; its Tag is the AssosiacId that drHand takes.
+    ''' </summary>
+    Private Sub DoorRow1SelectHandling_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dt As DataTable = New dalDoorHandlingDA().GetAll()
+        If IsNothing(dt) Then Exit Sub
+        For Each row As DataRow In dt.Rows
+            Dim btn As New Button With {.Text = row("Description").ToString(), .Tag = row("AssosiacId").ToString(), .AutoSize = True}
+            AddHandler btn.Click, AddressOf btnChoice_Click
+            flpChoices.Controls.Add(btn)
+        Next
+    End Sub
+
+    Private Sub btnChoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Survey_Detail_Form.drHand.SelectedValue = CType(sender, Button).Tag
+        Me.Dispose()
+        Me.Close()
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Dispose()
+        Me.Close()
+    End Sub
+End Class

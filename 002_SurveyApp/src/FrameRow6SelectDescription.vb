@@ -1,0 +1,34 @@
+Public Class FrameRow6SelectDescription
+
+    ''' <summary>
+    ''' One button per drywall description (tblDrywallCost). The choice also fills the drywall
+    ''' costs and dalFrameShared.frmDWDescr, like the row 5 picker.
+    ''' </summary>
+    Private Sub FrameRow6SelectDescription_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dt As DataTable = New dalDrywallCostDA().GetAll()
+        If IsNothing(dt) Then Exit Sub
+        For Each row As DataRow In dt.Rows
+            Dim btn As New Button With {.Text = row("Description").ToString(), .Tag = row("AssosiacId").ToString(), .AutoSize = True}
+            AddHandler btn.Click, AddressOf btnChoice_Click
+            flpChoices.Controls.Add(btn)
+        Next
+    End Sub
+
+    Private Sub btnChoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Dim rec As dalDrywallCost = New dalDrywallCostDA().GetByAssosiacId(CType(sender, Button).Tag)
+        Survey_Detail_Form.frmPenetrationDescription.SelectedValue = CType(sender, Button).Tag
+        If Not IsNothing(rec) Then
+            Survey_Detail_Form.pnlDryWallCost.Visible = True
+            Survey_Detail_Form.txtDWMaterial.Text = rec.MaterialCost.ToString()
+            Survey_Detail_Form.txtDWLabor.Text = rec.LaborCost.ToString()
+            dalFrameShared.frmDWDescr = rec.AssosiacId
+        End If
+        Me.Dispose()
+        Me.Close()
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Dispose()
+        Me.Close()
+    End Sub
+End Class

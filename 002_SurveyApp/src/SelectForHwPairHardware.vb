@@ -1,0 +1,26 @@
+Public Class SelectForHwPairHardware
+
+    ''' <summary>
+    ''' One button per tblItem row of item type 7; its Tag is the AssosiacId that hrdPair takes.
+    ''' </summary>
+    Private Sub SelectForHwPairHardware_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Dim dt As DataTable = New dalItemDA().GetAllByItemType(7)
+        If IsNothing(dt) Then Exit Sub
+        For Each row As DataRow In dt.Rows
+            Dim btn As New Button With {.Text = row("itemDescription").ToString(), .Tag = row("AssosiacId").ToString(), .AutoSize = True}
+            AddHandler btn.Click, AddressOf btnChoice_Click
+            flpChoices.Controls.Add(btn)
+        Next
+    End Sub
+
+    Private Sub btnChoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+        Survey_Detail_Form.hrdPair.SelectedValue = CType(sender, Button).Tag
+        Me.Dispose()
+        Me.Close()
+    End Sub
+
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
+        Me.Dispose()
+        Me.Close()
+    End Sub
+End Class
