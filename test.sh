@@ -8,8 +8,8 @@ done
 XUNIT=~/.nuget/packages/xunit.runner.console/2.9.3/tools/net472/xunit.console.exe
 log=$(mktemp)
 status=0
-(cd 001_CysaTro/tests/bin/Debug/net48 && mono "$XUNIT" CysaTro.Tests.dll -noshadow) 2>&1 | tee -a "$log" || status=1
-[ ! -d 002_SurveyApp/tests ] || (cd 002_SurveyApp/tests/bin/Debug/net48 && xvfb-run -a mono "$XUNIT" SurveyApp.Tests.dll -noshadow) 2>&1 | tee -a "$log" || status=1
+(cd 001_CysaTro/tests/bin/Debug/net48 && timeout 900 mono "$XUNIT" CysaTro.Tests.dll -noshadow) 2>&1 | tee -a "$log" || status=1
+[ ! -d 002_SurveyApp/tests ] || (cd 002_SurveyApp/tests/bin/Debug/net48 && timeout 1800 xvfb-run -a mono "$XUNIT" SurveyApp.Tests.dll -noshadow) 2>&1 | tee -a "$log" || status=1
 total=$(grep -oE 'Total: [0-9]+' "$log" | awk '{s+=$2} END {print s+0}')
 failed=$(grep -oE 'Failed: [0-9]+' "$log" | awk '{s+=$2} END {print s+0}')
 errors=$(grep -oE 'Errors: [0-9]+' "$log" | awk '{s+=$2} END {print s+0}')

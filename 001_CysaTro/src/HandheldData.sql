@@ -252,7 +252,7 @@ CREATE TABLE [tblHardware] (
   [hwexitdevicecompl] NVARCHAR(255) COLLATE NOCASE,
   [hwexitdevicecost] NVARCHAR(255) COLLATE NOCASE,
   [hwexitdevicelabor] NVARCHAR(255) COLLATE NOCASE,
-  [hwexitdeviceqty] NUMERIC(18,4),
+  [hwexitdeviceqty] NUMERIC(18,4) DEFAULT 0,
   [hwexitdeviceadj] NVARCHAR(255) COLLATE NOCASE,
   [hwexitdeviceullabel] BIT,
   [hwsmokeseal] BIT,

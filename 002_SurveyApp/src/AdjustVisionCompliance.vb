@@ -20,8 +20,8 @@ Public Class AdjustVisionCompliance
         ' Only this remedy shows the glass panel, so material type gets focus next.
         Survey_Detail_Form.pnlDoorGlass.Visible = True
         Survey_Detail_Form.cmbDoorMaterialType.Focus()
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnGlazingBead_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnGlazingBead.Click
@@ -33,8 +33,8 @@ Public Class AdjustVisionCompliance
         End If
         Survey_Detail_Form.pnlVisionLightCost.Visible = True
         Survey_Detail_Form.pnlDoorGlass.Visible = False
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnTapeIntegrity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTapeIntegrity.Click
@@ -47,8 +47,8 @@ Public Class AdjustVisionCompliance
         End If
         Survey_Detail_Form.pnlVisionLightCost.Visible = True
         Survey_Detail_Form.pnlDoorGlass.Visible = False
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub AdjustVisionCompliance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

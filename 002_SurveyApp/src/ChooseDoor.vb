@@ -43,10 +43,10 @@ Public Class ChooseDoor
                     AppUtility.Building = facility.Building
                     AppUtility.Facility = facility.Facility
                     AppUtility.PopUpFormsEnabled = False
-                    SearchLoad.LoadData(facility.FacilityId)
-                    ' Closing disposes the default instance, so Show brings up a fresh detail form
-                    ' before Bind_Data fills it.
+                    ' Closing saves the current opening and disposes the default instance, so the
+                    ' other one is loaded after it, and Show brings up a fresh detail form.
                     Survey_Detail_Form.Close()
+                    SearchLoad.LoadData(facility.FacilityId)
                     Survey_Detail_Form.Show()
                     Survey_Detail_Form.Bind_Data()
                     Me.Close()

@@ -9,7 +9,7 @@ Partial Public Class CreateTypicalDoor
     ''' "None" clears and hides the hinge entries; any other hinge shows its finishes and stores it
     ''' with its catalogue costs.
     ''' </summary>
-    Private Sub HrdHinge_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub HrdHinge_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles HrdHinge.SelectedIndexChanged
         Try
             If UCase(HrdHinge.Text) = "NONE" Then
                 pnlHingeFinishes.Visible = False
@@ -52,7 +52,7 @@ Partial Public Class CreateTypicalDoor
     ''' Same pattern as the hinge; the catalogue costs load when the compliance asks for a
     ''' replacement (its second entry).
     ''' </summary>
-    Private Sub hrdProtection_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub hrdProtection_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdProtection.SelectedIndexChanged
         Try
             If UCase(hrdProtection.Text) = "NONE" Then
                 pnlProtectionFinishes.Visible = False
@@ -99,7 +99,7 @@ Partial Public Class CreateTypicalDoor
     ''' This shows the finishes panel for a real stop and hides everything for None. It copies the
     ''' selection and its costs into dalHardwareShared so the current door keeps them.
     ''' </summary>
-    Private Sub hrdStop_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub hrdStop_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdStop.SelectedIndexChanged
         Dim tmpHrdItem As New dalItem
         Try
             If hrdStop.SelectedIndex <> -1 Then
@@ -178,7 +178,7 @@ Partial Public Class CreateTypicalDoor
     ''' This is the door-bottom counterpart of the stop handler. The panel toggling and the cost and
     ''' store step run in separate Try blocks.
     ''' </summary>
-    Private Sub hrdDoorBottom_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub hrdDoorBottom_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdDoorBottom.SelectedIndexChanged
         Dim tmpHrdItem As New dalItem
         Try
             ' There is no -1 check here, so an empty selection takes the non-None branch and shows
@@ -238,7 +238,7 @@ Partial Public Class CreateTypicalDoor
     ''' <summary>
     ''' This is the pair-hardware handler. Panels change only when a row is selected.
     ''' </summary>
-    Private Sub hrdPair_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub hrdPair_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdPair.SelectedIndexChanged
         Dim tmpHrdItem As New dalItem
         Try
             If hrdPair.SelectedIndex <> -1 Then
@@ -307,7 +307,7 @@ Partial Public Class CreateTypicalDoor
     ''' This is the exit-device handler. It also controls the thru-bolt panel, the quantity combo
     ''' and the repair lock text.
     ''' </summary>
-    Private Sub hrdDevice_SelectedIndexChanged(sender As System.Object, e As System.EventArgs)
+    Private Sub hrdDevice_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdDevice.SelectedIndexChanged
         Dim tmpHrdItem As New dalItem
         Try
             If UCase(hrdDevice.Text) = "NONE" Then
@@ -384,6 +384,112 @@ Partial Public Class CreateTypicalDoor
 
     End Sub
 
+#End Region
+
+#Region " Handle Closer and Lock "
+    ''' <summary>
+    ''' "None" or "N/A" clears and hides the closer entries; any other closer shows its finishes and is
+    ''' stored, priced by its Adj/Replace answer.
+    ''' </summary>
+    Private Sub hrdCloser_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdCloser.SelectedIndexChanged
+        If hrdCloser.Text = "None" Or hrdCloser.Text = "N/A" Then
+            pnlCloserFinishes.Visible = False
+            pnlCloserCost.Visible = False
+            pnlCloserAdjustment.Visible = False
+            cmbCloserQty.Visible = False
+            dalHardwareShared.hwCloserCompliance = Nothing
+            dalHardwareShared.hwCloserCompl = Nothing
+            dalHardwareShared.hwCloserAdjustment = Nothing
+            dalHardwareShared.hwCloserFinishes = Nothing
+            dalHardwareShared.hwCloserCost = Nothing
+            dalHardwareShared.hwCloserLabor = Nothing
+            SetHwCloserNone()
+        Else
+            pnlCloserFinishes.Visible = True
+            If formLoaded Then cmbCloserCompliance.Visible = True
+        End If
+        If Not IsNothing(hrdCloser.SelectedValue) Then dalHardwareShared.hwCloserAdj = hrdCloser.SelectedValue.ToString
+        closerCompl_SelectedIndexChanged(Nothing, Nothing)
+    End Sub
+
+    ''' <summary>
+    ''' A lock and an exit device exclude each other, so a lock sets the device to "None". "None" or no
+    ''' lock clears and hides the lock entries.
+    ''' </summary>
+    Private Sub hrdRepairLock_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdRepairLock.SelectedIndexChanged
+        If UCase(hrdRepairLock.Text) = "NONE" Or hrdRepairLock.Text = String.Empty Then
+            pnlLockFinishes.Visible = False
+            pnlLockCost.Visible = False
+            pnlLockAdjustment.Visible = False
+            dalHardwareShared.hwLockCompliance = Nothing
+            dalHardwareShared.hwLocksCompl = Nothing
+            dalHardwareShared.hwLocksAdjustment = Nothing
+            dalHardwareShared.hwLocksFinishes = Nothing
+            dalHardwareShared.hwLocksCost = Nothing
+            dalHardwareShared.hwLocksLabor = Nothing
+            SetHwLocksNone()
+        Else
+            hrdDevice.Text = "None"
+            pnlLockFinishes.Visible = True
+            If formLoaded Then cmbLockCompliance.Visible = True
+        End If
+        If Not IsNothing(hrdRepairLock.SelectedValue) Then dalHardwareShared.hwLocksAdj = hrdRepairLock.SelectedValue.ToString
+        lockCompl_SelectedIndexChanged(Nothing, Nothing)
+    End Sub
+#End Region
+
+#Region " Adj / Replace "
+    ''' <summary>
+    ''' The Adj/Replace answer of a hardware row: Adj opens its adjustment, Replace its cost, priced from
+    ''' the item by the row's quantity. The answer and the costs go to the row's hw*Compl, hw*Cost and
+    ''' hw*Labor. No answer (-1) changes nothing.
+    ''' </summary>
+    Private Sub SetCompl(ByVal compl As ComboBox, ByVal item As ComboBox, ByVal qty As Integer, ByVal adjustment As Panel, ByVal costPanel As Panel, ByVal cost As TextBox, ByVal labor As TextBox, ByVal name As String)
+        If compl.SelectedIndex = -1 Then Exit Sub
+        adjustment.Visible = compl.SelectedIndex = 0
+        costPanel.Visible = compl.SelectedIndex = 1
+        Dim found As dalItem = If(compl.SelectedIndex = 1 And Not IsNothing(item.SelectedValue), New dalItemDA().GetByAssosiacId(CStr(item.SelectedValue)), Nothing)
+        If Not IsNothing(found) Then
+            cost.Text = (CDbl(found.itemMaterialCost) * Math.Max(qty, 1)).ToString
+            labor.Text = (CDbl(found.itemLaborCost) * Math.Max(qty, 1)).ToString
+        End If
+        GetType(dalHardwareShared).GetProperty(name & "Compl").SetValue(Nothing, compl.Text, Nothing)
+        GetType(dalHardwareShared).GetProperty(name & "Cost").SetValue(Nothing, cost.Text, Nothing)
+        GetType(dalHardwareShared).GetProperty(name & "Labor").SetValue(Nothing, labor.Text, Nothing)
+    End Sub
+
+    Private Sub hingeCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hingeCompl.SelectedIndexChanged
+        SetCompl(hingeCompl, HrdHinge, CInt(Val(dalHardwareShared.hwHingeQty)), pnlHingeAdjustment, pnlHingeCost, txtHingeCost, hingeLabor, "hwHinge")
+        If hingeCompl.SelectedIndex <> -1 Then pnlHingeQty.Visible = hingeCompl.SelectedIndex = 1
+    End Sub
+
+    Private Sub closerCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles closerCompl.SelectedIndexChanged
+        SetCompl(closerCompl, hrdCloser, dalHardwareShared.hwCloserQty, pnlCloserAdjustment, pnlCloserCost, txtCloserCost, txtCloserLabor, "hwCloser")
+    End Sub
+
+    Private Sub lockCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles lockCompl.SelectedIndexChanged
+        SetCompl(lockCompl, hrdRepairLock, dalHardwareShared.hwLockQty, pnlLockAdjustment, pnlLockCost, repairlockCost, repairlockLabor, "hwLocks")
+    End Sub
+
+    Private Sub protectionCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles protectionCompl.SelectedIndexChanged
+        SetCompl(protectionCompl, hrdProtection, dalHardwareShared.Protection_label_qty, pnlProtectionAdjustment, pnlHWProtectionCost, protectionCost, protectionLabor, "hwProtection")
+    End Sub
+
+    Private Sub stopCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles stopCompl.SelectedIndexChanged
+        SetCompl(stopCompl, hrdStop, dalHardwareShared.hwStopQty, pnlStopAdjustment, pnlStopCost, hrdstopCost, hrdstopLabor, "hwStops")
+    End Sub
+
+    Private Sub drbtmCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles drbtmCompl.SelectedIndexChanged
+        SetCompl(drbtmCompl, hrdDoorBottom, dalHardwareShared.hwDoorBottomQty, pnlDoorBottomAdjustment, pnlHWDBCost, hrdDrBtmCost, hrdDrBtmLabor, "hwDrBottom")
+    End Sub
+
+    Private Sub pairCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles pairCompl.SelectedIndexChanged
+        SetCompl(pairCompl, hrdPair, 1, pnlPairHardwareAdjustment, pnlHWPairCost, hrdpairCost, hrdpairLabor, "hwPairHW")
+    End Sub
+
+    Private Sub exitCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles exitCompl.SelectedIndexChanged
+        SetCompl(exitCompl, hrdDevice, dalHardwareShared.hwExitDeviceQty, pnlExitDeviceAdjustment, pnlHWExitDeviceCost, hrddeviceCost, hrddeviceLabor, "hwExitDevice")
+    End Sub
 #End Region
 
 End Class

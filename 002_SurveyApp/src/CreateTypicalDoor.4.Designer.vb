@@ -891,7 +891,6 @@ Partial Class CreateTypicalDoor
         Me.txtCompanyName.Name = "txtCompanyName"
         Me.txtCompanyName.Size = New System.Drawing.Size(150, 22)
         Me.txtCompanyName.TabIndex = 451
-        Me.txtCompanyName.Text = " "
         '
         'Label31
         '

@@ -469,6 +469,15 @@ Partial Public Class CreateTypicalDoor
         Return record
     End Function
 
+    Private Sub CreateTypicalDoor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Bind_Data()
+    End Sub
+
+    ''' <summary>Closing saves the typical opening (Survey_Detail_Form_FormClosing).</summary>
+    Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
     ''' <summary>
     ''' Fills the form from the dal*Shared holders, as Survey_Detail_Form.Bind_Data does. The lists are
     ''' bound on the first call so the stored ids can be selected; formLoaded stays False meanwhile so
@@ -570,11 +579,18 @@ Partial Public Class CreateTypicalDoor
         BindList(HrdThrubolts, New dalThruBoltCostDA().GetAll())
     End Sub
 
+    ''' <summary>
+    ''' Binds the list by AssosiacId with nothing selected. Its Handles handlers are detached meanwhile (its
+    ''' WithEvents field is emptied), as Survey_Detail_Form.BindList detaches its handler.
+    ''' </summary>
     Private Sub BindList(ByVal combo As ComboBox, ByVal table As DataTable, Optional ByVal display As String = "Description")
+        Dim field As Reflection.PropertyInfo = GetType(CreateTypicalDoor).GetProperty(combo.Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        field.SetValue(Me, Nothing, Nothing)
         combo.DataSource = table
         combo.DisplayMember = display
         combo.ValueMember = "AssosiacId"
         combo.SelectedIndex = -1
+        field.SetValue(Me, combo, Nothing)
     End Sub
 
     ''' <summary>
@@ -602,12 +618,12 @@ Partial Public Class CreateTypicalDoor
         Next
     End Sub
 
-    Private Sub frmRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmRecert.SelectedIndexChanged
         If Not IsNothing(frmRecert.SelectedValue) Then dalFrameShared.frmRecert = frmRecert.SelectedValue.ToString()
     End Sub
 
     ''' <summary>Shows and stores the cost of the chosen frame damage.</summary>
-    Private Sub frmDmgDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmDmgDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmDmgDescription.SelectedIndexChanged
         If IsNothing(frmDmgDescription.SelectedValue) Then Exit Sub
         Dim cost As dalDamageCost = New dalDamageCostDA().GetByAssosiacId(frmDmgDescription.SelectedValue.ToString())
         If IsNothing(cost) Then Exit Sub
@@ -621,14 +637,14 @@ Partial Public Class CreateTypicalDoor
     End Sub
 
     ''' <summary>Yes (index 0) needs no drywall work; No and Drawing Required show its description row.</summary>
-    Private Sub frmPenetration_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmPenetration_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmPenetration.SelectedIndexChanged
         If frmPenetration.SelectedIndex = -1 Then Exit Sub
         dalFrameShared.frmDW = frmPenetration.SelectedItem.ToString()
         pnlDryWall.Visible = frmPenetration.SelectedIndex > 0
         If frmPenetration.SelectedIndex = 0 Then pnlDryWallCost.Visible = False : dalFrameShared.frmDWDescr = Nothing
     End Sub
 
-    Private Sub frmPenetrationDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmPenetrationDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmPenetrationDescription.SelectedIndexChanged
         If IsNothing(frmPenetrationDescription.SelectedValue) Then Exit Sub
         Dim cost As dalDrywallCost = New dalDrywallCostDA().GetByAssosiacId(frmPenetrationDescription.SelectedValue.ToString())
         If IsNothing(cost) Then Exit Sub
@@ -636,6 +652,71 @@ Partial Public Class CreateTypicalDoor
         txtDWMaterial.Text = cost.MaterialCost.ToString()
         txtDWLabor.Text = cost.LaborCost.ToString()
         dalFrameShared.frmDWDescr = frmPenetrationDescription.SelectedValue.ToString()
+    End Sub
+
+    ''' <summary>Stores the frame type and rebinds both recert lists for it, as in SetFrameValues.</summary>
+    Private Sub frmType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmType.SelectedIndexChanged
+        If IsNothing(frmType.SelectedValue) Then Exit Sub
+        dalFrameShared.frmType = frmType.SelectedValue.ToString()
+        Dim frameType As String = frmType.GetItemText(frmType.SelectedItem)
+        Dim isSingle As Boolean = frameType = "Single" Or frameType = "Dutch"
+        BindList(frmRecert, If(isSingle, New dalRecertDA().GetAllForSingleDoor(), New dalRecertDA().GetAll()))
+        BindList(drRecert, If(isSingle, New dalRecertDA().GetAllForSingleDoor(), New dalRecertDA().GetAll()))
+    End Sub
+
+    Private Sub frmMater_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmMater.SelectedIndexChanged
+        If Not IsNothing(frmMater.SelectedValue) Then dalFrameShared.frmMaterials = frmMater.SelectedValue.ToString()
+    End Sub
+
+    ''' <summary>A not-rated (N/R) frame label has no label condition row.</summary>
+    Private Sub frmLabel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmLabel.SelectedIndexChanged
+        If IsNothing(frmLabel.SelectedValue) Then Exit Sub
+        dalFrameShared.frmLabel = frmLabel.SelectedValue.ToString()
+        pnlFrameLabelCondition.Visible = Not frmLabel.GetItemText(frmLabel.SelectedItem).Equals("N/R")
+    End Sub
+
+    Private Sub cmbTransomMaterialType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTransomMaterialType.SelectedIndexChanged
+        If Not IsNothing(cmbTransomMaterialType.SelectedValue) Then dalFrameShared.frmTransomWireGlass = cmbTransomMaterialType.SelectedValue.ToString()
+    End Sub
+
+    ''' <summary>A transom or side light answered Yes (index 0) opens its row.</summary>
+    Private Sub frmTrans_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmTrans.SelectedIndexChanged
+        If frmTrans.SelectedIndex <> -1 Then pnlFrameTransomRow.Visible = frmTrans.SelectedIndex = 0
+    End Sub
+
+    Private Sub frmSideLight_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmSideLight.SelectedIndexChanged
+        If frmSideLight.SelectedIndex <> -1 Then pnlFrameSideLightRow.Visible = frmSideLight.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>Damage Yes opens its description; No closes it and drops the damage item.</summary>
+    Private Sub frmDamage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmDamage.SelectedIndexChanged
+        If frmDamage.SelectedIndex = -1 Then Exit Sub
+        pnlFrameDamage.Visible = frmDamage.SelectedIndex = 0
+        If frmDamage.SelectedIndex = 0 Then Exit Sub
+        pnlFrameDamageCost.Visible = False
+        dalFrameShared.frmDamageDescr = Nothing
+        dalFrameShared.frmDamageMaterial = Nothing
+        dalFrameShared.frmDamageLabor = Nothing
+    End Sub
+
+    Private Sub frmHoles_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmHoles.SelectedIndexChanged
+        If frmHoles.SelectedIndex = -1 Then Exit Sub
+        pnlExcessiveHoles.Visible = frmHoles.SelectedIndex = 0
+        If frmHoles.SelectedIndex = 1 Then pnlExcessiveHolesCost.Visible = False : dalFrameShared.frmExHolesDescr = Nothing
+    End Sub
+
+    ''' <summary>Shows and stores the cost of the chosen excessive holes repair.</summary>
+    Private Sub frmHolesDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmHolesDescription.SelectedIndexChanged
+        If IsNothing(frmHolesDescription.SelectedValue) Then Exit Sub
+        Dim cost As dalExcessiveCost = New dalExcessiveCostDA().GetByAssosiacId(frmHolesDescription.SelectedValue.ToString())
+        If IsNothing(cost) Then Exit Sub
+        pnlExcessiveHolesCost.Visible = True
+        frmExcMaterialCost.Text = cost.MaterialCost.ToString()
+        frmExcLaborCost.Text = cost.LaborCost.ToString()
+        frmExcTotalCost.Text = "Total : " & (cost.MaterialCost + cost.LaborCost).ToString()
+        dalFrameShared.frmExHolesDescr = frmHolesDescription.SelectedValue.ToString()
+        dalFrameShared.frmExHolesMaterial = frmExcMaterialCost.Text
+        dalFrameShared.frmExHolesLabor = frmExcLaborCost.Text
     End Sub
 
 #End Region

@@ -430,12 +430,12 @@ Partial Public Class CreateTypicalDoor
         End Try
     End Sub
 
-    Private Sub drRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub drRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drRecert.SelectedIndexChanged
         If Not IsNothing(drRecert.SelectedValue) Then dalDoorShared.drRecert = drRecert.SelectedValue.ToString()
     End Sub
 
     ''' <summary>Positive pressure brings up hardware row 10 (intumescent seal).</summary>
-    Private Sub drPressure_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub drPressure_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drPressure.SelectedIndexChanged
         If drPressure.SelectedIndex = -1 Then Exit Sub
         dalDoorShared.drPressureLabel = drPressure.SelectedItem.ToString()
         pnlHwRow10.Visible = dalDoorShared.drPressureLabel.Equals("Positive Pressure", StringComparison.OrdinalIgnoreCase)
@@ -445,7 +445,7 @@ Partial Public Class CreateTypicalDoor
     ''' Shows the cost of the chosen undercut repair; a "Door Bottom" is counted by the undercut
     ''' quantity (none counts as one) and shows that quantity.
     ''' </summary>
-    Private Sub DoorbtmDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub DoorbtmDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoorbtmDescription.SelectedIndexChanged
         Try
             pnlDoorRow5Cost.Visible = Not IsNothing(DoorbtmDescription.SelectedValue)
             If IsNothing(DoorbtmDescription.SelectedValue) Then Exit Sub
@@ -467,7 +467,7 @@ Partial Public Class CreateTypicalDoor
     ''' Prices the vision light for a "Yes" vision light that is not "Comp", by the light quantity
     ''' (none counts as one). Also called after the quantity changes.
     ''' </summary>
-    Private Sub drCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub drCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drCompl.SelectedIndexChanged
         Try
             If Not IsNothing(cmbDoorVisionCompliance.SelectedItem) Then
                 If cmbDoorVisionCompliance.SelectedItem.ToString().Equals("Comp", StringComparison.OrdinalIgnoreCase) Or drVision.SelectedIndex <> 0 Then Exit Sub
@@ -489,6 +489,114 @@ Partial Public Class CreateTypicalDoor
         Catch ex As Exception
             MsgBox(Err.Number & Err.Description)
         End Try
+    End Sub
+
+    Private Sub drMater_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drMater.SelectedIndexChanged
+        If Not IsNothing(drMater.SelectedValue) Then dalDoorShared.drMaterial = drMater.SelectedValue.ToString()
+    End Sub
+
+    Private Sub drHand_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drHand.SelectedIndexChanged
+        If Not IsNothing(drHand.SelectedValue) Then dalDoorShared.drHandling = drHand.SelectedValue.ToString()
+    End Sub
+
+    ''' <summary>A labelled door shows its pressure row, and its label condition row unless it is N/R.</summary>
+    Private Sub drLabel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drLabel.SelectedIndexChanged
+        If IsNothing(drLabel.SelectedValue) Then Exit Sub
+        dalDoorShared.drLabel = drLabel.SelectedValue.ToString()
+        pnlDoorPressure.Visible = True
+        pnlDoorLabelCondition.Visible = Not drLabel.GetItemText(drLabel.SelectedItem).Equals("N/R")
+    End Sub
+
+    ''' <summary>
+    ''' Yes opens the damage item. Replace prices a new door from its material, per leaf by the leaf
+    ''' quantity for Pair and Dual Egress; it and No drop the damage item.
+    ''' </summary>
+    Private Sub drDamage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drDamage.SelectedIndexChanged
+        If drDamage.SelectedIndex = -1 Then Exit Sub
+        Dim answer As String = drDamage.SelectedItem.ToString()
+        Dim leaves As Boolean = frmType.Text = "Pair" Or frmType.Text = "Dual Egress"
+        dalDoorShared.drDamageDescr = answer
+        pnlDoorDamage.Visible = answer = "Yes"
+        pnlDoorDamageCost.Visible = answer = "Replace"
+        pnlDoorReplaceQty.Visible = answer = "Replace" And leaves
+        If answer = "Yes" Then Exit Sub
+        DoorDmgDescription.SelectedIndex = -1
+        dalDoorShared.drDamageItem = Nothing
+        Dim mat As dalDoorMaterial = Nothing
+        If answer = "Replace" And Not String.IsNullOrEmpty(dalDoorShared.drMaterial) Then mat = New dalDoorMaterialDA().GetByAssosiacId(dalDoorShared.drMaterial)
+        Dim qty As Integer = If(leaves, Math.Max(dalDoorShared.drReplaceLeafQty, 1), 1)
+        drDmgMaterialCost.Text = If(IsNothing(mat), String.Empty, (mat.MaterialCost * qty).ToString())
+        drDmgLaborCost.Text = If(IsNothing(mat), String.Empty, (mat.LaborCost * qty).ToString())
+        drDmgTotalCost.Text = If(IsNothing(mat), String.Empty, "Total :  " & ((mat.MaterialCost + mat.LaborCost) * qty).ToString())
+        dalDoorShared.drDamageMaterial = drDmgMaterialCost.Text
+        dalDoorShared.drDamageLabor = drDmgLaborCost.Text
+    End Sub
+
+    ''' <summary>Shows the cost of the chosen door damage; a "Door Bottom" counts by the undercut quantity.</summary>
+    Private Sub DoorDmgDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoorDmgDescription.SelectedIndexChanged
+        If IsNothing(DoorDmgDescription.SelectedValue) Then Exit Sub
+        Dim cost As dalDoorDamageCost = New dalDoorDamageCostDA().GetByAssosiacId(DoorDmgDescription.SelectedValue.ToString())
+        If IsNothing(cost) Then Exit Sub
+        Dim qty As Integer = If(cost.Description.Equals("Door Bottom", StringComparison.OrdinalIgnoreCase), Math.Max(dalDoorShared.drExcessiveUndercutQty, 1), 1)
+        pnlDoorDamageCost.Visible = True
+        drDmgMaterialCost.Text = (cost.MaterialCost * qty).ToString()
+        drDmgLaborCost.Text = (cost.LaborCost * qty).ToString()
+        drDmgTotalCost.Text = "Total :  " & ((cost.MaterialCost + cost.LaborCost) * qty).ToString()
+        dalDoorShared.drDamageItem = DoorDmgDescription.SelectedValue.ToString()
+    End Sub
+
+    ''' <summary>A vision light (Yes) is asked its compliance; No clears the vision light answers.</summary>
+    Private Sub drVision_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drVision.SelectedIndexChanged
+        Dim yes As Boolean = drVision.SelectedIndex = 0
+        dalDoorShared.drVisionLight = drVision.SelectedItem
+        Label61.Visible = yes
+        cmbDoorVisionCompliance.Visible = yes
+        drCompl.Visible = yes
+        If yes Then Exit Sub
+        pnlVisionLightCost.Visible = False
+        pnlDoorGlass.Visible = False
+        pnlVisionLightQty.Visible = False
+        dalDoorShared.drVisionCompliance = Nothing
+        dalDoorShared.drVisionCompl = Nothing
+        dalDoorShared.drVisionMaterial = Nothing
+        dalDoorShared.drVisionLabor = Nothing
+        dalDoorShared.drVisionWireGlass = False
+        dalDoorShared.drVisionGlassCut = False
+        dalDoorShared.drMaterialType = Nothing
+        SetDoorVisionNo()
+    End Sub
+
+    ''' <summary>Excessive margin Yes opens its gap, description and positions; No closes row 4.</summary>
+    Private Sub drExcessive_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drExcessive.SelectedIndexChanged
+        If drExcessive.SelectedIndex = -1 Then Exit Sub
+        Dim yes As Boolean = drExcessive.SelectedIndex = 0
+        If Not yes Then SetDoorExMarginNO() : pnlDoorRow4Cost.Visible = False
+        pnlDoorRow4GAP.Visible = yes
+        pnlDoorRow4Description.Visible = yes
+        btnExMargin.Visible = yes
+    End Sub
+
+    ''' <summary>Shows and stores the cost of the chosen excessive margin repair.</summary>
+    Private Sub ExcMrgndescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExcMrgndescription.SelectedIndexChanged
+        If IsNothing(ExcMrgndescription.SelectedValue) Then Exit Sub
+        Dim cost As dalExcessiveMarginCost = New dalExcessiveMarginCostDA().GetByAssosiacId(ExcMrgndescription.SelectedValue.ToString())
+        If IsNothing(cost) Then Exit Sub
+        pnlDoorRow4Cost.Visible = True
+        ExcMrgnMaterialCost.Text = cost.MaterialCost.ToString()
+        ExcMrgnLaborCost.Text = cost.LaborCost.ToString()
+        ExcMrgnTotalCost.Text = "Total :  " & (cost.MaterialCost + cost.LaborCost).ToString()
+        dalDoorShared.drExMarginDescr = ExcMrgndescription.SelectedValue.ToString()
+        dalDoorShared.drExMarginMaterial = ExcMrgnMaterialCost.Text
+        dalDoorShared.drExMarginLabor = ExcMrgnLaborCost.Text
+    End Sub
+
+    ''' <summary>Excessive undercut Yes opens its gap and description; No closes row 5.</summary>
+    Private Sub drUndercut_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drUndercut.SelectedIndexChanged
+        If drUndercut.SelectedIndex = -1 Then Exit Sub
+        Dim yes As Boolean = drUndercut.SelectedIndex = 0
+        If Not yes Then SetDoorExUnderCutNo() : pnlDoorRow5Cost.Visible = False : pnlExcessiveUnercutQty.Visible = False
+        pnlDoorRow5GAP.Visible = yes
+        PnlDoorRow5Description.Visible = yes
     End Sub
 
 #Region "Door Hardware"

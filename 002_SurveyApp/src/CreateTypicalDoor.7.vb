@@ -15,7 +15,7 @@ Partial Public Class CreateTypicalDoor
     ''' Asks whether to save before opening the find dialog. Only an explicit No skips the save; any
     ''' other answer saves.
     ''' </summary>
-    Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFind_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFind.Click
         Try
 
 
@@ -37,7 +37,7 @@ Partial Public Class CreateTypicalDoor
         frmFindDoor.ShowDialog(Me)
     End Sub
 
-    Private Sub btnFrameMaterial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFrameMaterial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFrameMaterial.Click
         Try
 
             ' Only admins may add frame materials. Other users get a message and the list is left
@@ -104,7 +104,7 @@ Partial Public Class CreateTypicalDoor
 
     End Sub
 
-    Private Sub btnDoorMaterial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDoorMaterial_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDoorMaterial.Click
         Try
             If LoginForm.admin Then
                 drMatDes = 1
@@ -125,7 +125,7 @@ Partial Public Class CreateTypicalDoor
     ''' Saves, hides this form and opens the preview with its list already run. Hide keeps this
     ''' instance alive, so its field values remain for when it is shown again.
     ''' </summary>
-    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnReports_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReports.Click
         Try
             btnReports.Cursor = Cursors.WaitCursor
             ' Set before SaveData and before the preview opens, so the flag is already 1 while
@@ -155,11 +155,11 @@ Partial Public Class CreateTypicalDoor
 
     End Sub
 
-    Private Sub StartStep1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub StartStep1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StartStep1.Click
 
     End Sub
 
-    Private Sub btnChooseDoor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnChooseDoor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnChooseDoor.Click
         ChooseDoor.Show()
     End Sub
 
@@ -167,7 +167,7 @@ Partial Public Class CreateTypicalDoor
     ''' Moves to the next facility in the order returned by GetForTypicalNavigation. The current
     ''' entries are saved before the move.
     ''' </summary>
-    Private Sub btnNextOpening_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnNextOpening_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNextOpening.Click
 
         Try
             btnNextOpening.Cursor = Cursors.WaitCursor
@@ -260,7 +260,7 @@ Partial Public Class CreateTypicalDoor
     ''' Mirrors btnNextOpening_Click but steps back one row. The first row shows a message and stays
     ''' put.
     ''' </summary>
-    Private Sub btnPrevOpening_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPrevOpening_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPrevOpening.Click
         Try
             btnPrevOpening.Cursor = Cursors.WaitCursor
             Me.lblStatus.Visible = False
@@ -363,7 +363,7 @@ Partial Public Class CreateTypicalDoor
     'into the factilitytext field, it is reflected automatically in all other forms
     'with same facility name everytime you enter a new transaction with same facility tag
     '******************************************
-    Private Sub txtFacility_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtFacility_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFacility.TextChanged
         'validate and check if value is numeric.
         If IsNumeric(txtFacility.Text) = False Then
             ' This fires on every keystroke. An empty box is not numeric, so clearing the field
@@ -376,7 +376,7 @@ Partial Public Class CreateTypicalDoor
         dalFacilityShared.Facility = txtFacility.Text.Trim()
     End Sub
 
-    Private Sub frmNotes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmNotes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmNotes.TextChanged
         ' Copied untrimmed on every change. Hardware notes, by contrast, are trimmed.
         dalFrameShared.frmNotes = frmNotes.Text
     End Sub
@@ -385,22 +385,22 @@ Partial Public Class CreateTypicalDoor
 
     End Sub
 
-    Private Sub drNotes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub drNotes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drNotes.TextChanged
         dalDoorShared.drNotes = drNotes.Text
     End Sub
 
-    Private Sub HrdNotes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub HrdNotes_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdNotes.TextChanged
         dalHardwareShared.hwNotes = HrdNotes.Text.Trim()
     End Sub
 
-    Private Sub btnMultiplePairHardware_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMultiplePairHardware_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMultiplePairHardware.Click
         ' A new instance each time, so nothing typed in an earlier opening carries over. The other
         ' pair hardware handler uses the default instance.
         Dim PairHardware_Edit As New PairHardware_Edit
         PairHardware_Edit.ShowDialog(Me)
     End Sub
 
-    Private Sub btnMultipleProtection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMultipleProtection_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMultipleProtection.Click
         Dim Protection_Edit As New Protection_Edit
         Protection_Edit.ShowDialog(Me)
     End Sub
@@ -409,7 +409,7 @@ Partial Public Class CreateTypicalDoor
     'Since the height field has selected value assigned to it, the code will just
     'go and assign the door height drop down selected value to the drH variable
     '******************************************
-    Private Sub cmbDoorHeight_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbDoorHeight_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDoorHeight.SelectedIndexChanged
         ' SelectedValue can be Nothing while the list is rebound or cleared. In that case drH
         ' keeps its last value.
         If Not IsNothing(cmbDoorHeight.SelectedValue) Then
@@ -422,7 +422,7 @@ Partial Public Class CreateTypicalDoor
     'Since the field has selected value assigned to it, the code will just
     'go and assign the field drop down selected value to variable which will be stored in db
     '******************************************
-    Private Sub cmbExMarginSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbExMarginSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbExMarginSize.SelectedIndexChanged
         If Not IsNothing(cmbExMarginSize.SelectedItem) Then
             ' Stores the item's text, not a bound value. Nothing selected leaves the shared field
             ' unchanged.
@@ -430,7 +430,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbExUnderCutSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbExUnderCutSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbExUnderCutSize.SelectedIndexChanged
         If Not IsNothing(cmbExUnderCutSize.SelectedItem) Then
             dalDoorShared.drExUnderCutSizeUnder = cmbExUnderCutSize.SelectedItem.ToString()
         End If
@@ -477,7 +477,7 @@ Partial Public Class CreateTypicalDoor
     'Since the height field has selected value assigned to it, the code will just
     'go and assign the door height drop down selected value to the drW variable
     '******************************************
-    Private Sub cmbDoorSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbDoorSize_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDoorSize.SelectedIndexChanged
         If Not IsNothing(cmbDoorSize.SelectedItem) Then
             ' Stores the selected item's text as drW.
             dalDoorShared.drW = cmbDoorSize.SelectedItem.ToString()
@@ -488,7 +488,7 @@ Partial Public Class CreateTypicalDoor
     'Since the HingeAdjustment field has selected value assigned to it, the code will just
     'go and assign the field drop down selected value to variable which will be stored in db
     '******************************************
-    Private Sub cmbHingeAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbHingeAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbHingeAdjustment.SelectedIndexChanged
         Dim g As New dalAdjustment
         Dim gDA As New dalAdjustmentDA
 
@@ -521,7 +521,7 @@ Partial Public Class CreateTypicalDoor
     'Since the CloserAdjustment field has selected value assigned to it, the code will just
     'go and assign the field drop down selected value to variable which will be stored in db
     '******************************************
-    Private Sub cmbCloserAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbCloserAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCloserAdjustment.SelectedIndexChanged
         ' Same rule as the hinge adjustment: costs are looked up for a selected value, and both
         ' boxes are blanked only when nothing is selected.
         Dim g As New dalAdjustment
@@ -552,7 +552,7 @@ Partial Public Class CreateTypicalDoor
     'Since the LockAdjustment field has selected value assigned to it, the code will just
     'go and assign the field drop down selected value to variable which will be stored in db
     '******************************************
-    Private Sub cmbLockAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbLockAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbLockAdjustment.SelectedIndexChanged
         ' Same rule as the hinge adjustment.
         Dim g As New dalAdjustment
         Dim gDA As New dalAdjustmentDA
@@ -580,7 +580,7 @@ Partial Public Class CreateTypicalDoor
     'Since the ProtectionAdjustment field has selected value assigned to it, the code will just
     'go and assign the field drop down selected value to variable which will be stored in db
     '******************************************
-    Private Sub cmbProtectionAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbProtectionAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbProtectionAdjustment.SelectedIndexChanged
         ' Same rule as the hinge adjustment.
         Dim g As New dalAdjustment
         Dim gDA As New dalAdjustmentDA
@@ -607,7 +607,7 @@ Partial Public Class CreateTypicalDoor
     'Since the StopAdjustment field has selected value assigned to it, the code will just
     'go and assign the field drop down selected value to variable which will be stored in db
     '******************************************
-    Private Sub cmbStopAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbStopAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbStopAdjustment.SelectedIndexChanged
         ' Same rule as the hinge adjustment.
         Dim g As New dalAdjustment
         Dim gDA As New dalAdjustmentDA
@@ -636,7 +636,7 @@ Partial Public Class CreateTypicalDoor
     'Since the DoorBottomAdjustment field has selected value assigned to it, the code will just
     'go and assign the field drop down selected value to variable which will be stored in db
     '******************************************
-    Private Sub cmbDoorBottomAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbDoorBottomAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDoorBottomAdjustment.SelectedIndexChanged
         ' Same rule as the hinge adjustment.
         Dim g As New dalAdjustment
         Dim gDA As New dalAdjustmentDA
@@ -662,7 +662,7 @@ Partial Public Class CreateTypicalDoor
     'Since the PairHardwareAdjustment field has selected value assigned to it, the code will just
     'go and assign the field drop down selected value to variable which will be stored in db
     '******************************************
-    Private Sub cmbPairHardwareAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbPairHardwareAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbPairHardwareAdjustment.SelectedIndexChanged
         ' Same rule as the hinge adjustment.
         Dim g As New dalAdjustment
         Dim gDA As New dalAdjustmentDA
@@ -690,7 +690,7 @@ Partial Public Class CreateTypicalDoor
     'Since the ExitDeviceAdjustment field has selected value assigned to it, the code will just
     'go and assign the field drop down selected value to variable which will be stored in db
     '******************************************
-    Private Sub cmbExitDeviceAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbExitDeviceAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbExitDeviceAdjustment.SelectedIndexChanged
         ' Same rule as the hinge adjustment.
         Dim g As New dalAdjustment
         Dim gDA As New dalAdjustmentDA
@@ -716,7 +716,7 @@ Partial Public Class CreateTypicalDoor
     '******************************************
     'Purpose: Saving data during exit of the app when x clicked next to form name
     '******************************************
-    Private Sub Survey_Detail_Form_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Survey_Detail_Form_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             ' Saves on every close. A failure is shown, but the close is not cancelled, so unsaved
             ' changes are lost.
@@ -731,7 +731,7 @@ Partial Public Class CreateTypicalDoor
     'into the factilitytext field, it is reflected automatically in all other forms
     'with same facility name everytime you enter a new transaction with same facility tag
     '******************************************
-    Private Sub txtFacilityName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtFacilityName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFacilityName.TextChanged
         dalFacilityShared.FacilityName = txtFacilityName.Text
     End Sub
     '******************************************
@@ -740,7 +740,7 @@ Partial Public Class CreateTypicalDoor
     'into the companytag field, it is reflected automatically in all other forms
     'with same companytag everytime you enter a new transaction with same company tag
     '******************************************
-    Private Sub txtCompanyName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCompanyName_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCompanyName.TextChanged
         dalFacilityShared.CompanyName = txtCompanyName.Text
     End Sub
     '******************************************
@@ -748,7 +748,7 @@ Partial Public Class CreateTypicalDoor
     'It identifies whether the field value is none or damaged or missing
     'and then based on that it makes visible the cost fields.
     '******************************************
-    Private Sub cmbSealIntegrity_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbSealIntegrity_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSealIntegrity.SelectedIndexChanged
         ' Shows the cost panel only for Damaged or Missing. The test is case-insensitive and uses
         ' the displayed text, not the value.
         Dim fr As dalItem
@@ -799,7 +799,7 @@ Partial Public Class CreateTypicalDoor
     'It identifies whether the field value is none or damaged or missing
     'and then based on that it makes visible the cost fields.
     '******************************************
-    Private Sub cmbHss2000_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbHss2000_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbHss2000.SelectedIndexChanged
         Dim fr As dalItem
         Dim frDA As dalItemDA
 

@@ -11,7 +11,7 @@ Partial Public Class CreateTypicalDoor
     ''' so a Cat A record never carries an edge-seal repair. Cat B shows the row instead. Any other
     ''' category stores the value but leaves the panels as they were.
     ''' </summary>
-    Private Sub cmbIntumescentSeal_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbIntumescentSeal_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbIntumescentSeal.SelectedIndexChanged
         If Not IsNothing(cmbIntumescentSeal.SelectedItem) And cmbIntumescentSeal.SelectedIndex <> -1 Then
             dalHardwareShared.hwIntumescentSeal = cmbIntumescentSeal.SelectedItem
             ' ToUpper makes this match regardless of case, so "cat a" in the list still counts as
@@ -51,7 +51,7 @@ Partial Public Class CreateTypicalDoor
     ''' The panel is shown for any chosen category. Material and labour default to the category's
     ''' stored costs. If the lookup returns Nothing, the earlier text stays.
     ''' </summary>
-    Private Sub cmbAuxHardwareCategory_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbAuxHardwareCategory_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbAuxHardwareCategory.SelectedIndexChanged
         If cmbAuxHardwareCategory.SelectedIndex <> -1 Then
             Dim dalHwObj As New dalAuxHardware
             Dim dalHwDA As New dalAuxHardwareDA
@@ -73,7 +73,7 @@ Partial Public Class CreateTypicalDoor
     ''' compliance and resets its combo, so a hidden compliance answer is not saved. With no
     ''' selection the flag keeps its last value.
     ''' </summary>
-    Private Sub cmbCoordinator_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbCoordinator_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCoordinator.SelectedIndexChanged
         If cmbCoordinator.SelectedIndex <> -1 Then
             If cmbCoordinator.SelectedItem.ToString.Equals("Yes", StringComparison.OrdinalIgnoreCase) Then
                 dalFrameShared.frmCoordinator = True
@@ -89,18 +89,18 @@ Partial Public Class CreateTypicalDoor
     ''' <summary>
     ''' With no selection the previously stored compliance text is kept.
     ''' </summary>
-    Private Sub cmbSideLightComp_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSideLightComp_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSideLightComp.SelectedIndexChanged
         If cmbSideLightComp.SelectedIndex <> -1 Then
             dalFrameShared.frmSideLightCompl = cmbSideLightComp.SelectedItem.ToString
         End If
     End Sub
-    Private Sub cmbTransomComp_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbTransomComp_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbTransomComp.SelectedIndexChanged
         If cmbTransomComp.SelectedIndex <> -1 Then
             dalFrameShared.frmTransomCompl = cmbTransomComp.SelectedItem.ToString
         End If
     End Sub
 
-    Private Sub cmbSideLightMaterialType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSideLightMaterialType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSideLightMaterialType.SelectedIndexChanged
         ' This acts only when a value exists. It never hides the panels or clears the stored type.
         If Not IsNothing(cmbSideLightMaterialType.SelectedValue) Then
             lblSideLightRating.Visible = True
@@ -109,7 +109,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbDoorMaterialType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbDoorMaterialType_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDoorMaterialType.SelectedIndexChanged
         If Not IsNothing(cmbDoorMaterialType.SelectedValue) Then
             dalDoorShared.drMaterialType = cmbDoorMaterialType.SelectedValue
             Dim objDrMatType As New dalDoorMaterialType
@@ -129,7 +129,7 @@ Partial Public Class CreateTypicalDoor
     ''' ShowDialog is modal, so SaveData runs only after the screws dialog closes. It runs however
     ''' that dialog was closed.
     ''' </summary>
-    Private Sub btnMissingScrews_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnMissingScrews_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnMissingScrews.Click
         My.Forms.MissingScrews.ShowDialog()
         SaveData()
     End Sub
@@ -138,7 +138,7 @@ Partial Public Class CreateTypicalDoor
     ''' On "Comp" the glass panel is also hidden and the vision detail nulled. With no selection
     ''' only the detail combo is reset, and the stored vision compliance keeps its last value.
     ''' </summary>
-    Private Sub cmbDoorVisionCompliance_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbDoorVisionCompliance_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDoorVisionCompliance.SelectedIndexChanged
         If Not IsNothing(cmbDoorVisionCompliance.SelectedItem) Then
             dalDoorShared.drVisionCompliance = cmbDoorVisionCompliance.SelectedItem
             If cmbDoorVisionCompliance.SelectedItem.ToString.Equals("Non Comp", StringComparison.OrdinalIgnoreCase) Then
@@ -161,7 +161,7 @@ Partial Public Class CreateTypicalDoor
     ''' adjustment, detail, cost and labour values, and resets the detail combos so hidden answers
     ''' are not saved. With no selection the panels are only hidden and the shared values are kept.
     ''' </summary>
-    Private Sub cmbHingeCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbHingeCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbHingeCompliance.SelectedIndexChanged
         If cmbHingeCompliance.SelectedIndex <> -1 Then
             dalHardwareShared.hwHingeCompliance = cmbHingeCompliance.SelectedItem
             If cmbHingeCompliance.SelectedItem.ToString.Equals("Non Comp", StringComparison.OrdinalIgnoreCase) Then
@@ -181,7 +181,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbCloserCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbCloserCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCloserCompliance.SelectedIndexChanged
         If cmbCloserCompliance.SelectedIndex <> -1 Then
             dalHardwareShared.hwCloserCompliance = cmbCloserCompliance.SelectedItem
             If cmbCloserCompliance.SelectedItem.ToString.Equals("Non Comp", StringComparison.OrdinalIgnoreCase) Then
@@ -200,7 +200,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbLockCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbLockCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLockCompliance.SelectedIndexChanged
         If cmbLockCompliance.SelectedIndex <> -1 Then
             dalHardwareShared.hwLockCompliance = cmbLockCompliance.SelectedItem
             ' OrdinalIgnoreCase lets "Non comp" match the same list text as "Non Comp" in the
@@ -221,7 +221,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbProtectionCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbProtectionCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbProtectionCompliance.SelectedIndexChanged
         If cmbProtectionCompliance.SelectedIndex <> -1 Then
             dalHardwareShared.hwProtectionCompliance = cmbProtectionCompliance.SelectedItem
             If cmbProtectionCompliance.SelectedItem.ToString.Equals("non comp", StringComparison.OrdinalIgnoreCase) Then
@@ -244,7 +244,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbStopCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbStopCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbStopCompliance.SelectedIndexChanged
         If cmbStopCompliance.SelectedIndex <> -1 Then
             dalHardwareShared.hwStopCompliance = cmbStopCompliance.SelectedItem
             If cmbStopCompliance.SelectedItem.ToString.Equals("Non Comp", StringComparison.OrdinalIgnoreCase) Then
@@ -263,7 +263,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbDBCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbDBCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDBCompliance.SelectedIndexChanged
         If cmbDBCompliance.SelectedIndex <> -1 Then
             dalHardwareShared.hwDoorBottomCompliance = cmbDBCompliance.SelectedItem
             If cmbDBCompliance.SelectedItem.ToString.Equals("Non Comp", StringComparison.OrdinalIgnoreCase) Then
@@ -282,7 +282,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbPairHWCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbPairHWCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbPairHWCompliance.SelectedIndexChanged
         If cmbPairHWCompliance.SelectedIndex <> -1 Then
             dalHardwareShared.hwPairHardwareCompliance = cmbPairHWCompliance.SelectedItem
             If cmbPairHWCompliance.SelectedItem.ToString.Equals("Non Comp", StringComparison.OrdinalIgnoreCase) Then
@@ -301,7 +301,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbExitDeviceCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbExitDeviceCompliance_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbExitDeviceCompliance.SelectedIndexChanged
         If cmbExitDeviceCompliance.SelectedIndex <> -1 Then
             dalHardwareShared.hwExitDeviceCompliance = cmbExitDeviceCompliance.SelectedItem
             If cmbExitDeviceCompliance.SelectedItem.ToString.Equals("Non Comp", StringComparison.OrdinalIgnoreCase) Then
@@ -499,7 +499,7 @@ Partial Public Class CreateTypicalDoor
     ''' cost table. A table that is Nothing or empty leaves the text boxes as they were, but the
     ''' panel is still shown.
     ''' </summary>
-    Private Sub cmbCoordinatorCompl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbCoordinatorCompl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCoordinatorCompl.SelectedIndexChanged
         If cmbCoordinatorCompl.SelectedIndex <> -1 Then
             If cmbCoordinatorCompl.SelectedItem.ToString.Equals("Non Comp", StringComparison.OrdinalIgnoreCase) Then
                 Dim dtDefaults As New Data.DataTable
@@ -529,7 +529,7 @@ Partial Public Class CreateTypicalDoor
     ''' displayed text. Default costs come from the item looked up by SelectedValue. A failed lookup
     ''' shows the panel with whatever costs were already there.
     ''' </summary>
-    Private Sub cmbFirePinIntegrity_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbFirePinIntegrity_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbFirePinIntegrity.SelectedIndexChanged
 
         If Not IsNothing(cmbFirePinIntegrity.SelectedValue) Then
             Dim dalObj As New dalItem
@@ -566,11 +566,11 @@ Partial Public Class CreateTypicalDoor
 
     End Sub
 
-    Private Sub btnPHEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnPHEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnPHEdit.Click
         My.Forms.PairHardware_Edit.ShowDialog()
     End Sub
 
-    Private Sub cmbExitDeviceThruBoltCost_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbExitDeviceThruBoltCost_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbExitDeviceThruBoltCost.SelectedIndexChanged
         If cmbExitDeviceThruBoltCost.SelectedIndex <> -1 Then
 
             ' Unlike the other compliance handlers, these matches are case-sensitive. Only "Comp"
@@ -586,11 +586,11 @@ Partial Public Class CreateTypicalDoor
 
     End Sub
 
-    Private Sub btnProtectionEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnProtectionEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnProtectionEdit.Click
         My.Forms.Protection_Edit.ShowDialog()
     End Sub
 
-    Private Sub btnSaveAsTypical_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSaveAsTypical_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSaveAsTypical.Click
         Dim dalFacility As New dalFacility
         Dim dalFacilityDA As New dalFacilityDA
         ' The status label is shown only if SaveData returns without throwing. On failure the
@@ -603,19 +603,19 @@ Partial Public Class CreateTypicalDoor
         End Try
     End Sub
 
-    Private Sub btnFrameNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFrameNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFrameNotes.Click
         ' Each notes button opens the same list form with its own number: 1 for frame, 2 for door,
         ' 3 for hardware.
         Dim objFrmTypicalNoteList As New TypicalNoteList(1)
         objFrmTypicalNoteList.ShowDialog()
     End Sub
 
-    Private Sub btnDoorNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnDoorNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDoorNotes.Click
         Dim objFrmTypicalNoteList As New TypicalNoteList(2)
         objFrmTypicalNoteList.ShowDialog()
     End Sub
 
-    Private Sub btnHardwareNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnHardwareNotes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHardwareNotes.Click
         Dim objFrmTypicalNoteList As New TypicalNoteList(3)
         objFrmTypicalNoteList.ShowDialog()
     End Sub
@@ -635,7 +635,7 @@ Partial Public Class CreateTypicalDoor
         dalHardwareShared.hwHingeQty = cmbHingeQty.SelectedValue
     End Sub
 
-    Private Sub cmbDoorLeaf_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbDoorLeaf_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbDoorLeaf.SelectedIndexChanged
         If cmbDoorLeaf.SelectedIndex <> -1 Then
             ' Selections made while the form is still loading are ignored, so filling the combo
             ' does not overwrite the shared leaf quantity.
@@ -645,7 +645,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbCustomFrameExtension_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbCustomFrameExtension_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCustomFrameExtension.SelectedIndexChanged
         If cmbCustomFrameExtension.SelectedIndex <> -1 Then
             ' The value is stored even during loading, but the notes prompt appears only after the
             ' form has loaded, so opening a saved "Custom" record does not pop up a message.
@@ -658,11 +658,11 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub GroupBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub GroupBox2_Enter(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles GroupBox2.Enter
 
     End Sub
 
-    Private Sub cmbSignage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbSignage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbSignage.SelectedIndexChanged
         Try
             If Not IsNothing(cmbSignage.SelectedItem) Then
                 ' The branch is chosen by position, not text: index 0 means signage present and

@@ -17,7 +17,7 @@ Partial Public Class CreateTypicalDoor
 #Region "Hardware"
 
 
-    Private Sub cmbSignageComp_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSignageComp_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSignageComp.SelectedIndexChanged
 
         Try
 
@@ -64,7 +64,7 @@ Partial Public Class CreateTypicalDoor
 
 
     End Sub
-    Private Sub cmbSignageDescription_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbSignageDescription_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbSignageDescription.SelectedIndexChanged
         Dim doorSig As New dalDoorSignage
         Dim sigDoorDA As New dalDoorSignageDA
         Try
@@ -98,7 +98,7 @@ Partial Public Class CreateTypicalDoor
     End Sub
 
 
-    Private Sub cmbHingeQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbHingeQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbHingeQty.SelectedIndexChanged
         Dim item As New dalItem
 
         ' Clearing the selection raises this event with no item, so the handler only acts on a
@@ -132,7 +132,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbCloserQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbCloserQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbCloserQty.SelectedIndexChanged
         Dim item As New dalItem
 
         If cmbCloserQty.SelectedIndex <> -1 Then
@@ -158,7 +158,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbLockQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbLockQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbLockQty.SelectedIndexChanged
         Dim item As New dalItem
 
         If cmbLockQty.SelectedIndex <> -1 Then
@@ -183,7 +183,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbExitDeviceQty_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub cmbExitDeviceQty_SelectedIndexChanged_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbExitDeviceQty.SelectedIndexChanged
         Dim exit_Device As New dalItem
         Dim item As New dalItem
 
@@ -214,7 +214,7 @@ Partial Public Class CreateTypicalDoor
             MsgBox(Err.Number & " " & Err.Description)
         End Try
     End Sub
-    Private Sub cmbStopQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbStopQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbStopQty.SelectedIndexChanged
         Dim item As New dalItem
 
         If cmbStopQty.SelectedIndex <> -1 Then
@@ -238,7 +238,7 @@ Partial Public Class CreateTypicalDoor
         End If
     End Sub
 
-    Private Sub cmbDoorBottomQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbDoorBottomQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbDoorBottomQty.SelectedIndexChanged
         Dim item As New dalItem
 
         If cmbDoorBottomQty.SelectedIndex <> -1 Then
@@ -274,7 +274,7 @@ Partial Public Class CreateTypicalDoor
     End Sub
 
 
-    Private Sub cmbProtectionLabelQty_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbProtectionLabelQty_SelectedIndexChanged_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbProtectionLabelQty.SelectedIndexChanged
         Dim item As New dalItem
 
         If Not IsNothing(cmbProtectionLabelQty.SelectedItem) And cmbProtectionLabelQty.SelectedIndex <> -1 Then
@@ -304,7 +304,7 @@ Partial Public Class CreateTypicalDoor
 #End Region
 
 #Region "EVENT METHODS"
-    Private Sub btnExMargin_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub btnExMargin_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnExMargin.Click
         SelectExcessiveMarginPositions()
     End Sub
 
@@ -336,7 +336,7 @@ Partial Public Class CreateTypicalDoor
 
 #End Region
 
-    Private Sub txtDoor_Leave_1(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtDoor_Leave_1(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDoor.Leave
         Try
             ' Find is enabled by any non-empty facility text, including spaces only.
             If txtFacility.Text = String.Empty Then
@@ -353,7 +353,7 @@ Partial Public Class CreateTypicalDoor
         End Try
     End Sub
 
-    Private Sub cmbExcessiveUndercutQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbExcessiveUndercutQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbExcessiveUndercutQty.SelectedIndexChanged
         Dim item As New dalDoorBottomCost
         Dim drBottomDA As New dalDoorBottomCostDA
 
@@ -406,7 +406,7 @@ Partial Public Class CreateTypicalDoor
         End If
 
     End Sub
-    Private Sub cmbVisionLightQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cmbVisionLightQty_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cmbVisionLightQty.SelectedIndexChanged
         If Not cmbVisionLightQty.SelectedIndex = -1 Then
             ' The quantity is stored first, because the completion refresh that follows is called
             ' with Nothing arguments and reads shared state.

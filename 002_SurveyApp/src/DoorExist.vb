@@ -184,13 +184,13 @@ Public Class DoorExist
                             oFacilityInfo.FacilityCode = Me.txtFacility.Text
                             objFacilityInfoDA.Insert(oFacilityInfo)
                         End If
-                        ' The detail form is shown, then loaded for the new FacilityId and bound.
-                        ' Only this path also closes Search_Records.
-                        Survey_Detail_Form.Show()
+                        ' The detail form is loaded for the new FacilityId and bound, then shown, so its Shown
+                        ' handler (run within Show on Mono) sees the new opening. Only this path also closes Search_Records.
                         SearchLoad.ClearAll()
                         SearchLoad.LoadData(objFacilityNew.FacilityId)
                         Survey_Detail_Form.ClearFormValues()
                         Survey_Detail_Form.Bind_Data()
+                        Survey_Detail_Form.Show()
                         Search_Records.Close()
                         Me.Close()
                     End If
@@ -253,14 +253,14 @@ Public Class DoorExist
         Try
             ' When focus is on one of these buttons, the lookup is skipped. Cancel closes the form
             ' here, so it works even with an invalid facility number.
-            If (btnCancel.Focused = True) Then
+            If (ActiveControl Is btnCancel) Then
                 Me.Close()
                 Exit Sub
             End If
-            If (btnFacility.Focused = True) Then
+            If (ActiveControl Is btnFacility) Then
                 Exit Sub
             End If
-            If (btnFacilityInfo.Focused = True) Then
+            If (ActiveControl Is btnFacilityInfo) Then
                 Exit Sub
             End If
             If (btnPhase.Focused = True) Then
@@ -429,10 +429,10 @@ Public Class DoorExist
                                     End If
 
                                     Survey_Detail_Form.Close()
-                                    Survey_Detail_Form.Show()
                                     Survey_Detail_Form.ClearFormValues()
                                     SearchLoad.LoadData(objFacilityExist.FacilityId)
                                     Survey_Detail_Form.Bind_Data()
+                                    Survey_Detail_Form.Show()
                                     Me.Close()
                                 End If
                             End If

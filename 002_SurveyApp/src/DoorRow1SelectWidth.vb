@@ -59,7 +59,7 @@ Public Class DoorRow1SelectWidth
         If Not IsNothing(dalDoorHeight) Then
             Survey_Detail_Form.cmbDoorHeight.SelectedValue = dalDoorHeight.AssosiacId
         End If
-        Dispose()
         Close()
+        Dispose()
     End Sub
 End Class

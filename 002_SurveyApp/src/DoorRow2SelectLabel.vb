@@ -35,8 +35,8 @@ Public Class DoorRow2SelectLabel
             Survey_Detail_Form.drLabel.SelectedValue = dalDoorlabel.AssosiacId
         End If
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub FrameRow1SelectLabel_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

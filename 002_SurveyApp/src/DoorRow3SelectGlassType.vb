@@ -46,8 +46,8 @@ Public Class DoorRow3SelectGlassType
             Survey_Detail_Form.cmbDoorMaterialType.SelectedValue = material.AssosiacId
         End If
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
 End Class

@@ -39,8 +39,8 @@ Public Class DoorRow4SelectDescription
         If Not IsNothing(o) Then
             Survey_Detail_Form.ExcMrgndescription.SelectedValue = o.AssosiacId
         End If
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
         Survey_Detail_Form.Focus()
     End Sub
 End Class

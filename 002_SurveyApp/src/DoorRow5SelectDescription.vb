@@ -6,15 +6,15 @@ Public Class DoorRow5SelectDescription
     Private Sub btn15Min_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDoorButtomRepair.Click
         SelectDescription(btnDoorButtomRepair.Tag)
         Survey_Detail_Form.drDamage.Focus()
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btn30Min_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnThresholdRepair.Click
         SelectDescription(btnThresholdRepair.Tag)
         Survey_Detail_Form.drDamage.Focus()
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub SelectDescription(ByVal pDescr As String)
@@ -30,7 +30,7 @@ Public Class DoorRow5SelectDescription
     Private Sub btnReplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnReplace.Click
         ' Replace sets drDamage directly and leaves DoorbtmDescription unchanged.
         Survey_Detail_Form.drDamage.SelectedIndex = 2
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

@@ -5,13 +5,13 @@ Public Class DoorRow5SelectExcessiveUnderCut
     ''' </summary>
     Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click
         Survey_Detail_Form.drUndercut.SelectedIndex = 0
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNo.Click
         Survey_Detail_Form.drUndercut.SelectedIndex = 1
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

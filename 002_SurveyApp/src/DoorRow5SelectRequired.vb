@@ -5,13 +5,13 @@ Public Class DoorRow5SelectRequired
 
     Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click
         Survey_Detail_Form.pnlDoorRow5Required.Visible = True
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNo.Click
         Survey_Detail_Form.pnlDoorRow5Required.Visible = False
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

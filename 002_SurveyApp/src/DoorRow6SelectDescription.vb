@@ -43,8 +43,8 @@ Public Class DoorRow6SelectDescription
             Survey_Detail_Form.DoorDmgDescription.SelectedValue = dalDoorDamageCost.AssosiacId
         End If
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
         Survey_Detail_Form.Focus()
     End Sub
 

@@ -6,19 +6,19 @@ Public Class DoorRow6SelectDoorDamage
 
     Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click
         Survey_Detail_Form.drDamage.SelectedIndex = 0
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNo.Click
         Survey_Detail_Form.drDamage.SelectedIndex = 1
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnRaplace_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnRaplace.Click
         Survey_Detail_Form.drDamage.SelectedIndex = 2
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

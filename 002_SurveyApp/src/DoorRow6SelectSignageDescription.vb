@@ -48,8 +48,8 @@ Public Class DoorRow6SelectSignageDescription
             Survey_Detail_Form.cmbSignageDescription.SelectedValue = dal.AssosiacId
         End If
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
 
         ' Returns focus to the detail form after the dialog closes.
         Survey_Detail_Form.Focus()

@@ -24,8 +24,8 @@ Public Class EnterDoor
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     ''' <summary>
@@ -88,8 +88,8 @@ Public Class EnterDoor
                 SearchLoad.LoadData(newFac.FacilityId)
                 Survey_Detail_Form.ClearFormValues()
                 Survey_Detail_Form.Bind_Data()
-                Me.Dispose()
                 Me.Close()
+                Me.Dispose()
             End If
         Catch ex As Exception
             MsgBox(Err.Number & " " & Err.Description)

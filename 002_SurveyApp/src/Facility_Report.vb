@@ -50,7 +50,7 @@ Public Class Facility_Report
                 ds = dalConnectionHandler.ExecuteFetchDS(str_sql)
                 ' The report file is found relative to the program's folder, so it must ship in a
                 ' Reports subfolder beside the executable.
-                objrpt.Load(Application.StartupPath & "\Reports\NCFacilityReports.rpt")
+                objrpt.Load(Application.StartupPath & "/Reports/NCFacilityReports.rpt")
                 objrpt.SetDataSource(ds)
                 Me.CrystalReportViewer1.ReportSource = objrpt
 

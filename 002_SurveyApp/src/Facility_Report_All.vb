@@ -53,7 +53,7 @@ Public Class Facility_Report_All
                 ' The path is relative to the startup folder. If the file is missing, the load
                 ' throws, the error goes to the Catch below, and the version label is still filled
                 ' in.
-                cryRpt.Load(Application.StartupPath + "\Reports\AllFacilityReports.rpt")
+                cryRpt.Load(Application.StartupPath + "/Reports/AllFacilityReports.rpt")
                 'depending on the answers in the facility report, the appropriate door image will be shown
                 cryRpt.SetDataSource(ds)
                 CrystalReportViewer1.ReportSource = cryRpt

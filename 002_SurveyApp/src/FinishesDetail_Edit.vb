@@ -54,7 +54,7 @@ Public Class FinishesDetail_Edit
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Dim finishesobj As New dalFinishes
         Dim finishesobjDA As New dalFinishesDA
-        If Not IsNothing(cboFinishes.SelectedValue) And IsNumeric(cboFinishes.SelectedValue) Then
+        If Not IsNothing(cboFinishes.SelectedValue) Then
             finishesobj.AssosiacId = cboFinishes.SelectedValue
             finishesobjDA.Delete(finishesobj)
             Call LoadList()

@@ -7,16 +7,16 @@ Public Class FrameRow1SelectCompliance
     Private Sub btnComp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnComp.Click
         Survey_Detail_Form.cmbCoordinatorCompl.SelectedItem = "Comp"
         Survey_Detail_Form.pnlCoordinatorCompl.Visible = True
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
 
     End Sub
 
     Private Sub btnNonComp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNonComp.Click
         Survey_Detail_Form.cmbCoordinatorCompl.SelectedItem = "Non Comp"
         Survey_Detail_Form.pnlCoordinatorCompl.Visible = True
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     ''' <summary>

@@ -6,8 +6,8 @@ Public Class FrameRow1SelectCoordinator
     Private Sub btnYes_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnYes.Click
         Survey_Detail_Form.cmbCoordinator.SelectedItem = "Yes"
         Survey_Detail_Form.pnlFrameCoordinator.Visible = True
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     ''' <summary>
@@ -15,7 +15,7 @@ Public Class FrameRow1SelectCoordinator
     ''' </summary>
     Private Sub btnNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNo.Click
         Survey_Detail_Form.cmbCoordinator.SelectedItem = "No"
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

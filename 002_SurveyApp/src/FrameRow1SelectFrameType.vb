@@ -25,8 +25,8 @@ Public Class FrameRow1SelectFrameType
         End If
 
         ' The picker closes after every click, whether or not a match was found.
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
     Private Sub FrameRow1SelectLabelCondition_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -32,8 +32,8 @@ Public Class FrameRow1SelectLabel
             My.Forms.Survey_Detail_Form.frmLabel.SelectedValue = _FrameLabel.AssosiacId
         End If
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
     Private Sub FrameRow1SelectLabel_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
 

@@ -36,8 +36,8 @@ Public Class FrameRow1SelectLabelCondition
             Survey_Detail_Form.frmRecert.SelectedValue = oObj.AssosiacId
         End If
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub FrameRow1SelectLabelCondition_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

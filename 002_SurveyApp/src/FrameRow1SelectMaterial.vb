@@ -32,8 +32,8 @@ Public Class FrameRow1SelectMaterial
             Survey_Detail_Form.frmMater.SelectedValue = oObj.AssosiacId
         End If
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnAlum_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAlum.Click

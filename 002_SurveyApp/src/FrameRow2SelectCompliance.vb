@@ -9,16 +9,16 @@ Public Class FrameRow2SelectCompliance
         Survey_Detail_Form.cmbTransomComp.SelectedItem = "Comp"
         Survey_Detail_Form.pnlFrameTransomRow.Visible = True
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnNonComp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNonComp.Click
         Survey_Detail_Form.cmbTransomComp.SelectedItem = "Non Comp"
         Survey_Detail_Form.pnlFrameTransomRow.Visible = True
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub FrameRow2SelectCompliance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

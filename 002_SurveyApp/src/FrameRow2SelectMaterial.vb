@@ -54,8 +54,8 @@ Public Class FrameRow2SelectMaterial
             Survey_Detail_Form.cmbTransomMaterialType.SelectedValue = mdalFrameGlassType.AssosiacId
         End If
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
 
     End Sub
 

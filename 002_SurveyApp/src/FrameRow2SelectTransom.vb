@@ -8,13 +8,13 @@ Public Class FrameRow2SelectTransom
         ' Yes writes index 0 and No writes index 1 to frmTrans, so its item order must keep Yes
         ' first.
         Survey_Detail_Form.frmTrans.SelectedIndex = 0
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnNo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNo.Click
         Survey_Detail_Form.frmTrans.SelectedIndex = 1
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

@@ -5,14 +5,14 @@ Public Class FrameRow3SelectCompliance
         ' the sidelight row.
         Survey_Detail_Form.cmbSideLightComp.SelectedItem = "Comp"
         Survey_Detail_Form.pnlFrameSideLightRow.Visible = True
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnNonComp_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnNonComp.Click
         Survey_Detail_Form.cmbSideLightComp.SelectedItem = "Non Comp"
         Survey_Detail_Form.pnlFrameSideLightRow.Visible = True
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

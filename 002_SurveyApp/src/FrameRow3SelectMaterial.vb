@@ -16,12 +16,12 @@ Public Class FrameRow3SelectMaterial
 
     Private Sub btnChoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Survey_Detail_Form.cmbSideLightMaterialType.SelectedValue = CType(sender, Button).Tag
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

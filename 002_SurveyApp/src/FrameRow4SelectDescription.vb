@@ -53,8 +53,8 @@ Public Class FrameRow4SelectDescription
             Survey_Detail_Form.frmDmgDescription.SelectedValue = objDmgCost.AssosiacId
         End If
 
-        Dispose()
         Close()
+        Dispose()
         Survey_Detail_Form.Focus()
     End Sub
 End Class

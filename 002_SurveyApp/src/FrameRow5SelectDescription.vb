@@ -53,8 +53,8 @@ Public Class FrameRow5SelectDescription
 
         ' The statements below still run after disposal and only touch the detail form and the
         ' data-access object.
-        Dispose()
         Close()
+        Dispose()
         Survey_Detail_Form.Focus()
 
         Survey_Detail_Form.pnlExcessiveHolesCost.Visible = True

@@ -17,7 +17,7 @@ Public Class FrameRow6SelectDWPenetration
     ''' </summary>
     Private Sub SelectPenetration(ByVal pIndex As Integer)
         Survey_Detail_Form.frmPenetration.SelectedIndex = pIndex
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

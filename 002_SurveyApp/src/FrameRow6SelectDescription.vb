@@ -23,12 +23,12 @@ Public Class FrameRow6SelectDescription
             Survey_Detail_Form.txtDWLabor.Text = rec.LaborCost.ToString()
             dalFrameShared.frmDWDescr = rec.AssosiacId
         End If
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

@@ -43,7 +43,8 @@ Public Class NonBudgetedItemsReport
             End If
             lblVesionMessage.Text = "SurveyApp Current Vesion : " & versionId & "   Released On " & releasedDate
             ' The report file must sit in the Reports folder under the startup directory.
-            report.Load(appPath & "\Reports\NonBudgetedItemReport.rpt")
+            report.Load(appPath & "/Reports/NonBudgetedItemReport.rpt")
+            report.SetDataSource(dalConnectionHandler.ExecuteFetchDS("SELECT * FROM tblNonBudgetedReport"))
             CrystalReportViewer1.ReportSource = report
             CrystalReportViewer1.RefreshReport()
         Catch

@@ -184,7 +184,7 @@ Partial Public Class PreviewForm
   End Sub
 #End Region
 
-  Private Sub btnNonBudgetedReport_Click(sender As System.Object, e As System.EventArgs)
+  Private Sub btnNonBudgetedReport_Click(sender As System.Object, e As System.EventArgs) Handles btnNonBudgetedReport.Click
     Me.Cursor = Cursors.WaitCursor
     ' The report table is rebuilt before the report window is shown.
     RunNonBudgetedReport()
@@ -192,7 +192,7 @@ Partial Public Class PreviewForm
     Me.Cursor = Cursors.Default
   End Sub
 
-  Private Sub dgvDetails_RowPostPaint(sender As System.Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs)
+  Private Sub dgvDetails_RowPostPaint(sender As System.Object, e As System.Windows.Forms.DataGridViewRowPostPaintEventArgs) Handles dgvDetails.RowPostPaint
     Using b As SolidBrush = New SolidBrush(Me.dgvDetails.RowHeadersDefaultCellStyle.ForeColor)
       ' Rows are numbered from 1 (RowIndex 0 shows "1"), drawn 20 pixels right and 4 pixels down
       ' from the row's top-left corner.
@@ -200,11 +200,11 @@ Partial Public Class PreviewForm
     End Using
   End Sub
 
-  Private Sub dgvDetails_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+  Private Sub dgvDetails_CellContentClick(sender As System.Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDetails.CellContentClick
 
   End Sub
 
-  Private Sub btnRowCount_Click(sender As System.Object, e As System.EventArgs)
+  Private Sub btnRowCount_Click(sender As System.Object, e As System.EventArgs) Handles btnRowCount.Click
     Dim i As Integer = 0
     For Each r As DataGridViewRow In dgvDetails.Rows
       If r.Cells("CheckBox").Value = True Then
@@ -219,13 +219,13 @@ Partial Public Class PreviewForm
   ''' Commits a checkbox edit as soon as it is clicked, so CellValueChanged fires at once instead of
   ''' when the cell loses focus.
   ''' </summary>
-  Private Sub dgvDetails_CurrentCellDirtyStateChanged(sender As Object, e As System.EventArgs)
+  Private Sub dgvDetails_CurrentCellDirtyStateChanged(sender As Object, e As System.EventArgs) Handles dgvDetails.CurrentCellDirtyStateChanged
     If dgvDetails.IsCurrentCellDirty = True Then
       dgvDetails.CommitEdit(DataGridViewDataErrorContexts.Commit)
     End If
   End Sub
 
-  Private Sub dgvDetails_CellValueChanged(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs)
+  Private Sub dgvDetails_CellValueChanged(sender As Object, e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvDetails.CellValueChanged
 
     'CheckBoxColumn changed
     If dgvDetails.Columns(e.ColumnIndex).Name = "CheckBox" Then
@@ -245,14 +245,14 @@ Partial Public Class PreviewForm
     lblSelectedRows.Text = "Selected Rows : " + i.ToString
   End Sub
 
-  Private Sub txtDoorAplha_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+  Private Sub txtDoorAplha_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtDoorAplha.KeyPress
     ' Digits are blocked here, and every other character is let through.
     If Char.IsDigit(e.KeyChar) = True And Not e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Back) Then
       e.Handled = True
     End If
   End Sub
 
-  Private Sub txtDoor_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs)
+  Private Sub txtDoor_KeyPress(sender As Object, e As System.Windows.Forms.KeyPressEventArgs) Handles txtDoor.KeyPress
     ' Only digits and Backspace are accepted from typed keys.
     If Char.IsDigit(e.KeyChar) = False And Not e.KeyChar = Microsoft.VisualBasic.ChrW(Keys.Back) Then
       e.Handled = True

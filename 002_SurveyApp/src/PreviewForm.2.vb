@@ -8,7 +8,7 @@ Partial Public Class PreviewForm
     ''' scores each ticked opening as compliant or non-compliant, stores one report row per opening,
     ''' updates its cost and opens Facility_Report.
     ''' </summary>
-    Private Sub btnFacReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFacReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFacReport.Click
         Dim dr As DataRow
         Dim dt As New DataTable
         Dim oDBFacility As New dalFacilityDA

@@ -3,7 +3,7 @@ Imports System.Data.OleDb
 Partial Public Class PreviewForm
     Inherits System.Windows.Forms.Form
 
-    Private Sub btnOffReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnOffReport_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOffReport.Click
 
 
         Dim dtOffReport As DataTable = Nothing

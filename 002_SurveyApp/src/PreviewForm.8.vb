@@ -115,7 +115,7 @@ Partial Public Class PreviewForm
 
     End Sub
 
-    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label2.Click
 
     End Sub
 
@@ -126,7 +126,7 @@ Partial Public Class PreviewForm
     End Sub
 
 
-    Private Sub dgvdetails1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvdetails1_CellClick(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvdetails1.CellClick
         Dim senderGrid As New DataGridView
         senderGrid = DirectCast(sender, DataGridView)
         ' This takes the third selected cell, so the result depends on how many cells are selected
@@ -135,16 +135,16 @@ Partial Public Class PreviewForm
         GetGridDetails()
     End Sub
 
-    Private Sub dgvdetails1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvdetails1_CellContentClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvdetails1.CellContentClick
 
     End Sub
 
-    Private Sub dgvdetails1_RowLeave(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs)
+    Private Sub dgvdetails1_RowLeave(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles dgvdetails1.RowLeave
 
     End Sub
 
 
-    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Label1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Label1.Click
 
     End Sub
 
@@ -198,6 +198,30 @@ Partial Public Class PreviewForm
         dgvDetails.BringToFront()
         lblRows.Text = "Total rows : " & dt.Rows.Count
         lblSelectedRows.Text = "0 row(s) selected"
+        btnSelectAll.Visible = True : btnSelectAll.Enabled = True
+        btnClearAll.Visible = True : btnClearAll.Enabled = True
+    End Sub
+
+    Private Sub btnSelectAll_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnSelectAll.Click
+        TickAll(True)
+    End Sub
+
+    Private Sub btnClearAll_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClearAll.Click
+        TickAll(False)
+    End Sub
+
+    Private Sub TickAll(ByVal value As Boolean)
+        For Each row As DataGridViewRow In dgvDetails.Rows
+            row.Cells("Checkbox").Value = value
+        Next
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
+    Private Sub PreviewForm_FormClosing(ByVal sender As Object, ByVal e As FormClosingEventArgs) Handles Me.FormClosing
+        frmWelcome.Show()
     End Sub
 
 End Class

@@ -12,7 +12,7 @@ Partial Public Class PreviewForm
     ''' and opening totals and classifies each ticked opening as compliant or non-compliant. Finally
     ''' it updates that opening's cost and shows the summary report.
     ''' </summary>
-    Private Sub btnFacilityReport_All_Click(sender As System.Object, e As System.EventArgs)
+    Private Sub btnFacilityReport_All_Click(sender As System.Object, e As System.EventArgs) Handles btnFacilityReport_All.Click
         Dim dt As New DataTable
         Dim daFacility As New dalFacilityDA
         Dim dalfr As New dalFacilityReport

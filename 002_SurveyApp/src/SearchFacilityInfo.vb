@@ -47,6 +47,7 @@ Public Class SearchFacilityInfo
 
             ' The grid is cleared before rebinding so the Open column from the last search is not
             ' added a second time.
+            dgvSearchedItems.CurrentCell = Nothing
             dgvSearchedItems.Columns.Clear()
 
             objtable = objtableDA.GetAllByFacilityOnly(txtFacilityName.Text)

@@ -19,7 +19,7 @@ Public Class SearchTypicalDoors
     Private Sub Search_Records_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             dtpEndDate.Text = DateTime.Now.ToShortDateString()
-            dtpStartDate.Text = "1/1/2011"
+            dtpStartDate.Text = "01/01/2011"
             txtFacilityName.Focus()
 
         Catch ex As Exception
@@ -49,6 +49,7 @@ Public Class SearchTypicalDoors
         If txtFacilityName.Text <> "" Then
             ' Clearing first drops the button columns added by the last bind, so only one Open
             ' column exists after rebinding.
+            dgvSearchedItems.CurrentCell = Nothing
             dgvSearchedItems.Columns.Clear()
 
             ' The dates are sent as the pickers' short-date text, not as Date values.
@@ -108,6 +109,7 @@ Public Class SearchTypicalDoors
         If txtFacilityName.Text <> "" Then
 
 
+            dgvSearchedItems.CurrentCell = Nothing
             dgvSearchedItems.Columns.Clear()
             dt = objFacilityDa.GetAllTypicalDoorsByFacilityCompany(pfacility, pCompanyName)
             dgvSearchedItems.DataSource = dt

@@ -24,7 +24,7 @@ Public Class Search_Records
             ' The end date defaults to today and the start date to 1/1/2011, so a first search
             ' covers every record from that date on.
             Me.dtpEndDate.Text = CStr(System.DateTime.Now.ToShortDateString)
-            Me.dtpStartDate.Text = "1/1/2011"
+            Me.dtpStartDate.Text = "01/01/2011"
             ' The row label stays blank until the first search fills it.
             Me.lblRows.Text = String.Empty
             Me.txtFacilityName.Focus()
@@ -170,6 +170,7 @@ Public Class Search_Records
 
         ' Clearing the old columns first drops the previous button columns, so repeated searches
         ' do not stack extra Open and Delete columns.
+        dgvSearchedItems.CurrentCell = Nothing
         dgvSearchedItems.Columns.Clear()
         ' The facility, phase and opening boxes start as a single space, so Trim turns an
         ' untouched box into an empty filter. The letter box is passed untrimmed. CDate parses the

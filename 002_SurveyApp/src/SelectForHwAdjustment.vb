@@ -34,12 +34,12 @@ Public Class SelectForHwAdjustment
             Case 8
                 Survey_Detail_Form.cmbExitDeviceAdjustment.SelectedValue = id : hwExitDeviceAdjustment = id
         End Select
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

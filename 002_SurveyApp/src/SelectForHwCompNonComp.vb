@@ -32,7 +32,7 @@ Public Class SelectForHwCompNonComp
                 Survey_Detail_Form.cmbExitDeviceCompliance.SelectedItem = pValue
         End Select
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

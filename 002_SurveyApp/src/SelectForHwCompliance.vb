@@ -38,8 +38,8 @@ Public Class SelectForHwCompliance
             Case 9
         End Select
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     ''' <summary>
@@ -76,8 +76,8 @@ Public Class SelectForHwCompliance
 
         End Select
 
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub SelectForHwCompliance_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load

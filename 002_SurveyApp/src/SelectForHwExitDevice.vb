@@ -15,12 +15,12 @@ Public Class SelectForHwExitDevice
 
     Private Sub btnChoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         Survey_Detail_Form.hrdDevice.SelectedValue = CType(sender, Button).Tag
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 
     Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click
-        Me.Dispose()
         Me.Close()
+        Me.Dispose()
     End Sub
 End Class

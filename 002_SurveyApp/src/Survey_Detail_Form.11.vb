@@ -43,7 +43,7 @@ Partial Public Class Survey_Detail_Form
     ''' SaveData must succeed before Search_Records is shown. On any exception, only the error
     ''' number and text are shown, and e.Cancel is never set, so the form still closes.
     ''' </summary>
-    Private Sub Survey_Detail_Form_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs)
+    Private Sub Survey_Detail_Form_FormClosing(ByVal sender As System.Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             SaveData()
             Search_Records.Show()

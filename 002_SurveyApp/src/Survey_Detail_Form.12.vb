@@ -103,6 +103,8 @@ Partial Public Class Survey_Detail_Form
         Dim _result As New DialogResult
         _result = SaveTypicalDoor.ShowDialog
         If _result = Windows.Forms.DialogResult.OK Then
+            ' The typical copies the current opening's rows, so they are saved first.
+            SaveData()
             Dim filter As New dalFacility
             Dim Facility As New dalFacility
             Dim NewDoor As New dalFacility
@@ -140,13 +142,16 @@ Partial Public Class Survey_Detail_Form
                 ' rows and for reloading comes from this lookup.
                 NewDoor = _FacilityDA.GetFacilityByDoorName(NewFacility.DoorName)
                 If Not IsNothing(NewDoor) Then
-                    ' The frame, door and hardware rows all take the same new FacilityId, so the
+                    ' Copies of the current frame, door and hardware rows take the new FacilityId, so the
                     ' loaded door has one record of each. Hardware starts with exit device and
                     ' hinge quantities of 0.
+                    frame = _frameDA.GetByFacility(dalFacilityShared.FacilityId)
                     frame.FacilityId = NewDoor.FacilityId
                     _frameDA.Insert(frame)
+                    door = _doorDA.GetByFacility(dalFacilityShared.FacilityId)
                     door.FacilityId = NewDoor.FacilityId
                     _doorDA.Insert(door)
+                    hardware = _hardwareDA.GetByFacility(dalFacilityShared.FacilityId)
                     hardware.FacilityId = NewDoor.FacilityId
                     hardware.hwExitDeviceQty = 0
                     hardware.hwHingeQty = 0
@@ -366,7 +371,7 @@ Partial Public Class Survey_Detail_Form
     ''' not recompute costs from half-loaded values. Any exception during setup is caught and
     ''' ignored, and formLoaded is still set to True at the end.
     ''' </summary>
-    Private Sub Survey_Detail_Form_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Survey_Detail_Form_Shown(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Shown
         formLoaded = False
         Try
             'hide search form

@@ -166,4 +166,204 @@ Partial Public Class Survey_Detail_Form
 
     End Sub
 
+    ''' <summary>
+    ''' A transom or side light answered Yes (index 0) opens its row.
+    ''' </summary>
+    Private Sub frmTrans_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmTrans.SelectedIndexChanged
+        If frmTrans.SelectedIndex <> -1 Then pnlFrameTransomRow.Visible = frmTrans.SelectedIndex = 0
+    End Sub
+
+    Private Sub frmSideLight_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmSideLight.SelectedIndexChanged
+        If frmSideLight.SelectedIndex <> -1 Then pnlFrameSideLightRow.Visible = frmSideLight.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' Damage Yes opens its description; No and Replace close it and drop the damage item, as
+    ''' SetFrameValues shows them. No answer (-1) changes nothing.
+    ''' </summary>
+    Private Sub frmDamage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmDamage.SelectedIndexChanged
+        If frmDamage.SelectedIndex = -1 Then Exit Sub
+        pnlFrameDamage.Visible = frmDamage.SelectedIndex = 0
+        If frmDamage.SelectedIndex > 0 Then
+            pnlFrameDamageCost.Visible = False
+            dalFrameShared.frmDamageDescr = Nothing
+            dalFrameShared.frmDamageMaterial = Nothing
+            dalFrameShared.frmDamageLabor = Nothing
+        End If
+    End Sub
+
+    Private Sub frmHoles_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmHoles.SelectedIndexChanged
+        If frmHoles.SelectedIndex = -1 Then Exit Sub
+        pnlExcessiveHoles.Visible = frmHoles.SelectedIndex = 0
+        If frmHoles.SelectedIndex = 1 Then pnlExcessiveHolesCost.Visible = False : dalFrameShared.frmExHolesDescr = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' Prices the excessive holes from tblExcessiveCost, as FrameRow5SelectDescription does.
+    ''' </summary>
+    Private Sub frmHolesDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmHolesDescription.SelectedIndexChanged
+        If IsNothing(frmHolesDescription.SelectedValue) Then Exit Sub
+        Dim rec As dalExcessiveCost = New dalExcessiveCostDA().GetByAssosiacId(frmHolesDescription.SelectedValue.ToString)
+        If IsNothing(rec) Then Exit Sub
+        pnlExcessiveHolesCost.Visible = True
+        frmExcMaterialCost.Text = rec.MaterialCost.ToString
+        frmExcLaborCost.Text = rec.LaborCost.ToString
+        frmExcTotalCost.Text = "Total : " & (rec.MaterialCost + rec.LaborCost).ToString
+        dalFrameShared.frmExHolesDescr = rec.AssosiacId
+        dalFrameShared.frmExHolesMaterial = frmExcMaterialCost.Text
+        dalFrameShared.frmExHolesLabor = frmExcLaborCost.Text
+    End Sub
+
+    ''' <summary>
+    ''' Excessive margin Yes opens its gap, description and positions; with pop-ups the gap and
+    ''' description are asked. No or N/A closes row 4 and clears it.
+    ''' </summary>
+    Private Sub drExcessive_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drExcessive.SelectedIndexChanged
+        If drExcessive.SelectedIndex = -1 Then Exit Sub
+        Dim yes As Boolean = drExcessive.SelectedIndex = 0
+        If Not yes Then SetDoorExMarginNO() : pnlDoorRow4Cost.Visible = False
+        If yes And formLoaded And AppUtility.PopUpFormsEnabled Then
+            DoorRow4SelectGap.ShowDialog()
+            DoorRow4SelectDescription.ShowDialog()
+        End If
+        pnlDoorRow4GAP.Visible = yes
+        pnlDoorRow4Description.Visible = yes
+        btnExMargin.Visible = yes
+    End Sub
+
+    ''' <summary>
+    ''' Excessive undercut Yes opens its gap and description (asked with pop-ups); No or N/A
+    ''' closes row 5 and clears it.
+    ''' </summary>
+    Private Sub drUndercut_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drUndercut.SelectedIndexChanged
+        If drUndercut.SelectedIndex = -1 Then Exit Sub
+        Dim yes As Boolean = drUndercut.SelectedIndex = 0
+        If Not yes Then SetDoorExUnderCutNo() : pnlDoorRow5Cost.Visible = False : pnlExcessiveUnercutQty.Visible = False
+        If yes And formLoaded And AppUtility.PopUpFormsEnabled Then
+            DoorRow5SelectGAP.ShowDialog()
+            DoorRow5SelectDescription.ShowDialog()
+        End If
+        pnlDoorRow5GAP.Visible = yes
+        PnlDoorRow5Description.Visible = yes
+    End Sub
+
+    ''' <summary>
+    ''' The Adj/Replace answer of a hardware row: Adj opens the row's adjustment, Replace its cost,
+    ''' priced from the item times the row's quantity as SetHWCloser prices it. The answer and the
+    ''' costs go to the row's hw*Compl, hw*Cost and hw*Labor. No answer (-1) changes nothing.
+    ''' </summary>
+    Private Sub SetCompl(ByVal pCompl As ComboBox, ByVal pItem As ComboBox, ByVal pQty As Double, ByVal pAdjustment As Panel, ByVal pCostPanel As Panel, ByVal pCost As TextBox, ByVal pLabor As TextBox, ByVal pShared As String)
+        If pCompl.SelectedIndex = -1 Then Exit Sub
+        pAdjustment.Visible = pCompl.SelectedIndex = 0
+        pCostPanel.Visible = pCompl.SelectedIndex = 1
+        If pCompl.SelectedIndex = 1 And Not IsNothing(pItem.SelectedValue) Then
+            Dim item As dalItem = New dalItemDA().GetByAssosiacId(pItem.SelectedValue.ToString)
+            If Not IsNothing(item) Then
+                pCost.Text = item.itemMaterialCost * Math.Max(pQty, 1)
+                pLabor.Text = item.itemLaborCost * Math.Max(pQty, 1)
+            End If
+        End If
+        GetType(dalHardwareShared).GetProperty(pShared & "Compl").SetValue(Nothing, pCompl.Text, Nothing)
+        GetType(dalHardwareShared).GetProperty(pShared & "Cost").SetValue(Nothing, pCost.Text, Nothing)
+        GetType(dalHardwareShared).GetProperty(pShared & "Labor").SetValue(Nothing, pLabor.Text, Nothing)
+    End Sub
+
+    Private Sub hingeCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hingeCompl.SelectedIndexChanged
+        SetCompl(hingeCompl, HrdHinge, Val(hwHingeQty), pnlHingeAdjustment, pnlHingeCost, txtHingeCost, hingeLabor, "hwHinge")
+    End Sub
+
+    Private Sub closerCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closerCompl.SelectedIndexChanged
+        SetCompl(closerCompl, hrdCloser, hwCloserQty, pnlCloserAdjustment, pnlCloserCost, txtCloserCost, txtCloserLabor, "hwCloser")
+    End Sub
+
+    Private Sub lockCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lockCompl.SelectedIndexChanged
+        SetCompl(lockCompl, hrdRepairLock, hwLockQty, pnlLockAdjustment, pnlLockCost, repairlockCost, repairlockLabor, "hwLocks")
+    End Sub
+
+    Private Sub protectionCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles protectionCompl.SelectedIndexChanged
+        SetCompl(protectionCompl, hrdProtection, Protection_label_qty, pnlProtectionAdjustment, pnlHWProtectionCost, protectionCost, protectionLabor, "hwProtection")
+    End Sub
+
+    Private Sub stopCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stopCompl.SelectedIndexChanged
+        SetCompl(stopCompl, hrdStop, hwStopQty, pnlStopAdjustment, pnlStopCost, hrdstopCost, hrdstopLabor, "hwStops")
+    End Sub
+
+    Private Sub drbtmCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drbtmCompl.SelectedIndexChanged
+        SetCompl(drbtmCompl, hrdDoorBottom, hwDoorBottomQty, pnlDoorBottomAdjustment, pnlHWDBCost, hrdDrBtmCost, hrdDrBtmLabor, "hwDrBottom")
+    End Sub
+
+    Private Sub pairCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pairCompl.SelectedIndexChanged
+        SetCompl(pairCompl, hrdPair, 1, pnlPairHardwareAdjustment, pnlHWPairCost, hrdpairCost, hrdpairLabor, "hwPairHW")
+    End Sub
+
+    Private Sub exitCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exitCompl.SelectedIndexChanged
+        SetCompl(exitCompl, hrdDevice, hwExitDeviceQty, pnlExitDeviceAdjustment, pnlHWExitDeviceCost, hrddeviceCost, hrddeviceLabor, "hwExitDevice")
+    End Sub
+
+    Private Sub HrdSelfClose_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdSelfClose.SelectedIndexChanged
+        If HrdSelfClose.SelectedIndex <> -1 Then hwSelfClosing = HrdSelfClose.Text
+    End Sub
+
+    Private Sub HrdSelfLatching_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdSelfLatching.SelectedIndexChanged
+        If HrdSelfLatching.SelectedIndex <> -1 Then hwSelfLatching = HrdSelfLatching.Text
+    End Sub
+
+    ''' <summary>
+    ''' Missing screws Yes offers the screws list (MissingScrews).
+    ''' </summary>
+    Private Sub HrdScrews_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdScrews.SelectedIndexChanged
+        If HrdScrews.SelectedIndex <> -1 Then btnMissingScrews.Visible = HrdScrews.SelectedIndex = 0
+    End Sub
+
+    ''' <summary>
+    ''' Thru-bolts to replace show their cost from tblThruBoltCost.
+    ''' </summary>
+    Private Sub HrdThrubolts_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdThrubolts.SelectedIndexChanged
+        If IsNothing(HrdThrubolts.SelectedValue) Then Exit Sub
+        Dim rec As dalThruBoltCost = New dalThruBoltCostDA().GetByAssosiacId(HrdThrubolts.SelectedValue.ToString)
+        pnlThruBoltCost.Visible = HrdThrubolts.Text = "Replace"
+        If Not IsNothing(rec) Then txtThruBoltMaterial.Text = rec.MaterialCost.ToString : txtThruBoltLabor.Text = rec.LaborCost.ToString
+    End Sub
+
+    ''' <summary>
+    ''' A fire pin (Yes) has its integrity row; any other answer closes and clears it.
+    ''' </summary>
+    Private Sub HrdPin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdPin.SelectedIndexChanged
+        If HrdPin.SelectedIndex = -1 Then Exit Sub
+        pnlFirePinIntegrity.Visible = HrdPin.SelectedIndex = 0
+        If HrdPin.SelectedIndex <> 0 Then cmbFirePinIntegrity.SelectedIndex = -1
+    End Sub
+
+    ''' <summary>
+    ''' A non-compliant aux hardware label (Non Comp) opens its removal category; Comp or N/A closes
+    ''' and clears it.
+    ''' </summary>
+    Private Sub HrdULLabel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdULLabel.SelectedIndexChanged
+        If HrdULLabel.SelectedIndex = -1 Then Exit Sub
+        pnlAuxHardware.Visible = HrdULLabel.SelectedIndex = 1
+        If HrdULLabel.SelectedIndex <> 1 Then cmbAuxHardwareCategory.SelectedIndex = -1
+    End Sub
+
+    ''' <summary>
+    ''' The "+" beside a hardware list edits the items of its type (administrators only, as the
+    ''' material "+"); the survey is then saved and shown again with the lists read afresh.
+    ''' </summary>
+    Private Sub btnHardwareItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnHinge.Click, btnCloser.Click, btnLock.Click, btnProtection.Click, btnStop.Click, btnDrBtm.Click, btnPair.Click, btnExit.Click
+        If Not LoginForm.admin Then
+            MsgBox("You are not authorized to add items to this list.")
+            Exit Sub
+        End If
+        AppUtility.ItemType = (Array.IndexOf(New Button() {btnHinge, btnCloser, btnLock, btnProtection, btnStop, btnDrBtm, btnPair, btnExit}, sender) + 1).ToString
+        Call New ItemDetails_Edit().ShowDialog(Me)
+        SaveData()
+        Bind_Data()
+    End Sub
+
+    ''' <summary>
+    ''' Leaving the building or door box enables Find once a facility is entered.
+    ''' </summary>
+    Private Sub txtDoor_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDoor.Leave, txtBldg.Leave
+        btnFind.Enabled = txtFacility.Text <> String.Empty
+    End Sub
+
 End Class

@@ -114,7 +114,7 @@ Partial Public Class Survey_Detail_Form
                 HrdSelfLatching.Text = String.Empty
                 HrdSelfClose.Text = String.Empty
                 HrdScrews.Text = String.Empty
-                HrdThrubolts.SelectedItem = String.Empty
+                HrdThrubolts.Text = String.Empty
                 cmbSealIntegrity.Text = String.Empty
                 HrdPin.Text = String.Empty
                 '25th Apr 2021 - Item 41

@@ -383,12 +383,14 @@ Partial Public Class Survey_Detail_Form
         frmDmgDescription.ValueMember = "AssosiacId"
         AddHandler frmDmgDescription.SelectedIndexChanged, AddressOf frmDmgDescription_SelectedIndexChanged
 
+        RemoveHandler frmHolesDescription.SelectedIndexChanged, AddressOf frmHolesDescription_SelectedIndexChanged
         Dim dtExce As New Data.DataTable("frmExcessive")
         Dim _excesive As dalExcessiveCostDA = New dalExcessiveCostDA
         dtExce = _excesive.GetAll()
         frmHolesDescription.DataSource = dtExce
         frmHolesDescription.DisplayMember = "Description"
         frmHolesDescription.ValueMember = "AssosiacId"
+        AddHandler frmHolesDescription.SelectedIndexChanged, AddressOf frmHolesDescription_SelectedIndexChanged
 
         RemoveHandler frmPenetrationDescription.SelectedIndexChanged, AddressOf frmPenetrationDescription_SelectedIndexChanged
 
@@ -639,7 +641,7 @@ Partial Public Class Survey_Detail_Form
             BindList(adjustments(i), adjDA.GetAllByType(i + 1), "Description", adjustmentHandlers(i))
         Next
         BindList(cmbAuxHardwareCategory, New dalAuxHardwareDA().GetAll(), "Description", AddressOf cmbAuxHardwareCategory_SelectedIndexChanged)
-        BindList(HrdThrubolts, New dalThruBoltCostDA().GetAll(), "Description", Nothing)
+        BindList(HrdThrubolts, New dalThruBoltCostDA().GetAll(), "Description", AddressOf HrdThrubolts_SelectedIndexChanged)
         RemoveHandler cmbExitDeviceQty.SelectedIndexChanged, AddressOf cmbExitDeviceQty_SelectedIndexChanged
         AddHandler cmbExitDeviceQty.SelectedIndexChanged, AddressOf cmbExitDeviceQty_SelectedIndexChanged
     End Sub

@@ -134,11 +134,11 @@ Partial Public Class Survey_Detail_Form
     ''' Val reads the leading number of each box and gives 0 for blank or non-numeric text, so
     ''' "12.5" and "" give "Total :  12.5".
     ''' </summary>
-    Private Sub drDmgMaterialCost_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub drDmgMaterialCost_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drDmgMaterialCost.TextChanged
         drDmgTotalCost.Text = "Total :  " & (Val(drDmgMaterialCost.Text) + Val(drDmgLaborCost.Text))
     End Sub
 
-    Private Sub drDmgLaborCost_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub drDmgLaborCost_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drDmgLaborCost.TextChanged
         drDmgTotalCost.Text = "Total :  " & (Val(drDmgMaterialCost.Text) + Val(drDmgLaborCost.Text))
     End Sub
 

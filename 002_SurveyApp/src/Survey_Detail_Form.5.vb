@@ -175,7 +175,7 @@ Partial Public Class Survey_Detail_Form
         ' "None" and its dialog is skipped. The exit device is only asked for when the lock is
         ' "None" or empty.
         If Not hrdRepairLock.Text = "None" And Not hrdRepairLock.Text = String.Empty Then
-            hrdDevice.SelectedItem = "None"
+            hrdDevice.Text = "None"
             cmbExitDeviceQty.Visible = False
 
         Else

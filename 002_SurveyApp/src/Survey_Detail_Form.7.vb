@@ -4,15 +4,19 @@ Partial Public Class Survey_Detail_Form
     Inherits System.Windows.Forms.Form
 
     Private Sub Survey_Detail_Form_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        Bind_Data()
+        ' DoorExist shows the form before it loads the new opening, and binds it itself.
+        If dalFacilityShared.FacilityId > 0 Then Bind_Data()
     End Sub
 
     ''' <summary>
     ''' Fills the form from the shared holders that SearchLoad.LoadData filled. The lists are bound
     ''' afresh before the Set* pieces select in them; the frame comes first because the door and
     ''' hardware pieces read the frame type, and each hardware piece reads its compliance combo.
+    ''' The values are loaded, not chosen, so no pop-up asks for them meanwhile.
     ''' </summary>
     Public Sub Bind_Data()
+        Dim wasLoaded As Boolean = formLoaded
+        formLoaded = False
         Try
             _ItemDA = New dalItemDA
             cmbDoorSize.Items.Clear()
@@ -65,6 +69,7 @@ Partial Public Class Survey_Detail_Form
         Catch ex As Exception
             MsgBox(Err.Number & " " & Err.Description)
         End Try
+        formLoaded = wasLoaded
     End Sub
 
     ''' <summary>

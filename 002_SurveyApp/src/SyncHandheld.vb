@@ -49,6 +49,11 @@ Public Class SyncHandheld
         SyncFacility(1, pFacilityCode)
     End Sub
 
+    ''' <summary>The desktop keeps these findings as the text picked ("Yes", "Comp"...), the handheld as a flag.</summary>
+    Private Shared Function Flag(ByVal pValue As String) As Boolean
+        Return pValue = "Yes" OrElse pValue = "Comp" OrElse pValue = "True"
+    End Function
+
 #Region " Facililty Data "
     ''' <summary>
     ''' pMode 0 takes every handheld facility and pMode 1 takes those from GetForNavigation(pValue).
@@ -195,11 +200,11 @@ n:
                 ' _Framereturn is new on each call, so only FrameId has to be added before an
                 ' update.
                 _Framereturn.FacilityId = pSqlceID
-                _Framereturn.frmDamage = _dalframe.frmDamage
+                _Framereturn.frmDamage = Flag(_dalframe.frmDamage)
                 _Framereturn.frmDamageDescr = _dalframe.frmDamageDescr
                 _Framereturn.frmDamageLabor = _dalframe.frmDamageLabor
                 _Framereturn.frmDamageMaterial = _dalframe.frmDamageMaterial
-                _Framereturn.frmDW = _dalframe.frmDW
+                _Framereturn.frmDW = Flag(_dalframe.frmDW)
                 _Framereturn.frmDWCost = _dalframe.frmDWCost
                 _Framereturn.frmDWCusH = _dalframe.frmDWCusH
                 _Framereturn.frmDWCusInstall = _dalframe.frmDWCusInstall
@@ -226,12 +231,12 @@ n:
                 _Framereturn.frmSideLightW = _dalframe.frmSideLightW
                 ' Source and target names differ here. The main frmSideLightWireGlass receives the
                 ' handheld's frmSideLightType.
-                _Framereturn.frmSideLightWireGlass = _dalframe.frmSideLightType
+                _Framereturn.frmSideLightWireGlass = Flag(_dalframe.frmSideLightType)
                 _Framereturn.frmTransom = _dalframe.frmTransom
                 _Framereturn.frmTransomH = _dalframe.frmTransomH
                 _Framereturn.frmTransomLabel = _dalframe.frmTransomLabel
                 _Framereturn.frmTransomW = _dalframe.frmTransomW
-                _Framereturn.frmTransomWireGlass = _dalframe.frmTransomWireGlass
+                _Framereturn.frmTransomWireGlass = Flag(_dalframe.frmTransomWireGlass)
                 _Framereturn.frmType = _dalframe.frmType
                 _Framereturn.frmADA = _dalframe.frmADA
 
@@ -311,14 +316,14 @@ n:
                 _door.drDamateItem = _dalDoor.drDamageItem
                 _door.drDamageLabor = _dalDoor.drDamageLabor
                 _door.drDamageMaterial = _dalDoor.drDamageMaterial
-                _door.drExMargin = _dalDoor.drExMargin
+                _door.drExMargin = Flag(_dalDoor.drExMargin)
                 _door.drExMarginDescr = _dalDoor.drExMarginDescr
                 _door.drExMarginLabor = _dalDoor.drExMarginLabor
                 _door.drExMarginMaterial = _dalDoor.drExMarginMaterial
                 _door.drExMarginSize = _dalDoor.drExMarginSize
-                _door.drExUnderCut = _dalDoor.drExUnderCut
+                _door.drExUnderCut = Flag(_dalDoor.drExUnderCut)
 
-                _door.drExUnderCutBottom = _dalDoor.drExUnderCutBottom
+                _door.drExUnderCutBottom = Flag(_dalDoor.drExUnderCutBottom)
                 _door.drExUnderCutDescr = _dalDoor.drExUnderCutDescr
                 _door.drExUnderCutLabor = _dalDoor.drExUnderCutLabor
                 _door.drExUnderCutMaterial = _dalDoor.drExUnderCutMaterial
@@ -330,13 +335,13 @@ n:
                 _door.drLabel = _dalDoor.drLabel
                 _door.drMaterial = _dalDoor.drMaterial
                 _door.drNotes = _dalDoor.drNotes
-                _door.drPressureLabel = _dalDoor.drPressureLabel
+                _door.drPressureLabel = Flag(_dalDoor.drPressureLabel)
                 _door.drRecert = _dalDoor.drRecert
                 _door.drSmokeLabel = _dalDoor.drSmokeLabel
                 _door.drVisionCompl = _dalDoor.drVisionCompl
                 _door.drVisionGlassCut = _dalDoor.drVisionGlassCut
                 _door.drVisionLabor = _dalDoor.drVisionLabor
-                _door.drVisionLight = _dalDoor.drVisionLight
+                _door.drVisionLight = Flag(_dalDoor.drVisionLight)
                 _door.drVisionMaterial = _dalDoor.drVisionMaterial
                 _door.drVisionWireGlass = _dalDoor.drVisionWireGlass
                 _door.drW = _dalDoor.drW
@@ -435,8 +440,8 @@ n:
                 _hardware.hwExitDeviceFinishes = _dalHardware.hwExitDeviceFinishes
                 _hardware.hwExitDeviceLabor = _dalHardware.hwExitDeviceLabor
                 _hardware.hwExitDeviceQty = _dalHardware.hwExitDeviceQty
-                _hardware.hwExitDeviceULLabel = _dalHardware.hwExitDeviceULLabel
-                _hardware.hwFirePen = _dalHardware.hwFirePen
+                _hardware.hwExitDeviceULLabel = Flag(_dalHardware.hwExitDeviceULLabel)
+                _hardware.hwFirePen = Flag(_dalHardware.hwFirePen)
                 _hardware.hwHinge = _dalHardware.hwHinge
                 _hardware.hwHingeAdj = _dalHardware.hwHingeAdj
                 _hardware.hwHingeCompl = _dalHardware.hwHingeCompl
@@ -454,7 +459,7 @@ n:
                 _hardware.hwLocksCost = _dalHardware.hwLocksCost
                 _hardware.hwLocksFinishes = _dalHardware.hwLocksFinishes
                 _hardware.hwLocksLabor = _dalHardware.hwLocksLabor
-                _hardware.hwMissingScrews = _dalHardware.hwMissingScrews
+                _hardware.hwMissingScrews = Flag(_dalHardware.hwMissingScrews)
                 _hardware.hwNotes = _dalHardware.hwNotes
                 _hardware.hwPairHW = _dalHardware.hwPairHW
                 _hardware.hwPairHWAdj = _dalHardware.hwPairHWAdj
@@ -480,8 +485,8 @@ n:
                 _hardware.hwSealCost = _dalHardware.hwIntegrityMaterialCost
                 _hardware.hwSealFinishes = _dalHardware.hwSealFinishes
                 _hardware.hwSealLabor = _dalHardware.hwIntegrityLaborCost
-                _hardware.hwSelfClosing = _dalHardware.hwSelfClosing
-                _hardware.hwSelfLatching = _dalHardware.hwSelfLatching
+                _hardware.hwSelfClosing = Flag(_dalHardware.hwSelfClosing)
+                _hardware.hwSelfLatching = Flag(_dalHardware.hwSelfLatching)
                 _hardware.hwSmokeSeal = _dalHardware.hwSmokeSeal
                 _hardware.hwStops = _dalHardware.hwStops
                 _hardware.hwStopsAdj = _dalHardware.hwStopsAdj
@@ -490,7 +495,7 @@ n:
                 _hardware.hwStopsFinishes = _dalHardware.hwStopsFinishes
                 _hardware.hwStopsLabor = _dalHardware.hwStopsLabor
                 _hardware.hwThruBolt = _dalHardware.hwThruBolt
-                _hardware.hwULLabel = _dalHardware.hwULLabel
+                _hardware.hwULLabel = Flag(_dalHardware.hwULLabel)
 
                 If pMode = 0 Then
                     ' pSqlceID is passed as is here, without the Long.Parse used for frame and
@@ -1180,7 +1185,7 @@ n:
 #End Region
 #Region " DrywallCost Table "
     ''' <summary>
-    ''' Syncs every drywall cost by AssosiacId. It copies one Cost through CDec, and the matched key
+    ''' Syncs every drywall cost by AssosiacId. It copies MaterialCost as the one Cost, and the matched key
     ''' property is DrywallCostID.
     ''' </summary>
     Private Shared Function SyncDryWallCost() As Integer
@@ -1197,7 +1202,7 @@ n:
         For Each dr As DataRow In _dataTable.Rows
             _tblDrywallCost = CysaTro.Controller.tblDrywallCostController.GetByAssosiacId(dr("AssosiacId").ToString)
             _drywallcost.Description = CStr(dr("Description"))
-            _drywallcost.Cost = CDec(dr("Cost"))
+            _drywallcost.Cost = CDec(dr("MaterialCost"))
             Dim drywallcostguid As Guid = New Guid(dr("AssosiacId").ToString)
             _drywallcost.AssosiacId = drywallcostguid
 

@@ -21,8 +21,9 @@ Public Class frmFindDoor
                 ' Facility id and search data are set before the detail form is shown and bound,
                 ' so binding reads the found facility.
                 AppUtility.FacilityId = objFacility.FacilityId
-                SearchLoad.LoadData(objFacility.FacilityId)
+                ' Closing saves the current opening, so the found one is loaded after it.
                 Survey_Detail_Form.Close()
+                SearchLoad.LoadData(objFacility.FacilityId)
                 Survey_Detail_Form.Show()
                 Survey_Detail_Form.Bind_Data()
                 Me.Close()

@@ -1,9 +1,9 @@
 ''' <summary>
-''' Edits the support contact shown by the SupportInfo panels. Saving writes tblSupportInfo, and also
-''' dalSharedSupportInfo and its tblVersion row (read at login), which is where the panels take it from.
+''' Edits the support contact shown by the SupportInfo panels: saving writes the tblVersion row that login
+''' reads it from (dalSharedSupportInfo.Id) and the shared holder the panels show.
 ''' </summary>
 Public Class frmSupportInfoEdit
-    ''' <summary>Each name is a property of dalSupportInfo, dalVersion and dalSharedSupportInfo, edited in the box "txt" + name.</summary>
+    ''' <summary>Each name is a property of dalVersion and dalSharedSupportInfo, edited in the box "txt" + name.</summary>
     Private ReadOnly fields() As String = {"Address", "City", "State", "Zip", "BusinessPhone", "SupportPhone", "Web", "Email"}
 
     Private Sub frmSupportInfoEdit_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -19,26 +19,11 @@ Public Class frmSupportInfoEdit
     End Sub
 
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        Dim infoDA As New dalSupportInfoDA
-        Dim info As New dalSupportInfo
-        Dim versionDA As New dalVersionDA
         Dim version As New dalVersion
-        Dim dt As DataTable = infoDA.GetAll()
-        Dim saved As Integer
-        CopyFields(info)
-        If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
-            info.Id = dt.Rows(0)("Id")
-            info.AssosiacId = dt.Rows(0)("AssosiacId").ToString
-            saved = infoDA.Update(info)
-        Else
-            info.AssosiacId = Guid.NewGuid.ToString
-            saved = infoDA.Insert(info)
-        End If
-        If saved > 0 Then
+        version.versionid = dalSharedSupportInfo.Id
+        CopyFields(version)
+        If New dalVersionDA().UpdateSupportInfo(version) > 0 Then
             CopyFields(New dalSharedSupportInfo)
-            version.versionid = dalSharedSupportInfo.Id
-            CopyFields(version)
-            versionDA.UpdateSupportInfo(version)
             MsgBox("Data Saved Successfully.")
             Me.Close()
         End If

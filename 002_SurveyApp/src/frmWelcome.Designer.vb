@@ -33,6 +33,7 @@ Partial Class frmWelcome
         Me.btnSurveyForm = New System.Windows.Forms.Button
         Me.btnReportMainMenu = New System.Windows.Forms.Button
         Me.btnDynamicButtons = New System.Windows.Forms.Button
+        Me.btnTest = New System.Windows.Forms.Button
         Me.SuspendLayout()
         '
         'cmdFacilityInfo
@@ -138,6 +139,16 @@ Partial Class frmWelcome
         Me.btnDynamicButtons.UseVisualStyleBackColor = True
         Me.btnDynamicButtons.Visible = False
         '
+        'btnTest
+        '
+        Me.btnTest.Font = New System.Drawing.Font("Arial", 9.75!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.btnTest.Location = New System.Drawing.Point(184, 112)
+        Me.btnTest.Name = "btnTest"
+        Me.btnTest.Size = New System.Drawing.Size(197, 28)
+        Me.btnTest.TabIndex = 6
+        Me.btnTest.Text = "Sync"
+        Me.btnTest.UseVisualStyleBackColor = True
+        '
         'frmWelcome
         '
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
@@ -145,6 +156,7 @@ Partial Class frmWelcome
         Me.BackColor = System.Drawing.Color.FromArgb(CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer), CType(CType(224, Byte), Integer))
         Me.ClientSize = New System.Drawing.Size(594, 164)
         Me.Controls.Add(Me.btnDynamicButtons)
+        Me.Controls.Add(Me.btnTest)
         Me.Controls.Add(Me.btnReportMainMenu)
         Me.Controls.Add(Me.cmdFacilityInfo)
         Me.Controls.Add(Me.btnReports)
@@ -173,4 +185,5 @@ Partial Class frmWelcome
     Friend WithEvents btnSurveyForm As System.Windows.Forms.Button
     Friend WithEvents btnReportMainMenu As System.Windows.Forms.Button
     Friend WithEvents btnDynamicButtons As System.Windows.Forms.Button
+    Friend WithEvents btnTest As System.Windows.Forms.Button
 End Class

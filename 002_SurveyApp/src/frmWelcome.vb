@@ -67,7 +67,7 @@ Public Class frmWelcome
 
     End Sub
 
-    Private Sub btnTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnTest_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnTest.Click
         Dim frmSync As New Syncprocess
         frmSync.ShowDialog()
     End Sub
@@ -82,7 +82,7 @@ Public Class frmWelcome
     ''' Closing the menu ends the whole application, including any other forms still open.
     ''' </summary>
     Private Sub frmWelcome_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Application.Exit()
+        If e.CloseReason <> CloseReason.ApplicationExitCall Then Application.Exit()
 
     End Sub
 

@@ -9,10 +9,12 @@ Public Module Ui
     ''' returns the DialogResult that closes it (None leaves it open). Without answer, each one is closed with OK.</summary>
     Public Sub Run(action As Action, Optional answer As Func(Of Form, DialogResult) = Nothing)
         Dim t As New Timer With {.Interval = 50}
+        Dim seen As New List(Of Form)
         AddHandler t.Tick, Sub()
                                For Each f In Application.OpenForms.Cast(Of Form).ToList()
                                    If Not f.Modal OrElse Not f.Visible OrElse f.Tag Is t Then Continue For
                                    f.Tag = t
+                                   seen.Add(f)
                                    Dim text = MessageText(f)
                                    If text IsNot Nothing Then Messages.Add(text)
                                    Dim r = If(answer Is Nothing, DialogResult.OK, answer(f))
@@ -25,6 +27,8 @@ Public Module Ui
         Finally
             t.Stop()
             t.Dispose()
+            ' Mono keeps a closed dialog's owner and lays that owner out when finalizing the dialog (a crash once its fonts are gone).
+            seen.ForEach(Sub(f) f.Owner = Nothing)
         End Try
     End Sub
 
@@ -46,12 +50,14 @@ Public Module Ui
 
     ''' <summary>Closes every open form and drops the program's default form instances and messages.</summary>
     Public Sub Reset()
+        Dim forms = SurveyApp.My.MyProject.Forms
+        ' Closed dialogs stay hidden, not disposed; Mono would finalize them against their disposed owner and crash the run.
+        For Each fld In forms.GetType().GetFields(BindingFlags.Public Or BindingFlags.Instance).Where(Function(x) x.Name.StartsWith("m_"))
+            CType(fld.GetValue(forms), Form)?.Dispose()
+            fld.SetValue(forms, Nothing)
+        Next
         For Each f In Application.OpenForms.Cast(Of Form).ToList()
             f.Dispose()
-        Next
-        Dim forms = SurveyApp.My.MyProject.Forms
-        For Each fld In forms.GetType().GetFields(BindingFlags.Public Or BindingFlags.Instance).Where(Function(x) x.Name.StartsWith("m_"))
-            fld.SetValue(forms, Nothing)
         Next
         Messages.Clear()
         Application.DoEvents()
