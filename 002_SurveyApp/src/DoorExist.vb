@@ -184,13 +184,13 @@ Public Class DoorExist
                             oFacilityInfo.FacilityCode = Me.txtFacility.Text
                             objFacilityInfoDA.Insert(oFacilityInfo)
                         End If
-                        ' The detail form is loaded for the new FacilityId and bound, then shown, so its Shown
-                        ' handler (run within Show on Mono) sees the new opening. Only this path also closes Search_Records.
+                        ' The detail form is shown, then loaded for the new FacilityId and bound.
+                        ' Only this path also closes Search_Records.
+                        Survey_Detail_Form.Show()
                         SearchLoad.ClearAll()
                         SearchLoad.LoadData(objFacilityNew.FacilityId)
                         Survey_Detail_Form.ClearFormValues()
                         Survey_Detail_Form.Bind_Data()
-                        Survey_Detail_Form.Show()
                         Search_Records.Close()
                         Me.Close()
                     End If
@@ -428,6 +428,7 @@ Public Class DoorExist
                                         objHWDA.Insert(objHW)
                                     End If
 
+                                    ' Shown last: Mono raises Shown (the typical prompts) within Show, so it must see the new opening.
                                     Survey_Detail_Form.Close()
                                     Survey_Detail_Form.ClearFormValues()
                                     SearchLoad.LoadData(objFacilityExist.FacilityId)
