@@ -263,4 +263,16 @@ Public Class AppUtility
     End Enum
 #End Region
 
+    ''' <summary>
+    ''' Adds one button per row of dt to panel, captioned from textColumn, with the row's AssosiacId as its Tag.
+    ''' Nothing adds no button.
+    ''' </summary>
+    Public Shared Sub AddChoiceButtons(ByVal panel As Control, ByVal dt As DataTable, ByVal textColumn As String, ByVal onClick As EventHandler)
+        If IsNothing(dt) Then Exit Sub
+        For Each row As DataRow In dt.Rows
+            Dim btn As New Button With {.Text = row(textColumn).ToString(), .Tag = row("AssosiacId").ToString(), .AutoSize = True}
+            AddHandler btn.Click, onClick
+            panel.Controls.Add(btn)
+        Next
+    End Sub
 End Class

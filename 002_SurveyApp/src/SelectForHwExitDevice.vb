@@ -5,12 +5,7 @@ Public Class SelectForHwExitDevice
     ''' </summary>
     Private Sub SelectForHwExitDevice_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Dim dt As DataTable = New dalItemDA().GetAllByItemType(8)
-        If IsNothing(dt) Then Exit Sub
-        For Each row As DataRow In dt.Rows
-            Dim btn As New Button With {.Text = row("itemDescription").ToString(), .Tag = row("AssosiacId").ToString(), .AutoSize = True}
-            AddHandler btn.Click, AddressOf btnChoice_Click
-            flpChoices.Controls.Add(btn)
-        Next
+        AppUtility.AddChoiceButtons(flpChoices, dt, "itemDescription", AddressOf btnChoice_Click)
     End Sub
 
     Private Sub btnChoice_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
