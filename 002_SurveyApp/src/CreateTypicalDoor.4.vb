@@ -453,21 +453,12 @@ Partial Public Class CreateTypicalDoor
         dalHardwareShared.hwFirePen = HrdPin.Text
         dalHardwareShared.hwULLabel = HrdULLabel.Text
         dalHardwareShared.hwThruBolt = HrdThrubolts.SelectedValue
-        Dim saved As Integer = New dalFacilityDA().Update(FromShared(Of dalFacility)(GetType(dalFacilityShared))) + _
-            New dalFrameDA().Update(FromShared(Of dalFrame)(GetType(dalFrameShared))) + _
-            New dalDoorDA().Update(FromShared(Of dalDoor)(GetType(dalDoorShared))) + _
-            New dalHardwareDA().Update(FromShared(Of dalHardware)(GetType(dalHardwareShared)))
+        Dim saved As Integer = New dalFacilityDA().Update(FromShared(GetType(dalFacilityShared), New dalFacility)) + _
+            New dalFrameDA().Update(FromShared(GetType(dalFrameShared), New dalFrame)) + _
+            New dalDoorDA().Update(FromShared(GetType(dalDoorShared), New dalDoor)) + _
+            New dalHardwareDA().Update(FromShared(GetType(dalHardwareShared), New dalHardware))
         If saved < 4 Then Throw New ApplicationException("The typical opening could not be saved.")
     End Sub
-
-    ''' <summary>A new record whose properties hold the like-named shared properties of the holder.</summary>
-    Private Shared Function FromShared(Of T As New)(ByVal holder As Type) As T
-        Dim record As New T
-        For Each p As Reflection.PropertyInfo In GetType(T).GetProperties()
-            p.SetValue(record, holder.GetProperty(p.Name).GetValue(Nothing, Nothing), Nothing)
-        Next
-        Return record
-    End Function
 
     Private Sub CreateTypicalDoor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Bind_Data()

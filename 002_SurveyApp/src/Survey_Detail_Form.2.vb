@@ -174,15 +174,4 @@ Partial Public Class Survey_Detail_Form
         Return 0
     End Function
 
-    ''' <summary>
-    ''' Copies every shared property of a holder into the same-named property of the row object;
-    ''' the names match one to one, as SearchLoad's copies show.
-    ''' </summary>
-    Private Function FromShared(ByVal pHolder As Type, ByVal pRow As Object) As Object
-        For Each p As Reflection.PropertyInfo In pHolder.GetProperties(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
-            pRow.GetType().GetProperty(p.Name).SetValue(pRow, p.GetValue(Nothing, Nothing), Nothing)
-        Next
-        Return pRow
-    End Function
-
 End Class

@@ -154,4 +154,15 @@ Public Class dalUtility
     End Sub
 
 #End Region
+
+    ''' <summary>
+    ''' Copies every shared property of a holder into the same-named property of the row object;
+    ''' the names match one to one, as SearchLoad's copies show.
+    ''' </summary>
+    Public Shared Function FromShared(ByVal pHolder As Type, ByVal pRow As Object) As Object
+        For Each p As Reflection.PropertyInfo In pHolder.GetProperties(Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static)
+            pRow.GetType().GetProperty(p.Name).SetValue(pRow, p.GetValue(Nothing, Nothing), Nothing)
+        Next
+        Return pRow
+    End Function
 End Class
