@@ -275,4 +275,15 @@ Public Class AppUtility
             panel.Controls.Add(btn)
         Next
     End Sub
+
+    ''' <summary>
+    ''' The cost a box shows, for a holder that holds a cost: the quantity handlers change only the
+    ''' boxes. A holder that its handler cleared (None, Comp) stays Nothing.
+    ''' </summary>
+    Public Shared Function ShownCost(ByVal pHeld As String, ByVal pBox As TextBox) As String
+        If IsNothing(pHeld) Then
+            Return Nothing
+        End If
+        Return pBox.Text
+    End Function
 End Class

@@ -388,53 +388,118 @@ Partial Public Class CreateTypicalDoor
 
 #Region " Handle Closer and Lock "
     ''' <summary>
-    ''' "None" or "N/A" clears and hides the closer entries; any other closer shows its finishes and is
-    ''' stored, priced by its Adj/Replace answer.
+    ''' As the survey's closer handler: the item costs load when closerCompl is on Replace (index 1),
+    ''' any other answer zeroes them. "None" or "N/A" clears and hides the closer entries.
     ''' </summary>
     Private Sub hrdCloser_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdCloser.SelectedIndexChanged
-        If hrdCloser.Text = "None" Or hrdCloser.Text = "N/A" Then
-            pnlCloserFinishes.Visible = False
-            pnlCloserCost.Visible = False
-            pnlCloserAdjustment.Visible = False
-            cmbCloserQty.Visible = False
-            dalHardwareShared.hwCloserCompliance = Nothing
-            dalHardwareShared.hwCloserCompl = Nothing
-            dalHardwareShared.hwCloserAdjustment = Nothing
-            dalHardwareShared.hwCloserFinishes = Nothing
-            dalHardwareShared.hwCloserCost = Nothing
-            dalHardwareShared.hwCloserLabor = Nothing
-            SetHwCloserNone()
-        Else
-            pnlCloserFinishes.Visible = True
-            If formLoaded Then cmbCloserCompliance.Visible = True
-        End If
-        If Not IsNothing(hrdCloser.SelectedValue) Then dalHardwareShared.hwCloserAdj = hrdCloser.SelectedValue.ToString
-        closerCompl_SelectedIndexChanged(Nothing, Nothing)
+        Dim tmpHrdItem As New dalItem
+        Try
+            If closerCompl.SelectedIndex = 1 Then
+                tmpHrdItem = _ItemDA.GetByAssosiacId(CStr(hrdCloser.SelectedValue))
+                If Not IsNothing(tmpHrdItem) Then
+                    txtCloserCost.Text = tmpHrdItem.itemMaterialCost
+                    txtCloserLabor.Text = tmpHrdItem.itemLaborCost
+                End If
+            Else
+                txtCloserCost.Text = CStr(0)
+                txtCloserLabor.Text = CStr(0)
+                pnlCloserCost.Visible = False
+            End If
+            If hrdCloser.Text = "None" Or hrdCloser.Text = "N/A" Then
+                pnlCloserCost.Visible = False
+                pnlCloserFinishes.Visible = False
+                pnlCloserAdjustment.Visible = False
+                cmbCloserQty.Visible = False
+                dalHardwareShared.hwCloserAdjustment = Nothing
+                dalHardwareShared.hwCloserCompliance = Nothing
+                dalHardwareShared.hwCloserCompl = Nothing
+                dalHardwareShared.hwCloserFinishes = Nothing
+                dalHardwareShared.hwCloserLabor = Nothing
+                dalHardwareShared.hwCloserCost = Nothing
+                SetHwCloserNone()
+            Else
+                pnlCloserCost.Visible = False
+                pnlCloserFinishes.Visible = True
+                If formLoaded Then
+                    cmbCloserCompliance.Visible = True
+                End If
+            End If
+            If Not IsNothing(hrdCloser.SelectedValue) Then
+                dalHardwareShared.hwCloserAdj = hrdCloser.SelectedValue.ToString
+                dalHardwareShared.hwCloserLabor = txtCloserLabor.Text
+                dalHardwareShared.hwCloserCost = txtCloserCost.Text
+            End If
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        End Try
     End Sub
 
     ''' <summary>
-    ''' A lock and an exit device exclude each other, so a lock sets the device to "None". "None" or no
-    ''' lock clears and hides the lock entries.
+    ''' As the survey's lock handler: a lock and an exit device exclude each other, so a lock clears
+    ''' the device and sets it to "None". "None" or no lock clears and hides the lock entries.
     ''' </summary>
     Private Sub hrdRepairLock_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdRepairLock.SelectedIndexChanged
-        If UCase(hrdRepairLock.Text) = "NONE" Or hrdRepairLock.Text = String.Empty Then
-            pnlLockFinishes.Visible = False
-            pnlLockCost.Visible = False
-            pnlLockAdjustment.Visible = False
-            dalHardwareShared.hwLockCompliance = Nothing
-            dalHardwareShared.hwLocksCompl = Nothing
-            dalHardwareShared.hwLocksAdjustment = Nothing
-            dalHardwareShared.hwLocksFinishes = Nothing
-            dalHardwareShared.hwLocksCost = Nothing
-            dalHardwareShared.hwLocksLabor = Nothing
-            SetHwLocksNone()
-        Else
-            hrdDevice.Text = "None"
-            pnlLockFinishes.Visible = True
-            If formLoaded Then cmbLockCompliance.Visible = True
-        End If
-        If Not IsNothing(hrdRepairLock.SelectedValue) Then dalHardwareShared.hwLocksAdj = hrdRepairLock.SelectedValue.ToString
-        lockCompl_SelectedIndexChanged(Nothing, Nothing)
+        Dim tmpHrdItem As New dalItem
+        Try
+            If UCase(hrdRepairLock.Text) = "NONE" Or hrdRepairLock.Text = String.Empty Then
+                pnlHwExitDevice.Visible = True
+                pnlHWExitDeviceFinishes.Visible = True
+                pnlLockFinishes.Visible = False
+                pnlLockCost.Visible = False
+                pnlLockAdjustment.Visible = False
+                repairlockLabor.Text = CStr(0)
+                repairlockCost.Text = CStr(0)
+                lockCompl.Text = String.Empty
+                If Not IsNothing(hrdRepairLock.SelectedValue) Then
+                    dalHardwareShared.hwLocksAdj = hrdRepairLock.SelectedValue.ToString
+                End If
+                dalHardwareShared.hwLocksFinishes = Nothing
+                dalHardwareShared.hwLockCompliance = Nothing
+                dalHardwareShared.hwLocksCompl = Nothing
+                dalHardwareShared.hwLocksAdjustment = Nothing
+                dalHardwareShared.hwLocksLabor = Nothing
+                dalHardwareShared.hwLocksCost = Nothing
+                SetHwLocksNone()
+            Else
+                pnlHwExitDevice.Visible = True
+                pnlHWExitDeviceCost.Visible = False
+                If hrdDevice.Text = String.Empty Then
+                    pnlHWExitDeviceFinishes.Visible = True
+                Else
+                    pnlHWExitDeviceFinishes.Visible = False
+                End If
+                pnlExitDeviceAdjustment.Visible = False
+                cmbExitDeviceQty.Visible = False
+                dalHardwareShared.hwExitDeviceFinishes = Nothing
+                dalHardwareShared.hwExitDeviceCompliance = Nothing
+                dalHardwareShared.hwExitDeviceCompl = Nothing
+                dalHardwareShared.hwExitDeviceAdjustment = Nothing
+                dalHardwareShared.hwExitDeviceCost = Nothing
+                dalHardwareShared.hwExitDeviceLabor = Nothing
+                SetExitDeviceNone()
+                hrdDevice.Text = "None"
+                pnlLockFinishes.Visible = True
+                pnlLockCost.Visible = False
+                If lockCompl.SelectedIndex = 1 Then
+                    pnlLockCost.Visible = True
+                    tmpHrdItem = _ItemDA.GetByAssosiacId(CStr(hrdRepairLock.SelectedValue))
+                    If Not IsNothing(tmpHrdItem) Then
+                        repairlockCost.Text = tmpHrdItem.itemMaterialCost
+                        repairlockLabor.Text = tmpHrdItem.itemLaborCost
+                    End If
+                End If
+                If formLoaded Then
+                    cmbLockCompliance.Visible = True
+                End If
+                If Not IsNothing(hrdRepairLock.SelectedValue) Then
+                    dalHardwareShared.hwLocksAdj = hrdRepairLock.SelectedValue.ToString
+                    dalHardwareShared.hwLocksCost = repairlockCost.Text
+                    dalHardwareShared.hwLocksLabor = repairlockLabor.Text
+                End If
+            End If
+        Catch
+            MsgBox(CStr(Err.Number) & " " & Err.Description)
+        End Try
     End Sub
 #End Region
 

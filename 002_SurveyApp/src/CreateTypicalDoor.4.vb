@@ -437,8 +437,8 @@ Partial Public Class CreateTypicalDoor
     ''' <summary>
     ''' Saves the typical opening: the dal*Shared holders go to its tblFacility, tblFrame, tblDoor and
     ''' tblHardware rows, made when it was created and keyed by the ids SearchLoad.LoadData set. The
-    ''' answers no handler copies into the holders are read from their combos first. Throws when a row
-    ''' was not written, so callers do not report a save.
+    ''' answers no handler copies into the holders are read from their combos first, and the costs from
+    ''' the boxes that show them. Throws when a row was not written, so callers do not report a save.
     ''' </summary>
     Public Sub SaveData()
         dalFrameShared.frmTransom = frmTrans.SelectedIndex = 0
@@ -453,6 +453,22 @@ Partial Public Class CreateTypicalDoor
         dalHardwareShared.hwFirePen = HrdPin.Text
         dalHardwareShared.hwULLabel = HrdULLabel.Text
         dalHardwareShared.hwThruBolt = HrdThrubolts.SelectedValue
+        dalDoorShared.drDamageMaterial = drDmgMaterialCost.Text
+        dalDoorShared.drDamageLabor = drDmgLaborCost.Text
+        dalDoorShared.drExUnderCutMaterial = drBtmMaterialCost.Text
+        dalDoorShared.drExUnderCutLabor = drBtmLaborCost.Text
+        dalHardwareShared.hwHingeCost = ShownCost(dalHardwareShared.hwHingeCost, txtHingeCost)
+        dalHardwareShared.hwHingeLabor = ShownCost(dalHardwareShared.hwHingeLabor, hingeLabor)
+        dalHardwareShared.hwCloserCost = ShownCost(dalHardwareShared.hwCloserCost, txtCloserCost)
+        dalHardwareShared.hwCloserLabor = ShownCost(dalHardwareShared.hwCloserLabor, txtCloserLabor)
+        dalHardwareShared.hwLocksCost = ShownCost(dalHardwareShared.hwLocksCost, repairlockCost)
+        dalHardwareShared.hwLocksLabor = ShownCost(dalHardwareShared.hwLocksLabor, repairlockLabor)
+        dalHardwareShared.hwProtectionCost = ShownCost(dalHardwareShared.hwProtectionCost, protectionCost)
+        dalHardwareShared.hwProtectionLabor = ShownCost(dalHardwareShared.hwProtectionLabor, protectionLabor)
+        dalHardwareShared.hwStopsCost = ShownCost(dalHardwareShared.hwStopsCost, hrdstopCost)
+        dalHardwareShared.hwStopsLabor = ShownCost(dalHardwareShared.hwStopsLabor, hrdstopLabor)
+        dalHardwareShared.hwDrBottomCost = ShownCost(dalHardwareShared.hwDrBottomCost, hrdDrBtmCost)
+        dalHardwareShared.hwDrBottomLabor = ShownCost(dalHardwareShared.hwDrBottomLabor, hrdDrBtmLabor)
         Dim saved As Integer = New dalFacilityDA().Update(FromShared(GetType(dalFacilityShared), New dalFacility)) + _
             New dalFrameDA().Update(FromShared(GetType(dalFrameShared), New dalFrame)) + _
             New dalDoorDA().Update(FromShared(GetType(dalDoorShared), New dalDoor)) + _

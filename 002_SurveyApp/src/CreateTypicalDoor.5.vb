@@ -385,15 +385,15 @@ Partial Public Class CreateTypicalDoor
                             pnlExcessiveUnercutQty.Visible = True
 
 
-                            ' Only a "Door Bottom" entry uses a quantity. The shown unit costs
-                            ' come from the catalog, but the total uses the costs stored on the
-                            ' record. For example, quantity 3 with stored material 20 and labor 10
-                            ' gives "Total :  90".
+                            ' Only a "Door Bottom" entry uses a quantity. The shown costs come
+                            ' from the catalog, but the total uses the costs stored on the record,
+                            ' which already count the quantity. For example, quantity 3 with stored
+                            ' material 60 and labor 30 gives "Total :  90".
                             If (dalDoorShared.drExcessiveUndercutQty > 0) Then
                                 drBtmMaterialCost.Text = DoorBtmDM.MaterialCost * dalDoorShared.drExcessiveUndercutQty
                                 drBtmLaborCost.Text = DoorBtmDM.LaborCost * dalDoorShared.drExcessiveUndercutQty
 
-                                drBtmTotalCost.Text = "Total :  " & Integer.Parse(dalDoorShared.drExUnderCutMaterial) * dalDoorShared.drExcessiveUndercutQty + Integer.Parse(dalDoorShared.drExUnderCutLabor) * dalDoorShared.drExcessiveUndercutQty
+                                drBtmTotalCost.Text = "Total :  " & Integer.Parse(dalDoorShared.drExUnderCutMaterial) + Integer.Parse(dalDoorShared.drExUnderCutLabor)
                             Else
                                 drBtmMaterialCost.Text = DoorBtmDM.MaterialCost
                                 drBtmLaborCost.Text = DoorBtmDM.LaborCost
@@ -508,28 +508,76 @@ Partial Public Class CreateTypicalDoor
     End Sub
 
     ''' <summary>
-    ''' Yes opens the damage item. Replace prices a new door from its material, per leaf by the leaf
-    ''' quantity for Pair and Dual Egress; it and No drop the damage item.
+    ''' As the survey's damage handler: Yes asks for a damage item; Replace prices a new door from its
+    ''' material, Single and Dutch as one leaf and Pair and Dual Egress by the leaf quantity, and
+    ''' drops the damage item; any other answer hides the damage panels and clears the damage values.
     ''' </summary>
     Private Sub drDamage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drDamage.SelectedIndexChanged
-        If drDamage.SelectedIndex = -1 Then Exit Sub
-        Dim answer As String = drDamage.SelectedItem.ToString()
-        Dim leaves As Boolean = frmType.Text = "Pair" Or frmType.Text = "Dual Egress"
-        dalDoorShared.drDamageDescr = answer
-        pnlDoorDamage.Visible = answer = "Yes"
-        pnlDoorDamageCost.Visible = answer = "Replace"
-        pnlDoorReplaceQty.Visible = answer = "Replace" And leaves
-        If answer = "Yes" Then Exit Sub
-        DoorDmgDescription.SelectedIndex = -1
-        dalDoorShared.drDamageItem = Nothing
-        Dim mat As dalDoorMaterial = Nothing
-        If answer = "Replace" And Not String.IsNullOrEmpty(dalDoorShared.drMaterial) Then mat = New dalDoorMaterialDA().GetByAssosiacId(dalDoorShared.drMaterial)
-        Dim qty As Integer = If(leaves, Math.Max(dalDoorShared.drReplaceLeafQty, 1), 1)
-        drDmgMaterialCost.Text = If(IsNothing(mat), String.Empty, (mat.MaterialCost * qty).ToString())
-        drDmgLaborCost.Text = If(IsNothing(mat), String.Empty, (mat.LaborCost * qty).ToString())
-        drDmgTotalCost.Text = If(IsNothing(mat), String.Empty, "Total :  " & ((mat.MaterialCost + mat.LaborCost) * qty).ToString())
-        dalDoorShared.drDamageMaterial = drDmgMaterialCost.Text
-        dalDoorShared.drDamageLabor = drDmgLaborCost.Text
+        Try
+            If Not IsNothing(drDamage.SelectedItem) Then
+                If drDamage.SelectedItem = "Yes" Then
+                    pnlDoorDamageCost.Visible = False
+                    pnlDoorReplaceQty.Visible = False
+                    pnlDoorDamage.Visible = True
+                ElseIf drDamage.SelectedItem = "Replace" Then
+                    pnlDoorDamage.Visible = False
+                    pnlDoorDamageCost.Visible = True
+                    PnlDoorRow5Description.Visible = False
+                    pnlDoorRow5Cost.Visible = False
+                    If Not IsNothing(dalDoorShared.drMaterial) And Not (dalDoorShared.drMaterial = String.Empty) Then
+                        Dim dd As New dalDoorMaterial
+                        Dim dda As New dalDoorMaterialDA
+                        dd = dda.GetByAssosiacId(dalDoorShared.drMaterial)
+                        If Not IsNothing(dd) Then
+                            If frmType.Text.Equals("Single") Or frmType.Text.Equals("Dutch") Then
+                                drDmgMaterialCost.Text = dd.MaterialCost
+                                drDmgLaborCost.Text = dd.LaborCost
+                                drDmgTotalCost.Text = "Total :  " & (dd.MaterialCost + dd.LaborCost).ToString()
+                                dalDoorShared.drDamageMaterial = drDmgMaterialCost.Text
+                                dalDoorShared.drDamageLabor = drDmgLaborCost.Text
+                            ElseIf frmType.Text.Equals("Pair") Or frmType.Text.Equals("Dual Egress") Then
+                                If dalDoorShared.drReplaceLeafQty > 0 Then
+                                    drDmgMaterialCost.Text = (dalDoorShared.drReplaceLeafQty * dd.MaterialCost)
+                                    drDmgLaborCost.Text = (dalDoorShared.drReplaceLeafQty * dd.LaborCost)
+                                    drDmgTotalCost.Text = "Total :  " & (dalDoorShared.drReplaceLeafQty * (dd.MaterialCost + dd.LaborCost)).ToString()
+                                Else
+                                    drDmgMaterialCost.Text = dd.MaterialCost
+                                    drDmgLaborCost.Text = dd.LaborCost
+                                    drDmgTotalCost.Text = "Total :  " & (dd.MaterialCost + dd.LaborCost).ToString()
+                                End If
+                            End If
+                            If frmType.Text = "Pair" Or frmType.Text = "Dual Egress" Then
+                                pnlDoorReplaceQty.Visible = True
+                            Else
+                                pnlDoorReplaceQty.Visible = False
+                            End If
+                        Else
+                            drDmgMaterialCost.Text = String.Empty
+                            drDmgLaborCost.Text = String.Empty
+                            drDmgTotalCost.Text = String.Empty
+                        End If
+                    Else
+                        drDmgTotalCost.Text = String.Empty
+                    End If
+                    DoorDmgDescription.Text = String.Empty
+                    dalDoorShared.drDamageItem = Nothing
+                    DoorDmgDescription.SelectedIndex = -1
+                Else
+                    pnlDoorReplaceQty.Visible = False
+                    pnlDoorDamage.Visible = False
+                    pnlDoorDamageCost.Visible = False
+                    dalDoorShared.drDamageItem = Nothing
+                    dalDoorShared.drDamageLabor = Nothing
+                    dalDoorShared.drDamageMaterial = Nothing
+                    DoorDmgDescription.Text = String.Empty
+                    drDmgMaterialCost.Text = String.Empty
+                    drDmgLaborCost.Text = String.Empty
+                End If
+                dalDoorShared.drDamageDescr = drDamage.SelectedItem.ToString()
+            End If
+        Catch ex As Exception
+            MsgBox(Err.Number & Err.Description)
+        End Try
     End Sub
 
     ''' <summary>Shows the cost of the chosen door damage; a "Door Bottom" counts by the undercut quantity.</summary>

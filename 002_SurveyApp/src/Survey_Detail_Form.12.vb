@@ -424,7 +424,8 @@ Partial Public Class Survey_Detail_Form
                     _doorMatetrial = _doorMaterialDA.GetByAssosiacId(dalDoorShared.drMaterial)
                     If Not (IsNothing(_doorMatetrial)) Then
                         ' Single and Dutch are priced as one leaf whatever the quantity. Only this
-                        ' branch copies the costs into dalDoorShared.
+                        ' branch copies the costs into dalDoorShared; SaveData takes the others
+                        ' from the boxes.
                         If (frmType.Text.Equals("Single") Or frmType.Text.Equals("Dutch")) Then
                             drDmgMaterialCost.Text = _doorMatetrial.MaterialCost
                             drDmgLaborCost.Text = _doorMatetrial.LaborCost

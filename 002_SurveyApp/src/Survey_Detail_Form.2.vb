@@ -140,7 +140,7 @@ Partial Public Class Survey_Detail_Form
     ''' <summary>
     ''' Writes the current opening's tblFacility, tblFrame, tblDoor and tblHardware rows from the
     ''' shared holders (the reverse of SearchLoad.LoadData). The answers no handler copies into the
-    ''' holders are read from their combos first.
+    ''' holders are read from their combos first, and the costs from the boxes that show them.
     ''' </summary>
     Public Sub SaveData()
         Try
@@ -156,6 +156,22 @@ Partial Public Class Survey_Detail_Form
             dalHardwareShared.hwFirePen = HrdPin.SelectedItem
             dalHardwareShared.hwULLabel = HrdULLabel.SelectedItem
             dalHardwareShared.hwThruBolt = HrdThrubolts.SelectedValue
+            dalDoorShared.drDamageMaterial = drDmgMaterialCost.Text
+            dalDoorShared.drDamageLabor = drDmgLaborCost.Text
+            dalDoorShared.drExUnderCutMaterial = drBtmMaterialCost.Text
+            dalDoorShared.drExUnderCutLabor = drBtmLaborCost.Text
+            dalHardwareShared.hwHingeCost = ShownCost(dalHardwareShared.hwHingeCost, txtHingeCost)
+            dalHardwareShared.hwHingeLabor = ShownCost(dalHardwareShared.hwHingeLabor, hingeLabor)
+            dalHardwareShared.hwCloserCost = ShownCost(dalHardwareShared.hwCloserCost, txtCloserCost)
+            dalHardwareShared.hwCloserLabor = ShownCost(dalHardwareShared.hwCloserLabor, txtCloserLabor)
+            dalHardwareShared.hwLocksCost = ShownCost(dalHardwareShared.hwLocksCost, repairlockCost)
+            dalHardwareShared.hwLocksLabor = ShownCost(dalHardwareShared.hwLocksLabor, repairlockLabor)
+            dalHardwareShared.hwProtectionCost = ShownCost(dalHardwareShared.hwProtectionCost, protectionCost)
+            dalHardwareShared.hwProtectionLabor = ShownCost(dalHardwareShared.hwProtectionLabor, protectionLabor)
+            dalHardwareShared.hwStopsCost = ShownCost(dalHardwareShared.hwStopsCost, hrdstopCost)
+            dalHardwareShared.hwStopsLabor = ShownCost(dalHardwareShared.hwStopsLabor, hrdstopLabor)
+            dalHardwareShared.hwDrBottomCost = ShownCost(dalHardwareShared.hwDrBottomCost, hrdDrBtmCost)
+            dalHardwareShared.hwDrBottomLabor = ShownCost(dalHardwareShared.hwDrBottomLabor, hrdDrBtmLabor)
             SaveFacility()
             Call New dalFrameDA().Update(FromShared(GetType(dalFrameShared), New dalFrame))
             Call New dalDoorDA().Update(FromShared(GetType(dalDoorShared), New dalDoor))

@@ -59,8 +59,8 @@ Partial Public Class Survey_Detail_Form
                                 ' With material 40 and labour 25 this reads "Total :  65".
                                 drDmgTotalCost.Text = "Total :  " & (dd.MaterialCost + dd.LaborCost).ToString()
                                 ' Only the Single and Dutch branch copies the damage costs into
-                                ' dalDoorShared; the Pair and Dual Egress branch fills the boxes
-                                ' alone.
+                                ' dalDoorShared here; SaveData takes the Pair and Dual Egress
+                                ' costs from the boxes.
                                 dalDoorShared.drDamageMaterial = drDmgMaterialCost.Text
                                 dalDoorShared.drDamageLabor = drDmgLaborCost.Text
                             ElseIf frmType.Text.Equals("Pair") Or frmType.Text.Equals("Dual Egress") Then

@@ -55,13 +55,17 @@ Public Class SurveyTests
         Press(f, "Next >")
         Pick(f.hrdCloser, "Closure") : Pick(f.cmbCloserCompliance, "Non Comp") : Pick(f.closerCompl, "Replace")
         Assert.Equal({"260", "120"}, {f.txtCloserCost.Text, f.txtCloserLabor.Text})
+        Pick(f.HrdHinge, "Butt Hinge 4.5x4.5") : Pick(f.cmbHingeCompliance, "Non Comp") : Pick(f.hingeCompl, "Replace") : Pick(f.cmbHingeQty, "3")
+        Assert.Equal({"54", "75"}, {f.txtHingeCost.Text, f.hingeLabor.Text})
         Press(f, "< Back")
         Assert.Equal(1, f.WizardControl1.CurrentStepIndex)
         Press(f, "Next >")
         Assert.NotEqual(id, NextDoor(f))
         Assert.Equal("13", f.txtDoor.Text)
-        Assert.Equal("260", New dalHardwareDA().GetByFacility(id).hwCloserCost)
-        Assert.Equal("Wood", New dalDoorMaterialDA().GetByAssosiacId(New dalDoorDA().GetByFacility(id).drMaterial).Description)
+        Dim hw = New dalHardwareDA().GetByFacility(id)
+        Assert.Equal({"260", "54", "75"}, {hw.hwCloserCost, hw.hwHingeCost, hw.hwHingeLabor})
+        Dim dr = New dalDoorDA().GetByFacility(id)
+        Assert.Equal({"Wood", "10", "15"}, {New dalDoorMaterialDA().GetByAssosiacId(dr.drMaterial).Description, dr.drDamageMaterial, dr.drDamageLabor})
     End Sub
 
     <Fact>

@@ -81,11 +81,13 @@ Public Class TypicalDoorTests
                    Pick(f.drMater, "Wood") : Pick(f.drDamage, "Yes") : Pick(f.DoorDmgDescription, "30-45 min")
                    Press(f, "Next >")
                    Pick(f.hrdCloser, "Closure") : Pick(f.cmbCloserCompliance, "Non Comp") : Pick(f.closerCompl, "Replace")
+                   Pick(f.HrdHinge, "Butt Hinge 4.5x4.5") : Pick(f.cmbHingeCompliance, "Non Comp") : Pick(f.hingeCompl, "Replace") : Pick(f.cmbHingeQty, "3")
                End Sub)
-        Assert.Equal({"20", "30", "260"}, {f.frmDmgMaterialCost.Text, f.drDmgMaterialCost.Text, f.txtCloserCost.Text})
+        Assert.Equal({"20", "30", "260", "54"}, {f.frmDmgMaterialCost.Text, f.drDmgMaterialCost.Text, f.txtCloserCost.Text, f.txtHingeCost.Text})
         Ui.Run(Sub() Ui.Click(f.btnSaveAsTypical))
         Assert.True(Ui.VisibleFlag(f.lblStatus))
-        Assert.Equal({"20", "260"}, {New dalFrameDA().GetByFacility(id).frmDamageMaterial, New dalHardwareDA().GetByFacility(id).hwCloserCost})
+        Assert.Equal({"20", "30", "260", "54"}, {New dalFrameDA().GetByFacility(id).frmDamageMaterial, New dalDoorDA().GetByFacility(id).drDamageMaterial,
+                     New dalHardwareDA().GetByFacility(id).hwCloserCost, New dalHardwareDA().GetByFacility(id).hwHingeCost})
         Ui.Run(Sub() Ui.Click(f.btnClose))
         Dim g = OpenFromSearch()
         Assert.Equal({"Single", "15-30 min", "Wood", "30-45 min", "Closure", "Replace", "260"},
