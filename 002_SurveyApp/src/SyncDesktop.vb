@@ -77,6 +77,8 @@ Public Class SyncDesktop
                 ' added to this copy must be set here too, or it keeps the value from the previous
                 ' facility.
                 _DaFacilityNw.Facility = _SqlCeFacility.Facility
+                _DaFacilityNw.FacilityName = _SqlCeFacility.FacilityName
+                _DaFacilityNw.CompanyName = _SqlCeFacility.CompanyName
                 _DaFacilityNw.Building = _SqlCeFacility.Building
                 _DaFacilityNw.Floor = _SqlCeFacility.Floor
                 _DaFacilityNw.Door = _SqlCeFacility.Door

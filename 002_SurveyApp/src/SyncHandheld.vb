@@ -94,6 +94,8 @@ Public Class SyncHandheld
             ' _facility is reused for every row. Each field below is overwritten, and every branch
             ' sets FacilityId before writing, so no key carries over from the previous row.
             _facility.Facility = _dalFacilityRow.Facility
+            _facility.FacilityName = _dalFacilityRow.FacilityName
+            _facility.CompanyName = _dalFacilityRow.CompanyName
             _facility.Building = _dalFacilityRow.Building
             _facility.Floor = _dalFacilityRow.Floor
             _facility.Door = CStr(_dalFacilityRow.Door)

@@ -21,7 +21,7 @@ Public Class SyncTests
 
     ''' <summary>An opening surveyed on the handheld, with frame, door, hardware, pair hardware and protection.</summary>
     Private Shared Function Surveyed(facility As String, door As String) As Integer
-        tblFacilityController.Insert(New tblFacility With {.Line = 1, .LPID = "L1", .Facility = facility, .Building = "B1", .Floor = "2", .Door = door, .CreatedDate = Date.Today, .AssosiacId = Guid.NewGuid})
+        tblFacilityController.Insert(New tblFacility With {.Line = 1, .LPID = "L1", .Facility = facility, .FacilityName = "Sync Hospital", .CompanyName = "Acme", .Building = "B1", .Floor = "2", .Door = door, .CreatedDate = Date.Today, .AssosiacId = Guid.NewGuid})
         Dim id = CInt(tblFacilityController.GetForFacility(facility, "B1", door, "2").FacilityId)
         tblFrameController.Insert(New tblFrame With {.FacilityId = id, .frmNotes = "bent"})
         tblDoorController.Insert(New tblDoor With {.FacilityId = id, .drW = "36"})
@@ -60,6 +60,7 @@ Public Class SyncTests
 
         Dim rows = New dalFacilityDA().GetAll().Rows
         Assert.Equal(1, rows.Count)
+        Assert.Equal({"Sync Hospital", "Acme"}, {rows(0)("FacilityName"), rows(0)("CompanyName")})
         Dim deskId = CInt(rows(0)("FacilityId"))
         Assert.Equal("bent", New dalFrameDA().GetByFacility(deskId).frmNotes)
         Assert.Equal(1, New dalPairHardwareDA().GetAllForFacilityId(deskId).Rows.Count)
@@ -88,7 +89,7 @@ Public Class SyncTests
     <Fact>
     Public Sub DesktopOpeningsGoToTheHandheldOnce()
         Dim fda As New dalFacilityDA
-        fda.Insert(New dalFacility With {.Facility = "109", .Door = 3, .Building = "B1", .Floor = "1", .CreatedDate = Date.Today, .AssosiacId = Guid.NewGuid.ToString})
+        fda.Insert(New dalFacility With {.Facility = "109", .FacilityName = "Sync Hospital", .CompanyName = "Acme", .Door = 3, .Building = "B1", .Floor = "1", .CreatedDate = Date.Today, .AssosiacId = Guid.NewGuid.ToString})
         Dim id = fda.FindDoor("109", "3").FacilityId
         Call New dalFrameDA().Insert(New dalFrame With {.FacilityId = id, .frmNotes = "bent"})
         Call New dalDoorDA().Insert(New dalDoor With {.FacilityId = id, .drNotes = "warped"})
@@ -103,6 +104,7 @@ Public Class SyncTests
 
         Dim all = tblFacilityController.GetAll()
         Assert.Equal(1, all.Count)
+        Assert.Equal({"Sync Hospital", "Acme"}, {all(0).FacilityName, all(0).CompanyName})
         Dim hid = CLng(all(0).FacilityId)
         Assert.Equal("bent", tblFrameController.GetByFacilityId(hid).frmNotes)
         Assert.Equal("replaced", tblDoorController.GetDoorObjectByFacilityId(hid).drNotes)
