@@ -94,14 +94,6 @@ Public Class OpeningTests
     End Sub
 
     <Fact>
-    Public Sub OpenShowsTheSurveyFilledWithTheSavedOpening()
-        AddOpening("70", 5) : AddOpening("70", 6, "B")
-        CellClick(Search("70").dgvSearchedItems, 7, 1)
-        Dim f = MyProject.Forms.Survey_Detail_Form
-        Assert.Equal({"True", "70", "6B", "frame 6B", "door 6B", "hw 6B", CStr(Material()("Description"))}, {CStr(f.Visible), f.txtFacility.Text, f.txtDoor.Text, f.frmNotes.Text, f.drNotes.Text, f.HrdNotes.Text, f.frmMater.Text})
-    End Sub
-
-    <Fact>
     Public Sub DeleteAsksAndRemovesTheOpeningWithItsRows()
         Dim id = AddOpening("70", 5)
         Call New dalExcessiveMarginPositionDA().Insert(New dalExcessiveMarginPosition With {.FacilityId = id})
@@ -161,7 +153,7 @@ Public Class OpeningTests
         End Sub, DialogResult.Yes)
         pick(1, False)
         Dim f = MyProject.Forms.Survey_Detail_Form, id = dalFacilityShared.FacilityId
-        Assert.Equal({"20", "frame 0Std", "door 0Std", "hw 0Std", "60", "1,1,1,1,0"}, {f.txtDoor.Text, f.frmNotes.Text, f.drNotes.Text, f.HrdNotes.Text, f.frmLabel.Text, Rows(id)})
+        Assert.Equal({"20", "Single", "frame 0Std", "door 0Std", "hw 0Std", "60", "1,1,1,1,0"}, {f.txtDoor.Text, f.frmType.Text, f.frmNotes.Text, f.drNotes.Text, f.HrdNotes.Text, f.frmLabel.Text, Rows(id)})
         Assert.DoesNotContain("FrameRow1SelectMaterial", asked)
         Ui.Run(Sub() Ui.Click(f.btnClose))
         pick(0, True)

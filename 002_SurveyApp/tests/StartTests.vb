@@ -24,6 +24,14 @@ Public Class StartTests
     End Sub
 
     <Fact>
+    Public Sub LicenceCheckIsRefusedWithNoLicenceServer()
+        Dim dt = New dalLicenseDA().CheckLicense("1234-5678")
+        Assert.True(dt Is Nothing OrElse dt.Rows.Count = 0)
+        Assert.Equal(0, New dalLicenseDA().GetAll().Rows.Count)
+        Assert.ThrowsAny(Of Exception)(Function() LicenseManager.GetSettingValues("exd"))
+    End Sub
+
+    <Fact>
     Public Sub WrongPasswordOrEmptyNameOpensNothing()
         For Each attempt In {({"admin", "nope"}), ({"", ""})}
             Ui.Reset()

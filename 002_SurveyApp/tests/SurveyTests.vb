@@ -7,11 +7,12 @@ Public Class SurveyTests
     End Sub
 
     ''' <summary>Logs in and makes opening 100/door through DoorExist's Go, which opens the wizard on it; pop-ups are turned off.</summary>
-    Private Shared Function NewOpening(door As String, Optional popUps As Boolean = False) As Survey_Detail_Form
+    Private Shared Function NewOpening(door As String, Optional popUps As Boolean = False, Optional alpha As String = "") As Survey_Detail_Form
         StartTests.LogIn("admin", "admin")
         Dim de = MyProject.Forms.DoorExist
         de.txtFacility.Text = "100"
         de.txtDoor.Text = door
+        de.txtDoorAplha.Text = alpha
         Ui.Run(Sub() Ui.Click(de.btnGo))
         Dim f = MyProject.Forms.Survey_Detail_Form
         If Not popUps Then Ui.Click(f.btnPopUpForms)
@@ -81,20 +82,22 @@ Public Class SurveyTests
 
     <Fact>
     Public Sub ASavedOpeningShowsItsValuesWhenOpenedAgainFromSearch()
-        Dim f = NewOpening("12")
-        Pick(f.frmType, "Pair") : Pick(f.frmHoles, "Yes") : Pick(f.frmHolesDescription, "30-45 min") : f.frmNotes.Text = "bent"
-        Press(f, "Next >") : Press(f, "Next >")
-        Pick(f.HrdHinge, "Continuous Hinge") : Pick(f.HrdThrubolts, "Replace")
+        Dim f = NewOpening("12", alpha:="B")
+        Call New dalFacilityDA().Insert(New dalFacility With {.Facility = "100", .Door = 5, .CreatedDate = Date.Today, .AssosiacId = Guid.NewGuid.ToString})
+        Pick(f.frmType, "Pair") : Pick(f.frmMater, "Wood") : Pick(f.frmHoles, "Yes") : Pick(f.frmHolesDescription, "30-45 min") : f.frmNotes.Text = "bent"
+        Press(f, "Next >") : f.drNotes.Text = "warped" : Press(f, "Next >")
+        Pick(f.HrdHinge, "Continuous Hinge") : Pick(f.HrdThrubolts, "Replace") : f.HrdNotes.Text = "loose"
         Ui.Run(Sub() Ui.Click(f.btnClose))
         Dim sr = MyProject.Forms.Search_Records
         sr.txtFacilityName.Text = "100"
-        Ui.Run(Sub()
-                   Ui.Click(sr.btnSearch)
-                   sr.LoadSurveyDetail(0)
-               End Sub)
+        Ui.Click(sr.btnSearch)
+        ' Opens the second row (12B, after 5) with a click on its Open cell.
+        Ui.Run(Sub() GetType(DataGridView).GetMethod("OnCellClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(sr.dgvSearchedItems, {New DataGridViewCellEventArgs(7, 1)}))
         f = MyProject.Forms.Survey_Detail_Form
-        Assert.Equal({"Pair", "Yes", "30-45 min", "30", "bent", "Continuous Hinge", "240", "Replace"},
-            {f.frmType.Text, f.frmHoles.Text, f.frmHolesDescription.Text, f.frmExcMaterialCost.Text, f.frmNotes.Text, f.HrdHinge.Text, f.txtHingeCost.Text, f.HrdThrubolts.Text})
+        Assert.True(f.Visible)
+        Assert.Equal({"12B", "Pair", "Wood", "Yes", "30-45 min", "30", "bent", "warped", "loose", "Continuous Hinge", "240", "Replace"},
+            {f.txtDoor.Text, f.frmType.Text, f.frmMater.Text, f.frmHoles.Text, f.frmHolesDescription.Text, f.frmExcMaterialCost.Text, f.frmNotes.Text, f.drNotes.Text, f.HrdNotes.Text,
+             f.HrdHinge.Text, f.txtHingeCost.Text, f.HrdThrubolts.Text})
         Assert.True(Ui.VisibleFlag(f.pnlThruBoltCost))
     End Sub
 

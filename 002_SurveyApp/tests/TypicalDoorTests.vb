@@ -123,26 +123,4 @@ Public Class TypicalDoorTests
         Assert.Equal({"Head gap", CStr(f.frmMater.SelectedValue)}, {fr.frmNotes, fr.frmMaterials})
         Assert.True(New dalHardwareDA().GetByFacility(id).hwMissingScrewHinge)
     End Sub
-
-    <Fact>
-    Public Sub NewOpeningFromTheTypicalCarriesItsEditedValues()
-        Dim f = NewTypical()
-        Ui.Run(Sub()
-                   Pick(f.frmType, "Single") : Press(f, "Next >") : Pick(f.drMater, "Wood") : Press(f, "Next >")
-                   Pick(f.hrdCloser, "Closure") : Pick(f.cmbCloserCompliance, "Non Comp") : Pick(f.closerCompl, "Replace")
-                   Ui.Click(f.btnClose)
-               End Sub)
-        Dim de = MyProject.Forms.DoorExist
-        de.txtFacility.Text = "100" : de.txtDoor.Text = "2"
-        Ui.Run(Sub() Ui.Click(de.btnTypicalDoor), Function(x)
-                                                     If Not TypeOf x Is TypicalDoor Then Return DialogResult.OK
-                                                     CellClick(CType(x, TypicalDoor).dgvDoorList, 1)
-                                                     Ui.Click(CType(x, TypicalDoor).btnSave)
-                                                     Return DialogResult.None
-                                                 End Function)
-        Dim id = New dalFacilityDA().GetFacilityRecord("100", "2", "").FacilityId
-        Assert.Equal({f.frmType.SelectedValue, f.drMater.SelectedValue, "260"},
-                     {New dalFrameDA().GetByFacility(id).frmType, New dalDoorDA().GetByFacility(id).drMaterial, New dalHardwareDA().GetByFacility(id).hwCloserCost})
-        Assert.Equal("Single", MyProject.Forms.Survey_Detail_Form.frmType.Text)
-    End Sub
 End Class
