@@ -286,4 +286,36 @@ Public Class AppUtility
         End If
         Return pBox.Text
     End Function
+
+    ''' <summary>
+    ''' Selects a saved value: by AssosiacId in a bound list, by text in a fixed one; an empty value
+    ''' or one not in the list leaves nothing selected.
+    ''' </summary>
+    Public Shared Sub SetCombo(ByVal pCombo As ComboBox, ByVal pValue As Object)
+        If IsNothing(pCombo.DataSource) Then
+            pCombo.SelectedIndex = -1
+            pCombo.SelectedIndex = pCombo.FindStringExact(CStr(pValue))
+        ElseIf CStr(pValue) = String.Empty Then
+            pCombo.SelectedIndex = -1
+        Else
+            pCombo.SelectedValue = pValue
+        End If
+    End Sub
+
+    ''' <summary>
+    ''' The Adj/Replace answer of a hardware row: Adj opens the row's adjustment, Replace its cost,
+    ''' priced from the item times the row's quantity (none counts as one). The caller stores the
+    ''' answer and the costs in the row's holders.
+    ''' </summary>
+    Public Shared Sub SetCompl(ByVal pCompl As ComboBox, ByVal pItem As ComboBox, ByVal pQty As Double, ByVal pAdjustment As Panel, ByVal pCostPanel As Panel, ByVal pCost As TextBox, ByVal pLabor As TextBox)
+        pAdjustment.Visible = pCompl.SelectedIndex = 0
+        pCostPanel.Visible = pCompl.SelectedIndex = 1
+        If pCompl.SelectedIndex = 1 And Not IsNothing(pItem.SelectedValue) Then
+            Dim item As dalItem = New dalItemDA().GetByAssosiacId(pItem.SelectedValue.ToString)
+            If Not IsNothing(item) Then
+                pCost.Text = item.itemMaterialCost * Math.Max(pQty, 1)
+                pLabor.Text = item.itemLaborCost * Math.Max(pQty, 1)
+            End If
+        End If
+    End Sub
 End Class

@@ -6,10 +6,11 @@ Partial Public Class CreateTypicalDoor
 
 #Region " Handle Hinge "
     ''' <summary>
-    ''' "None" clears and hides the hinge entries; any other hinge shows its finishes and stores it
-    ''' with its catalogue costs.
+    ''' As the survey's hinge handler: "None" clears and hides the hinge entries; any other hinge shows
+    ''' its finishes and stores it with its catalogue costs.
     ''' </summary>
     Private Sub HrdHinge_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles HrdHinge.SelectedIndexChanged
+        Dim tmpHrdItem As New dalItem
         Try
             If UCase(HrdHinge.Text) = "NONE" Then
                 pnlHingeFinishes.Visible = False
@@ -19,7 +20,9 @@ Partial Public Class CreateTypicalDoor
                 txtHingeCost.Text = CStr(0)
                 hingeLabor.Text = CStr(0)
                 hingeCompl.Text = String.Empty
-                If Not IsNothing(HrdHinge.SelectedValue) Then dalHardwareShared.hwHingeAdj = HrdHinge.SelectedValue.ToString
+                If Not IsNothing(HrdHinge.SelectedValue) Then
+                    dalHardwareShared.hwHingeAdj = HrdHinge.SelectedValue.ToString
+                End If
                 dalHardwareShared.hwHingeAdjustment = Nothing
                 dalHardwareShared.hwHingeCompliance = Nothing
                 dalHardwareShared.hwHingeCompl = Nothing
@@ -29,12 +32,14 @@ Partial Public Class CreateTypicalDoor
                 SetHwHingeNone()
             Else
                 pnlHingeFinishes.Visible = True
-                If formLoaded Then cmbHingeCompliance.Visible = True
+                If formLoaded Then
+                    cmbHingeCompliance.Visible = True
+                End If
                 If Not IsNothing(HrdHinge.SelectedValue) Then
-                    Dim item As dalItem = New dalItemDA().GetByAssosiacId(HrdHinge.SelectedValue.ToString)
-                    If Not IsNothing(item) Then
-                        txtHingeCost.Text = item.itemMaterialCost
-                        hingeLabor.Text = item.itemLaborCost
+                    tmpHrdItem = _ItemDA.GetByAssosiacId(HrdHinge.SelectedValue.ToString)
+                    If Not IsNothing(tmpHrdItem) Then
+                        txtHingeCost.Text = tmpHrdItem.itemMaterialCost
+                        hingeLabor.Text = tmpHrdItem.itemLaborCost
                     End If
                     dalHardwareShared.hwHingeAdj = HrdHinge.SelectedValue.ToString
                     dalHardwareShared.hwHingeCost = txtHingeCost.Text
@@ -49,10 +54,11 @@ Partial Public Class CreateTypicalDoor
 
 #Region " Handle Protection "
     ''' <summary>
-    ''' Same pattern as the hinge; the catalogue costs load when the compliance asks for a
-    ''' replacement (its second entry).
+    ''' As the survey's protection handler: the hinge's pattern, with the catalogue costs loaded when
+    ''' the compliance asks for a replacement (its second entry).
     ''' </summary>
     Private Sub hrdProtection_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hrdProtection.SelectedIndexChanged
+        Dim tmpHrdItem As New dalItem
         Try
             If UCase(hrdProtection.Text) = "NONE" Then
                 pnlProtectionFinishes.Visible = False
@@ -73,14 +79,16 @@ Partial Public Class CreateTypicalDoor
             Else
                 pnlHWProtectionCost.Visible = False
                 pnlProtectionFinishes.Visible = True
-                If formLoaded Then cmbProtectionCompliance.Visible = True
+                If formLoaded Then
+                    cmbProtectionCompliance.Visible = True
+                End If
             End If
             If protectionCompl.SelectedIndex = 1 Then
                 pnlHWProtectionCost.Visible = True
-                Dim item As dalItem = New dalItemDA().GetByAssosiacId(CStr(hrdProtection.SelectedValue))
-                If Not IsNothing(item) Then
-                    protectionCost.Text = item.itemMaterialCost
-                    protectionLabor.Text = item.itemLaborCost
+                tmpHrdItem = _ItemDA.GetByAssosiacId(CStr(hrdProtection.SelectedValue))
+                If Not IsNothing(tmpHrdItem) Then
+                    protectionCost.Text = tmpHrdItem.itemMaterialCost
+                    protectionLabor.Text = tmpHrdItem.itemLaborCost
                 End If
             End If
             If Not IsNothing(hrdProtection.SelectedValue) Then
@@ -504,56 +512,78 @@ Partial Public Class CreateTypicalDoor
 #End Region
 
 #Region " Adj / Replace "
-    ''' <summary>
-    ''' The Adj/Replace answer of a hardware row: Adj opens its adjustment, Replace its cost, priced from
-    ''' the item by the row's quantity. The answer and the costs go to the row's hw*Compl, hw*Cost and
-    ''' hw*Labor. No answer (-1) changes nothing.
-    ''' </summary>
-    Private Sub SetCompl(ByVal compl As ComboBox, ByVal item As ComboBox, ByVal qty As Integer, ByVal adjustment As Panel, ByVal costPanel As Panel, ByVal cost As TextBox, ByVal labor As TextBox, ByVal name As String)
-        If compl.SelectedIndex = -1 Then Exit Sub
-        adjustment.Visible = compl.SelectedIndex = 0
-        costPanel.Visible = compl.SelectedIndex = 1
-        Dim found As dalItem = If(compl.SelectedIndex = 1 And Not IsNothing(item.SelectedValue), New dalItemDA().GetByAssosiacId(CStr(item.SelectedValue)), Nothing)
-        If Not IsNothing(found) Then
-            cost.Text = (CDbl(found.itemMaterialCost) * Math.Max(qty, 1)).ToString
-            labor.Text = (CDbl(found.itemLaborCost) * Math.Max(qty, 1)).ToString
-        End If
-        GetType(dalHardwareShared).GetProperty(name & "Compl").SetValue(Nothing, compl.Text, Nothing)
-        GetType(dalHardwareShared).GetProperty(name & "Cost").SetValue(Nothing, cost.Text, Nothing)
-        GetType(dalHardwareShared).GetProperty(name & "Labor").SetValue(Nothing, labor.Text, Nothing)
-    End Sub
 
     Private Sub hingeCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles hingeCompl.SelectedIndexChanged
-        SetCompl(hingeCompl, HrdHinge, CInt(Val(dalHardwareShared.hwHingeQty)), pnlHingeAdjustment, pnlHingeCost, txtHingeCost, hingeLabor, "hwHinge")
-        If hingeCompl.SelectedIndex <> -1 Then pnlHingeQty.Visible = hingeCompl.SelectedIndex = 1
+        If hingeCompl.SelectedIndex <> -1 Then
+            SetCompl(hingeCompl, HrdHinge, Val(dalHardwareShared.hwHingeQty), pnlHingeAdjustment, pnlHingeCost, txtHingeCost, hingeLabor)
+            dalHardwareShared.hwHingeCompl = hingeCompl.Text
+            dalHardwareShared.hwHingeCost = txtHingeCost.Text
+            dalHardwareShared.hwHingeLabor = hingeLabor.Text
+            pnlHingeQty.Visible = hingeCompl.SelectedIndex = 1
+        End If
     End Sub
 
     Private Sub closerCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles closerCompl.SelectedIndexChanged
-        SetCompl(closerCompl, hrdCloser, dalHardwareShared.hwCloserQty, pnlCloserAdjustment, pnlCloserCost, txtCloserCost, txtCloserLabor, "hwCloser")
+        If closerCompl.SelectedIndex <> -1 Then
+            SetCompl(closerCompl, hrdCloser, dalHardwareShared.hwCloserQty, pnlCloserAdjustment, pnlCloserCost, txtCloserCost, txtCloserLabor)
+            dalHardwareShared.hwCloserCompl = closerCompl.Text
+            dalHardwareShared.hwCloserCost = txtCloserCost.Text
+            dalHardwareShared.hwCloserLabor = txtCloserLabor.Text
+        End If
     End Sub
 
     Private Sub lockCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles lockCompl.SelectedIndexChanged
-        SetCompl(lockCompl, hrdRepairLock, dalHardwareShared.hwLockQty, pnlLockAdjustment, pnlLockCost, repairlockCost, repairlockLabor, "hwLocks")
+        If lockCompl.SelectedIndex <> -1 Then
+            SetCompl(lockCompl, hrdRepairLock, dalHardwareShared.hwLockQty, pnlLockAdjustment, pnlLockCost, repairlockCost, repairlockLabor)
+            dalHardwareShared.hwLocksCompl = lockCompl.Text
+            dalHardwareShared.hwLocksCost = repairlockCost.Text
+            dalHardwareShared.hwLocksLabor = repairlockLabor.Text
+        End If
     End Sub
 
     Private Sub protectionCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles protectionCompl.SelectedIndexChanged
-        SetCompl(protectionCompl, hrdProtection, dalHardwareShared.Protection_label_qty, pnlProtectionAdjustment, pnlHWProtectionCost, protectionCost, protectionLabor, "hwProtection")
+        If protectionCompl.SelectedIndex <> -1 Then
+            SetCompl(protectionCompl, hrdProtection, dalHardwareShared.Protection_label_qty, pnlProtectionAdjustment, pnlHWProtectionCost, protectionCost, protectionLabor)
+            dalHardwareShared.hwProtectionCompl = protectionCompl.Text
+            dalHardwareShared.hwProtectionCost = protectionCost.Text
+            dalHardwareShared.hwProtectionLabor = protectionLabor.Text
+        End If
     End Sub
 
     Private Sub stopCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles stopCompl.SelectedIndexChanged
-        SetCompl(stopCompl, hrdStop, dalHardwareShared.hwStopQty, pnlStopAdjustment, pnlStopCost, hrdstopCost, hrdstopLabor, "hwStops")
+        If stopCompl.SelectedIndex <> -1 Then
+            SetCompl(stopCompl, hrdStop, dalHardwareShared.hwStopQty, pnlStopAdjustment, pnlStopCost, hrdstopCost, hrdstopLabor)
+            dalHardwareShared.hwStopsCompl = stopCompl.Text
+            dalHardwareShared.hwStopsCost = hrdstopCost.Text
+            dalHardwareShared.hwStopsLabor = hrdstopLabor.Text
+        End If
     End Sub
 
     Private Sub drbtmCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles drbtmCompl.SelectedIndexChanged
-        SetCompl(drbtmCompl, hrdDoorBottom, dalHardwareShared.hwDoorBottomQty, pnlDoorBottomAdjustment, pnlHWDBCost, hrdDrBtmCost, hrdDrBtmLabor, "hwDrBottom")
+        If drbtmCompl.SelectedIndex <> -1 Then
+            SetCompl(drbtmCompl, hrdDoorBottom, dalHardwareShared.hwDoorBottomQty, pnlDoorBottomAdjustment, pnlHWDBCost, hrdDrBtmCost, hrdDrBtmLabor)
+            dalHardwareShared.hwDrBottomCompl = drbtmCompl.Text
+            dalHardwareShared.hwDrBottomCost = hrdDrBtmCost.Text
+            dalHardwareShared.hwDrBottomLabor = hrdDrBtmLabor.Text
+        End If
     End Sub
 
     Private Sub pairCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles pairCompl.SelectedIndexChanged
-        SetCompl(pairCompl, hrdPair, 1, pnlPairHardwareAdjustment, pnlHWPairCost, hrdpairCost, hrdpairLabor, "hwPairHW")
+        If pairCompl.SelectedIndex <> -1 Then
+            SetCompl(pairCompl, hrdPair, 1, pnlPairHardwareAdjustment, pnlHWPairCost, hrdpairCost, hrdpairLabor)
+            dalHardwareShared.hwPairHWCompl = pairCompl.Text
+            dalHardwareShared.hwPairHWCost = hrdpairCost.Text
+            dalHardwareShared.hwPairHWLabor = hrdpairLabor.Text
+        End If
     End Sub
 
     Private Sub exitCompl_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles exitCompl.SelectedIndexChanged
-        SetCompl(exitCompl, hrdDevice, dalHardwareShared.hwExitDeviceQty, pnlExitDeviceAdjustment, pnlHWExitDeviceCost, hrddeviceCost, hrddeviceLabor, "hwExitDevice")
+        If exitCompl.SelectedIndex <> -1 Then
+            SetCompl(exitCompl, hrdDevice, dalHardwareShared.hwExitDeviceQty, pnlExitDeviceAdjustment, pnlHWExitDeviceCost, hrddeviceCost, hrddeviceLabor)
+            dalHardwareShared.hwExitDeviceCompl = exitCompl.Text
+            dalHardwareShared.hwExitDeviceCost = hrddeviceCost.Text
+            dalHardwareShared.hwExitDeviceLabor = hrddeviceLabor.Text
+        End If
     End Sub
 #End Region
 

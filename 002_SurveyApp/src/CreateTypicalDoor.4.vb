@@ -473,7 +473,9 @@ Partial Public Class CreateTypicalDoor
             New dalFrameDA().Update(FromShared(GetType(dalFrameShared), New dalFrame)) + _
             New dalDoorDA().Update(FromShared(GetType(dalDoorShared), New dalDoor)) + _
             New dalHardwareDA().Update(FromShared(GetType(dalHardwareShared), New dalHardware))
-        If saved < 4 Then Throw New ApplicationException("The typical opening could not be saved.")
+        If saved < 4 Then
+            Throw New ApplicationException("The typical opening could not be saved.")
+        End If
     End Sub
 
     Private Sub CreateTypicalDoor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -542,17 +544,6 @@ Partial Public Class CreateTypicalDoor
         formLoaded = True
     End Sub
 
-    ''' <summary>Selects a saved value: by AssosiacId in a bound list, by text in a fixed one.</summary>
-    Private Sub SetCombo(ByVal combo As ComboBox, ByVal value As Object)
-        If CStr(value) = String.Empty Then
-            combo.SelectedIndex = -1
-        ElseIf IsNothing(combo.DataSource) Then
-            combo.SelectedIndex = combo.FindStringExact(CStr(value))
-        Else
-            combo.SelectedValue = value
-        End If
-    End Sub
-
     Private Sub LoadLists()
         BindList(frmType, New dalFrameTypeDA().GetAll())
         BindList(frmMater, New dalFrameMaterialDA().GetAll())
@@ -580,7 +571,9 @@ Partial Public Class CreateTypicalDoor
         Dim adjustments() As ComboBox = {cmbHingeAdjustment, cmbCloserAdjustment, cmbLockAdjustment, cmbProtectionAdjustment, cmbStopAdjustment, cmbDoorBottomAdjustment, cmbPairHardwareAdjustment, cmbExitDeviceAdjustment}
         For i As Integer = 0 To items.Length - 1
             BindList(items(i), _ItemDA.GetAllByItemType(i + 1), "itemDescription")
-            If i < adjustments.Length Then BindList(adjustments(i), New dalAdjustmentDA().GetAllByType(i + 1))
+            If i < adjustments.Length Then
+                BindList(adjustments(i), New dalAdjustmentDA().GetAllByType(i + 1))
+            End If
         Next
         BindList(cmbAuxHardwareCategory, New dalAuxHardwareDA().GetAll())
         BindList(HrdThrubolts, New dalThruBoltCostDA().GetAll())
@@ -619,111 +612,147 @@ Partial Public Class CreateTypicalDoor
 
     Private Sub ClearEntries(ByVal parent As Control)
         For Each c As Control In parent.Controls
-            If TypeOf c Is ComboBox Then CType(c, ComboBox).SelectedIndex = -1
-            If TypeOf c Is ComboBox Or TypeOf c Is TextBox Then c.Text = String.Empty
+            If TypeOf c Is ComboBox Then
+                CType(c, ComboBox).SelectedIndex = -1
+            End If
+            If TypeOf c Is ComboBox Or TypeOf c Is TextBox Then
+                c.Text = String.Empty
+            End If
             ClearEntries(c)
         Next
     End Sub
 
     Private Sub frmRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmRecert.SelectedIndexChanged
-        If Not IsNothing(frmRecert.SelectedValue) Then dalFrameShared.frmRecert = frmRecert.SelectedValue.ToString()
+        If Not IsNothing(frmRecert.SelectedValue) Then
+            dalFrameShared.frmRecert = frmRecert.SelectedValue.ToString()
+        End If
     End Sub
 
     ''' <summary>Shows and stores the cost of the chosen frame damage.</summary>
     Private Sub frmDmgDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmDmgDescription.SelectedIndexChanged
-        If IsNothing(frmDmgDescription.SelectedValue) Then Exit Sub
-        Dim cost As dalDamageCost = New dalDamageCostDA().GetByAssosiacId(frmDmgDescription.SelectedValue.ToString())
-        If IsNothing(cost) Then Exit Sub
-        pnlFrameDamageCost.Visible = True
-        frmDmgMaterialCost.Text = cost.MaterialCost.ToString()
-        frmDmgLaborCost.Text = cost.LaborCost.ToString()
-        frmDamagedTotalCost.Text = "Total : " & (cost.MaterialCost + cost.LaborCost).ToString()
-        dalFrameShared.frmDamageDescr = frmDmgDescription.SelectedValue.ToString()
-        dalFrameShared.frmDamageMaterial = frmDmgMaterialCost.Text
-        dalFrameShared.frmDamageLabor = frmDmgLaborCost.Text
+        If Not IsNothing(frmDmgDescription.SelectedValue) Then
+            Dim cost As dalDamageCost = New dalDamageCostDA().GetByAssosiacId(frmDmgDescription.SelectedValue.ToString())
+            If Not IsNothing(cost) Then
+                pnlFrameDamageCost.Visible = True
+                frmDmgMaterialCost.Text = cost.MaterialCost.ToString()
+                frmDmgLaborCost.Text = cost.LaborCost.ToString()
+                frmDamagedTotalCost.Text = "Total : " & (cost.MaterialCost + cost.LaborCost).ToString()
+                dalFrameShared.frmDamageDescr = frmDmgDescription.SelectedValue.ToString()
+                dalFrameShared.frmDamageMaterial = frmDmgMaterialCost.Text
+                dalFrameShared.frmDamageLabor = frmDmgLaborCost.Text
+            End If
+        End If
     End Sub
 
     ''' <summary>Yes (index 0) needs no drywall work; No and Drawing Required show its description row.</summary>
     Private Sub frmPenetration_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmPenetration.SelectedIndexChanged
-        If frmPenetration.SelectedIndex = -1 Then Exit Sub
-        dalFrameShared.frmDW = frmPenetration.SelectedItem.ToString()
-        pnlDryWall.Visible = frmPenetration.SelectedIndex > 0
-        If frmPenetration.SelectedIndex = 0 Then pnlDryWallCost.Visible = False : dalFrameShared.frmDWDescr = Nothing
+        If frmPenetration.SelectedIndex <> -1 Then
+            dalFrameShared.frmDW = frmPenetration.SelectedItem.ToString()
+            pnlDryWall.Visible = frmPenetration.SelectedIndex > 0
+            If frmPenetration.SelectedIndex = 0 Then
+                pnlDryWallCost.Visible = False
+                dalFrameShared.frmDWDescr = Nothing
+            End If
+        End If
     End Sub
 
     Private Sub frmPenetrationDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmPenetrationDescription.SelectedIndexChanged
-        If IsNothing(frmPenetrationDescription.SelectedValue) Then Exit Sub
-        Dim cost As dalDrywallCost = New dalDrywallCostDA().GetByAssosiacId(frmPenetrationDescription.SelectedValue.ToString())
-        If IsNothing(cost) Then Exit Sub
-        pnlDryWallCost.Visible = True
-        txtDWMaterial.Text = cost.MaterialCost.ToString()
-        txtDWLabor.Text = cost.LaborCost.ToString()
-        dalFrameShared.frmDWDescr = frmPenetrationDescription.SelectedValue.ToString()
+        If Not IsNothing(frmPenetrationDescription.SelectedValue) Then
+            Dim cost As dalDrywallCost = New dalDrywallCostDA().GetByAssosiacId(frmPenetrationDescription.SelectedValue.ToString())
+            If Not IsNothing(cost) Then
+                pnlDryWallCost.Visible = True
+                txtDWMaterial.Text = cost.MaterialCost.ToString()
+                txtDWLabor.Text = cost.LaborCost.ToString()
+                dalFrameShared.frmDWDescr = frmPenetrationDescription.SelectedValue.ToString()
+            End If
+        End If
     End Sub
 
     ''' <summary>Stores the frame type and rebinds both recert lists for it, as in SetFrameValues.</summary>
     Private Sub frmType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmType.SelectedIndexChanged
-        If IsNothing(frmType.SelectedValue) Then Exit Sub
-        dalFrameShared.frmType = frmType.SelectedValue.ToString()
-        Dim frameType As String = frmType.GetItemText(frmType.SelectedItem)
-        Dim isSingle As Boolean = frameType = "Single" Or frameType = "Dutch"
-        BindList(frmRecert, If(isSingle, New dalRecertDA().GetAllForSingleDoor(), New dalRecertDA().GetAll()))
-        BindList(drRecert, If(isSingle, New dalRecertDA().GetAllForSingleDoor(), New dalRecertDA().GetAll()))
+        If Not IsNothing(frmType.SelectedValue) Then
+            dalFrameShared.frmType = frmType.SelectedValue.ToString()
+            Dim frameType As String = frmType.GetItemText(frmType.SelectedItem)
+            If frameType = "Single" Or frameType = "Dutch" Then
+                BindList(frmRecert, New dalRecertDA().GetAllForSingleDoor())
+                BindList(drRecert, New dalRecertDA().GetAllForSingleDoor())
+            Else
+                BindList(frmRecert, New dalRecertDA().GetAll())
+                BindList(drRecert, New dalRecertDA().GetAll())
+            End If
+        End If
     End Sub
 
     Private Sub frmMater_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmMater.SelectedIndexChanged
-        If Not IsNothing(frmMater.SelectedValue) Then dalFrameShared.frmMaterials = frmMater.SelectedValue.ToString()
+        If Not IsNothing(frmMater.SelectedValue) Then
+            dalFrameShared.frmMaterials = frmMater.SelectedValue.ToString()
+        End If
     End Sub
 
     ''' <summary>A not-rated (N/R) frame label has no label condition row.</summary>
     Private Sub frmLabel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmLabel.SelectedIndexChanged
-        If IsNothing(frmLabel.SelectedValue) Then Exit Sub
-        dalFrameShared.frmLabel = frmLabel.SelectedValue.ToString()
-        pnlFrameLabelCondition.Visible = Not frmLabel.GetItemText(frmLabel.SelectedItem).Equals("N/R")
+        If Not IsNothing(frmLabel.SelectedValue) Then
+            dalFrameShared.frmLabel = frmLabel.SelectedValue.ToString()
+            pnlFrameLabelCondition.Visible = Not frmLabel.GetItemText(frmLabel.SelectedItem).Equals("N/R")
+        End If
     End Sub
 
     Private Sub cmbTransomMaterialType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbTransomMaterialType.SelectedIndexChanged
-        If Not IsNothing(cmbTransomMaterialType.SelectedValue) Then dalFrameShared.frmTransomWireGlass = cmbTransomMaterialType.SelectedValue.ToString()
+        If Not IsNothing(cmbTransomMaterialType.SelectedValue) Then
+            dalFrameShared.frmTransomWireGlass = cmbTransomMaterialType.SelectedValue.ToString()
+        End If
     End Sub
 
     ''' <summary>A transom or side light answered Yes (index 0) opens its row.</summary>
     Private Sub frmTrans_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmTrans.SelectedIndexChanged
-        If frmTrans.SelectedIndex <> -1 Then pnlFrameTransomRow.Visible = frmTrans.SelectedIndex = 0
+        If frmTrans.SelectedIndex <> -1 Then
+            pnlFrameTransomRow.Visible = frmTrans.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub frmSideLight_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmSideLight.SelectedIndexChanged
-        If frmSideLight.SelectedIndex <> -1 Then pnlFrameSideLightRow.Visible = frmSideLight.SelectedIndex = 0
+        If frmSideLight.SelectedIndex <> -1 Then
+            pnlFrameSideLightRow.Visible = frmSideLight.SelectedIndex = 0
+        End If
     End Sub
 
     ''' <summary>Damage Yes opens its description; No closes it and drops the damage item.</summary>
     Private Sub frmDamage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmDamage.SelectedIndexChanged
-        If frmDamage.SelectedIndex = -1 Then Exit Sub
-        pnlFrameDamage.Visible = frmDamage.SelectedIndex = 0
-        If frmDamage.SelectedIndex = 0 Then Exit Sub
-        pnlFrameDamageCost.Visible = False
-        dalFrameShared.frmDamageDescr = Nothing
-        dalFrameShared.frmDamageMaterial = Nothing
-        dalFrameShared.frmDamageLabor = Nothing
+        If frmDamage.SelectedIndex <> -1 Then
+            pnlFrameDamage.Visible = frmDamage.SelectedIndex = 0
+            If frmDamage.SelectedIndex > 0 Then
+                pnlFrameDamageCost.Visible = False
+                dalFrameShared.frmDamageDescr = Nothing
+                dalFrameShared.frmDamageMaterial = Nothing
+                dalFrameShared.frmDamageLabor = Nothing
+            End If
+        End If
     End Sub
 
     Private Sub frmHoles_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmHoles.SelectedIndexChanged
-        If frmHoles.SelectedIndex = -1 Then Exit Sub
-        pnlExcessiveHoles.Visible = frmHoles.SelectedIndex = 0
-        If frmHoles.SelectedIndex = 1 Then pnlExcessiveHolesCost.Visible = False : dalFrameShared.frmExHolesDescr = Nothing
+        If frmHoles.SelectedIndex <> -1 Then
+            pnlExcessiveHoles.Visible = frmHoles.SelectedIndex = 0
+            If frmHoles.SelectedIndex = 1 Then
+                pnlExcessiveHolesCost.Visible = False
+                dalFrameShared.frmExHolesDescr = Nothing
+            End If
+        End If
     End Sub
 
     ''' <summary>Shows and stores the cost of the chosen excessive holes repair.</summary>
     Private Sub frmHolesDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmHolesDescription.SelectedIndexChanged
-        If IsNothing(frmHolesDescription.SelectedValue) Then Exit Sub
-        Dim cost As dalExcessiveCost = New dalExcessiveCostDA().GetByAssosiacId(frmHolesDescription.SelectedValue.ToString())
-        If IsNothing(cost) Then Exit Sub
-        pnlExcessiveHolesCost.Visible = True
-        frmExcMaterialCost.Text = cost.MaterialCost.ToString()
-        frmExcLaborCost.Text = cost.LaborCost.ToString()
-        frmExcTotalCost.Text = "Total : " & (cost.MaterialCost + cost.LaborCost).ToString()
-        dalFrameShared.frmExHolesDescr = frmHolesDescription.SelectedValue.ToString()
-        dalFrameShared.frmExHolesMaterial = frmExcMaterialCost.Text
-        dalFrameShared.frmExHolesLabor = frmExcLaborCost.Text
+        If Not IsNothing(frmHolesDescription.SelectedValue) Then
+            Dim cost As dalExcessiveCost = New dalExcessiveCostDA().GetByAssosiacId(frmHolesDescription.SelectedValue.ToString())
+            If Not IsNothing(cost) Then
+                pnlExcessiveHolesCost.Visible = True
+                frmExcMaterialCost.Text = cost.MaterialCost.ToString()
+                frmExcLaborCost.Text = cost.LaborCost.ToString()
+                frmExcTotalCost.Text = "Total : " & (cost.MaterialCost + cost.LaborCost).ToString()
+                dalFrameShared.frmExHolesDescr = frmHolesDescription.SelectedValue.ToString()
+                dalFrameShared.frmExHolesMaterial = frmExcMaterialCost.Text
+                dalFrameShared.frmExHolesLabor = frmExcLaborCost.Text
+            End If
+        End If
     End Sub
 
 #End Region

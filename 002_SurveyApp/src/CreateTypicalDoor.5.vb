@@ -431,80 +431,128 @@ Partial Public Class CreateTypicalDoor
     End Sub
 
     Private Sub drRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drRecert.SelectedIndexChanged
-        If Not IsNothing(drRecert.SelectedValue) Then dalDoorShared.drRecert = drRecert.SelectedValue.ToString()
+        If Not IsNothing(drRecert.SelectedValue) Then
+            dalDoorShared.drRecert = drRecert.SelectedValue.ToString()
+        End If
     End Sub
 
     ''' <summary>Positive pressure brings up hardware row 10 (intumescent seal).</summary>
     Private Sub drPressure_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drPressure.SelectedIndexChanged
-        If drPressure.SelectedIndex = -1 Then Exit Sub
-        dalDoorShared.drPressureLabel = drPressure.SelectedItem.ToString()
-        pnlHwRow10.Visible = dalDoorShared.drPressureLabel.Equals("Positive Pressure", StringComparison.OrdinalIgnoreCase)
+        If drPressure.SelectedIndex <> -1 Then
+            dalDoorShared.drPressureLabel = drPressure.SelectedItem.ToString()
+            pnlHwRow10.Visible = dalDoorShared.drPressureLabel.Equals("Positive Pressure", StringComparison.OrdinalIgnoreCase)
+        End If
     End Sub
 
     ''' <summary>
-    ''' Shows the cost of the chosen undercut repair; a "Door Bottom" is counted by the undercut
-    ''' quantity (none counts as one) and shows that quantity.
+    ''' As the survey's undercut handler: shows the cost of the chosen undercut repair; only a "Door
+    ''' Bottom" is counted by the undercut quantity (none counts as one) and shows that quantity.
     ''' </summary>
     Private Sub DoorbtmDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoorbtmDescription.SelectedIndexChanged
+        Dim btmM As New dalDoorBottomCost
+        Dim btmb As New dalDoorBottomCostDA
         Try
-            pnlDoorRow5Cost.Visible = Not IsNothing(DoorbtmDescription.SelectedValue)
-            If IsNothing(DoorbtmDescription.SelectedValue) Then Exit Sub
-            Dim btm As dalDoorBottomCost = New dalDoorBottomCostDA().GetByAssosiacId(DoorbtmDescription.SelectedValue)
-            If IsNothing(btm) Then Exit Sub
-            Dim isDoorBottom As Boolean = btm.Description.Equals("Door Bottom", StringComparison.OrdinalIgnoreCase)
-            Dim qty As Integer = If(isDoorBottom, Math.Max(dalDoorShared.drExcessiveUndercutQty, 1), 1)
-            pnlExcessiveUnercutQty.Visible = isDoorBottom
-            drBtmMaterialCost.Text = (btm.MaterialCost * qty).ToString()
-            drBtmLaborCost.Text = (btm.LaborCost * qty).ToString()
-            drBtmTotalCost.Text = "Total :  " & ((btm.MaterialCost + btm.LaborCost) * qty).ToString()
-            dalDoorShared.drExUnderCutDescr = DoorbtmDescription.SelectedValue
+            If Not IsNothing(DoorbtmDescription.SelectedValue) Then
+                pnlDoorRow5Cost.Visible = True
+                btmM = btmb.GetByAssosiacId(DoorbtmDescription.SelectedValue)
+                If Not IsNothing(btmM) Then
+                    If btmM.Description.Equals("Door Bottom", StringComparison.OrdinalIgnoreCase) Then
+                        pnlExcessiveUnercutQty.Visible = True
+                        If dalDoorShared.drExcessiveUndercutQty > 0 Then
+                            drBtmMaterialCost.Text = (btmM.MaterialCost * dalDoorShared.drExcessiveUndercutQty)
+                            drBtmLaborCost.Text = (btmM.LaborCost * dalDoorShared.drExcessiveUndercutQty)
+                            drBtmTotalCost.Text = "Total :  " & ((btmM.MaterialCost + btmM.LaborCost) * dalDoorShared.drExcessiveUndercutQty).ToString()
+                        Else
+                            drBtmMaterialCost.Text = btmM.MaterialCost.ToString()
+                            drBtmLaborCost.Text = btmM.LaborCost.ToString()
+                            drBtmTotalCost.Text = "Total :  " & (btmM.MaterialCost + btmM.LaborCost).ToString()
+                        End If
+                    Else
+                        drBtmMaterialCost.Text = btmM.MaterialCost.ToString()
+                        drBtmLaborCost.Text = btmM.LaborCost.ToString()
+                        drBtmTotalCost.Text = "Total :  " & (btmM.MaterialCost + btmM.LaborCost).ToString()
+                        pnlExcessiveUnercutQty.Visible = False
+                    End If
+                    dalDoorShared.drExUnderCutDescr = DoorbtmDescription.SelectedValue
+                End If
+            Else
+                pnlDoorRow5Cost.Visible = False
+            End If
         Catch ex As Exception
             MsgBox(Err.Number & Err.Description)
         End Try
     End Sub
 
     ''' <summary>
-    ''' Prices the vision light for a "Yes" vision light that is not "Comp", by the light quantity
-    ''' (none counts as one). Also called after the quantity changes.
+    ''' As the survey's vision light handler: prices the vision light for a "Yes" vision light that is
+    ''' not "Comp", by the light quantity (none counts as one). Also called after the quantity changes.
     ''' </summary>
     Private Sub drCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drCompl.SelectedIndexChanged
         Try
             If Not IsNothing(cmbDoorVisionCompliance.SelectedItem) Then
-                If cmbDoorVisionCompliance.SelectedItem.ToString().Equals("Comp", StringComparison.OrdinalIgnoreCase) Or drVision.SelectedIndex <> 0 Then Exit Sub
+                If cmbDoorVisionCompliance.SelectedItem.ToString().Equals("Comp", StringComparison.OrdinalIgnoreCase) Then
+                    Exit Sub
+                Else
+                    If Not drVision.SelectedIndex = 0 Then
+                        Exit Sub
+                    End If
+                End If
             End If
-            pnlVisionLightQty.Visible = Not IsNothing(drCompl.SelectedItem)
-            pnlVisionLightCost.Visible = Not IsNothing(drCompl.SelectedItem)
-            If IsNothing(drCompl.SelectedItem) Then Exit Sub
-            Dim replaceGlass As Boolean = drCompl.Text.Equals("Replace Glass", StringComparison.OrdinalIgnoreCase)
-            pnlDoorGlass.Visible = replaceGlass
-            ' Replace Glass is kept even without a cost entry; other choices only with one.
-            If replaceGlass Then dalDoorShared.drVisionCompl = drCompl.SelectedValue
-            Dim cost As dalDoorVisionCost = New dalDoorVisionCostDA().GetByAssosiacId(drCompl.SelectedValue.ToString())
-            If IsNothing(cost) Then Exit Sub
-            Dim qty As Integer = Math.Max(dalDoorShared.drVisionLightQty, 1)
-            drTxtMaterial.Text = (cost.MaterialCost * qty).ToString()
-            drTxtLabour.Text = (cost.LaborCost * qty).ToString()
-            lblVisionLightCostTotal.Text = "Total :  " & ((cost.MaterialCost + cost.LaborCost) * qty).ToString()
-            dalDoorShared.drVisionCompl = drCompl.SelectedValue
+            If Not IsNothing(drCompl.SelectedItem) Then
+                If drCompl.Text.Equals("Replace Glass", StringComparison.OrdinalIgnoreCase) Then
+                    pnlDoorGlass.Visible = True
+                    pnlVisionLightCost.Visible = True
+                    ' Replace Glass is kept even without a cost entry; other choices only with one.
+                    dalDoorShared.drVisionCompl = drCompl.SelectedValue
+                Else
+                    pnlVisionLightCost.Visible = True
+                    pnlDoorGlass.Visible = False
+                End If
+                Dim btmM As New dalDoorVisionCost
+                Dim btmb As New dalDoorVisionCostDA
+                btmM = btmb.GetByAssosiacId(drCompl.SelectedValue.ToString())
+                If Not IsNothing(btmM) Then
+                    pnlVisionLightCost.Visible = True
+                    If dalDoorShared.drVisionLightQty > 0 Then
+                        drTxtMaterial.Text = (btmM.MaterialCost * dalDoorShared.drVisionLightQty)
+                        drTxtLabour.Text = (btmM.LaborCost * dalDoorShared.drVisionLightQty)
+                        lblVisionLightCostTotal.Text = "Total :  " & ((btmM.MaterialCost + btmM.LaborCost) * dalDoorShared.drVisionLightQty).ToString()
+                    Else
+                        drTxtMaterial.Text = btmM.MaterialCost.ToString()
+                        drTxtLabour.Text = btmM.LaborCost.ToString()
+                        lblVisionLightCostTotal.Text = "Total :  " & (btmM.MaterialCost + btmM.LaborCost).ToString()
+                    End If
+                    dalDoorShared.drVisionCompl = drCompl.SelectedValue
+                End If
+                pnlVisionLightQty.Visible = True
+            Else
+                pnlVisionLightQty.Visible = False
+                pnlVisionLightCost.Visible = False
+            End If
         Catch ex As Exception
             MsgBox(Err.Number & Err.Description)
         End Try
     End Sub
 
     Private Sub drMater_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drMater.SelectedIndexChanged
-        If Not IsNothing(drMater.SelectedValue) Then dalDoorShared.drMaterial = drMater.SelectedValue.ToString()
+        If Not IsNothing(drMater.SelectedValue) Then
+            dalDoorShared.drMaterial = drMater.SelectedValue.ToString()
+        End If
     End Sub
 
     Private Sub drHand_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drHand.SelectedIndexChanged
-        If Not IsNothing(drHand.SelectedValue) Then dalDoorShared.drHandling = drHand.SelectedValue.ToString()
+        If Not IsNothing(drHand.SelectedValue) Then
+            dalDoorShared.drHandling = drHand.SelectedValue.ToString()
+        End If
     End Sub
 
     ''' <summary>A labelled door shows its pressure row, and its label condition row unless it is N/R.</summary>
     Private Sub drLabel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drLabel.SelectedIndexChanged
-        If IsNothing(drLabel.SelectedValue) Then Exit Sub
-        dalDoorShared.drLabel = drLabel.SelectedValue.ToString()
-        pnlDoorPressure.Visible = True
-        pnlDoorLabelCondition.Visible = Not drLabel.GetItemText(drLabel.SelectedItem).Equals("N/R")
+        If Not IsNothing(drLabel.SelectedValue) Then
+            dalDoorShared.drLabel = drLabel.SelectedValue.ToString()
+            pnlDoorPressure.Visible = True
+            pnlDoorLabelCondition.Visible = Not drLabel.GetItemText(drLabel.SelectedItem).Equals("N/R")
+        End If
     End Sub
 
     ''' <summary>
@@ -580,71 +628,120 @@ Partial Public Class CreateTypicalDoor
         End Try
     End Sub
 
-    ''' <summary>Shows the cost of the chosen door damage; a "Door Bottom" counts by the undercut quantity.</summary>
+    ''' <summary>
+    ''' As the survey's damage item handler: shows the cost of the chosen door damage; a "Door Bottom"
+    ''' counts by the undercut quantity. No item (-1) changes nothing.
+    ''' </summary>
     Private Sub DoorDmgDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DoorDmgDescription.SelectedIndexChanged
-        If IsNothing(DoorDmgDescription.SelectedValue) Then Exit Sub
-        Dim cost As dalDoorDamageCost = New dalDoorDamageCostDA().GetByAssosiacId(DoorDmgDescription.SelectedValue.ToString())
-        If IsNothing(cost) Then Exit Sub
-        Dim qty As Integer = If(cost.Description.Equals("Door Bottom", StringComparison.OrdinalIgnoreCase), Math.Max(dalDoorShared.drExcessiveUndercutQty, 1), 1)
-        pnlDoorDamageCost.Visible = True
-        drDmgMaterialCost.Text = (cost.MaterialCost * qty).ToString()
-        drDmgLaborCost.Text = (cost.LaborCost * qty).ToString()
-        drDmgTotalCost.Text = "Total :  " & ((cost.MaterialCost + cost.LaborCost) * qty).ToString()
-        dalDoorShared.drDamageItem = DoorDmgDescription.SelectedValue.ToString()
+        Dim btmM As New dalDoorDamageCost
+        Dim btmb As New dalDoorDamageCostDA
+        Try
+            If Not DoorDmgDescription.SelectedIndex = -1 Then
+                pnlDoorDamageCost.Visible = True
+                If Not IsNothing(DoorDmgDescription.SelectedValue) Then
+                    btmM = btmb.GetByAssosiacId(DoorDmgDescription.SelectedValue)
+                    If Not IsNothing(btmM) Then
+                        If btmM.Description.Equals("Door Bottom", StringComparison.OrdinalIgnoreCase) And dalDoorShared.drExcessiveUndercutQty > 0 Then
+                            drDmgMaterialCost.Text = (btmM.MaterialCost * dalDoorShared.drExcessiveUndercutQty)
+                            drDmgLaborCost.Text = (btmM.LaborCost * dalDoorShared.drExcessiveUndercutQty)
+                            drDmgTotalCost.Text = "Total :  " & ((btmM.MaterialCost * dalDoorShared.drExcessiveUndercutQty) + (btmM.LaborCost * dalDoorShared.drExcessiveUndercutQty)).ToString()
+                        Else
+                            drDmgMaterialCost.Text = btmM.MaterialCost
+                            drDmgLaborCost.Text = btmM.LaborCost
+                            drDmgTotalCost.Text = "Total :  " & (btmM.MaterialCost + btmM.LaborCost).ToString()
+                        End If
+                        dalDoorShared.drDamageItem = DoorDmgDescription.SelectedValue.ToString()
+                    End If
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(Err.Number & Err.Description)
+        End Try
     End Sub
 
-    ''' <summary>A vision light (Yes) is asked its compliance; No clears the vision light answers.</summary>
+    ''' <summary>
+    ''' As the survey's vision light handler: a vision light (Yes) is asked its compliance; any other
+    ''' answer clears the vision light answers.
+    ''' </summary>
     Private Sub drVision_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drVision.SelectedIndexChanged
-        Dim yes As Boolean = drVision.SelectedIndex = 0
-        dalDoorShared.drVisionLight = drVision.SelectedItem
-        Label61.Visible = yes
-        cmbDoorVisionCompliance.Visible = yes
-        drCompl.Visible = yes
-        If yes Then Exit Sub
-        pnlVisionLightCost.Visible = False
-        pnlDoorGlass.Visible = False
-        pnlVisionLightQty.Visible = False
-        dalDoorShared.drVisionCompliance = Nothing
-        dalDoorShared.drVisionCompl = Nothing
-        dalDoorShared.drVisionMaterial = Nothing
-        dalDoorShared.drVisionLabor = Nothing
-        dalDoorShared.drVisionWireGlass = False
-        dalDoorShared.drVisionGlassCut = False
-        dalDoorShared.drMaterialType = Nothing
-        SetDoorVisionNo()
+        Try
+            dalDoorShared.drVisionLight = drVision.SelectedItem
+            If drVision.SelectedIndex = 0 Then
+                cmbDoorVisionCompliance.Visible = True
+                Label61.Visible = True
+                drCompl.Visible = True
+            Else
+                Label61.Visible = False
+                drCompl.Visible = False
+                cmbDoorVisionCompliance.Visible = False
+                pnlVisionLightCost.Visible = False
+                pnlDoorGlass.Visible = False
+                pnlVisionLightQty.Visible = False
+                dalDoorShared.drVisionCompliance = Nothing
+                dalDoorShared.drVisionCompl = Nothing
+                dalDoorShared.drVisionMaterial = Nothing
+                dalDoorShared.drVisionLabor = Nothing
+                dalDoorShared.drVisionWireGlass = False
+                dalDoorShared.drVisionGlassCut = False
+                dalDoorShared.drMaterialType = Nothing
+                SetDoorVisionNo()
+            End If
+        Catch ex As Exception
+            MsgBox(Err.Number & Err.Description)
+        End Try
     End Sub
 
     ''' <summary>Excessive margin Yes opens its gap, description and positions; No closes row 4.</summary>
     Private Sub drExcessive_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drExcessive.SelectedIndexChanged
-        If drExcessive.SelectedIndex = -1 Then Exit Sub
-        Dim yes As Boolean = drExcessive.SelectedIndex = 0
-        If Not yes Then SetDoorExMarginNO() : pnlDoorRow4Cost.Visible = False
-        pnlDoorRow4GAP.Visible = yes
-        pnlDoorRow4Description.Visible = yes
-        btnExMargin.Visible = yes
+        If drExcessive.SelectedIndex <> -1 Then
+            Dim yes As Boolean = drExcessive.SelectedIndex = 0
+            If Not yes Then
+                SetDoorExMarginNO()
+                pnlDoorRow4Cost.Visible = False
+            End If
+            pnlDoorRow4GAP.Visible = yes
+            pnlDoorRow4Description.Visible = yes
+            btnExMargin.Visible = yes
+        End If
     End Sub
 
-    ''' <summary>Shows and stores the cost of the chosen excessive margin repair.</summary>
+    ''' <summary>As the survey's margin handler: shows and stores the cost of the chosen excessive margin repair.</summary>
     Private Sub ExcMrgndescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ExcMrgndescription.SelectedIndexChanged
-        If IsNothing(ExcMrgndescription.SelectedValue) Then Exit Sub
-        Dim cost As dalExcessiveMarginCost = New dalExcessiveMarginCostDA().GetByAssosiacId(ExcMrgndescription.SelectedValue.ToString())
-        If IsNothing(cost) Then Exit Sub
-        pnlDoorRow4Cost.Visible = True
-        ExcMrgnMaterialCost.Text = cost.MaterialCost.ToString()
-        ExcMrgnLaborCost.Text = cost.LaborCost.ToString()
-        ExcMrgnTotalCost.Text = "Total :  " & (cost.MaterialCost + cost.LaborCost).ToString()
-        dalDoorShared.drExMarginDescr = ExcMrgndescription.SelectedValue.ToString()
-        dalDoorShared.drExMarginMaterial = ExcMrgnMaterialCost.Text
-        dalDoorShared.drExMarginLabor = ExcMrgnLaborCost.Text
+        Dim excM As New dalExcessiveMarginCost
+        Dim excb As New dalExcessiveMarginCostDA
+        Try
+            ExcMrgnMaterialCost.Visible = True
+            ExcMrgnLaborCost.Visible = True
+            ExcMrgnTotalCost.Visible = True
+            If Not IsNothing(ExcMrgndescription.SelectedValue) Then
+                pnlDoorRow4Cost.Visible = True
+                excM = excb.GetByAssosiacId(ExcMrgndescription.SelectedValue.ToString())
+                If Not IsNothing(excM) Then
+                    ExcMrgnMaterialCost.Text = excM.MaterialCost.ToString()
+                    ExcMrgnLaborCost.Text = excM.LaborCost.ToString()
+                    ExcMrgnTotalCost.Text = "Total :  " & (excM.MaterialCost + excM.LaborCost).ToString
+                    dalDoorShared.drExMarginDescr = ExcMrgndescription.SelectedValue.ToString()
+                    dalDoorShared.drExMarginMaterial = ExcMrgnMaterialCost.Text
+                    dalDoorShared.drExMarginLabor = ExcMrgnLaborCost.Text
+                End If
+            End If
+        Catch ex As Exception
+            MsgBox(Err.Number & Err.Description)
+        End Try
     End Sub
 
     ''' <summary>Excessive undercut Yes opens its gap and description; No closes row 5.</summary>
     Private Sub drUndercut_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drUndercut.SelectedIndexChanged
-        If drUndercut.SelectedIndex = -1 Then Exit Sub
-        Dim yes As Boolean = drUndercut.SelectedIndex = 0
-        If Not yes Then SetDoorExUnderCutNo() : pnlDoorRow5Cost.Visible = False : pnlExcessiveUnercutQty.Visible = False
-        pnlDoorRow5GAP.Visible = yes
-        PnlDoorRow5Description.Visible = yes
+        If drUndercut.SelectedIndex <> -1 Then
+            Dim yes As Boolean = drUndercut.SelectedIndex = 0
+            If Not yes Then
+                SetDoorExUnderCutNo()
+                pnlDoorRow5Cost.Visible = False
+                pnlExcessiveUnercutQty.Visible = False
+            End If
+            pnlDoorRow5GAP.Visible = yes
+            PnlDoorRow5Description.Visible = yes
+        End If
     End Sub
 
 #Region "Door Hardware"

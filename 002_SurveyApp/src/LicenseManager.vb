@@ -8,15 +8,11 @@ Imports System.Text
 ''' </summary>
 Public Class LicenseManager
 
-    Private Shared Function Connection() As OleDbConnection
-        Return New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dalConnection.ConnectionString)
-    End Function
-
     ''' <summary>
     ''' Throws when the key is not stored, which the licence check treats as "not registered".
     ''' </summary>
     Public Shared Function GetSettingValues(ByVal key As String) As String
-        Dim cmd As New OleDbCommand("SELECT SettingValue FROM tblSetting WHERE SettingName=?", Connection())
+        Dim cmd As New OleDbCommand("SELECT SettingValue FROM tblSetting WHERE SettingName=?", dalConnectionHandler.Connection())
         cmd.Parameters.AddWithValue("@SettingName", key)
         Dim dt As New DataTable
         Call New OleDbDataAdapter(cmd).Fill(dt)
@@ -24,7 +20,7 @@ Public Class LicenseManager
     End Function
 
     Friend Shared Sub SetSettingValue(ByVal key As String, ByVal value As String)
-        Dim con As OleDbConnection = Connection()
+        Dim con As OleDbConnection = dalConnectionHandler.Connection()
         con.Open()
         Try
             Dim cmd As New OleDbCommand("DELETE FROM tblSetting WHERE SettingName=?", con)

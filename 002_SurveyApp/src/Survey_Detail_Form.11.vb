@@ -260,73 +260,93 @@ Partial Public Class Survey_Detail_Form
     ''' single-door entries, as in SetFrameValues.
     ''' </summary>
     Private Sub frmType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IsNothing(frmType.SelectedValue) Then Exit Sub
-        dalFrameShared.frmType = frmType.SelectedValue.ToString
-        Dim recertDA As New dalRecertDA
-        Dim frameType As String = frmType.GetItemText(frmType.SelectedItem)
-        Dim isSingle As Boolean = frameType = "Single" Or frameType = "Dutch"
-        BindList(frmRecert, If(isSingle, recertDA.GetAllForSingleDoor, recertDA.GetAll), "Description", AddressOf frmRecert_SelectedIndexChanged)
-        BindList(drRecert, If(isSingle, recertDA.GetAllForSingleDoor, recertDA.GetAll), "Description", AddressOf drRecert_SelectedIndexChanged)
+        If Not IsNothing(frmType.SelectedValue) Then
+            dalFrameShared.frmType = frmType.SelectedValue.ToString
+            Dim recertDA As New dalRecertDA
+            Dim frameType As String = frmType.GetItemText(frmType.SelectedItem)
+            If frameType = "Single" Or frameType = "Dutch" Then
+                BindList(frmRecert, recertDA.GetAllForSingleDoor, "Description", AddressOf frmRecert_SelectedIndexChanged)
+                BindList(drRecert, recertDA.GetAllForSingleDoor, "Description", AddressOf drRecert_SelectedIndexChanged)
+            Else
+                BindList(frmRecert, recertDA.GetAll, "Description", AddressOf frmRecert_SelectedIndexChanged)
+                BindList(drRecert, recertDA.GetAll, "Description", AddressOf drRecert_SelectedIndexChanged)
+            End If
+        End If
     End Sub
 
     Private Sub frmMater_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not IsNothing(frmMater.SelectedValue) Then dalFrameShared.frmMaterials = frmMater.SelectedValue.ToString
+        If Not IsNothing(frmMater.SelectedValue) Then
+            dalFrameShared.frmMaterials = frmMater.SelectedValue.ToString
+        End If
     End Sub
 
     ''' <summary>
     ''' A not-rated (N/R) frame label has no label condition row.
     ''' </summary>
     Private Sub frmLabel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IsNothing(frmLabel.SelectedValue) Then Exit Sub
-        dalFrameShared.frmLabel = frmLabel.SelectedValue.ToString
-        pnlFrameLabelCondition.Visible = Not frmLabel.GetItemText(frmLabel.SelectedItem).Equals("N/R")
+        If Not IsNothing(frmLabel.SelectedValue) Then
+            dalFrameShared.frmLabel = frmLabel.SelectedValue.ToString
+            pnlFrameLabelCondition.Visible = Not frmLabel.GetItemText(frmLabel.SelectedItem).Equals("N/R")
+        End If
     End Sub
 
     Private Sub frmRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not IsNothing(frmRecert.SelectedValue) Then dalFrameShared.frmRecert = frmRecert.SelectedValue.ToString
+        If Not IsNothing(frmRecert.SelectedValue) Then
+            dalFrameShared.frmRecert = frmRecert.SelectedValue.ToString
+        End If
     End Sub
 
     Private Sub frmGlassType_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not IsNothing(cmbTransomMaterialType.SelectedValue) Then dalFrameShared.frmTransomWireGlass = cmbTransomMaterialType.SelectedValue.ToString
+        If Not IsNothing(cmbTransomMaterialType.SelectedValue) Then
+            dalFrameShared.frmTransomWireGlass = cmbTransomMaterialType.SelectedValue.ToString
+        End If
     End Sub
 
     ''' <summary>
     ''' Prices the frame damage item from tblDamageCost and stores it with its costs.
     ''' </summary>
     Private Sub frmDmgDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IsNothing(frmDmgDescription.SelectedValue) Then Exit Sub
-        Dim rec As dalDamageCost = New dalDamageCostDA().GetByAssosiacId(frmDmgDescription.SelectedValue.ToString)
-        If IsNothing(rec) Then Exit Sub
-        pnlFrameDamageCost.Visible = True
-        frmDmgMaterialCost.Text = rec.MaterialCost.ToString
-        frmDmgLaborCost.Text = rec.LaborCost.ToString
-        frmDamagedTotalCost.Text = "Total : " & (rec.MaterialCost + rec.LaborCost).ToString
-        dalFrameShared.frmDamageDescr = rec.AssosiacId
-        dalFrameShared.frmDamageMaterial = frmDmgMaterialCost.Text
-        dalFrameShared.frmDamageLabor = frmDmgLaborCost.Text
+        If Not IsNothing(frmDmgDescription.SelectedValue) Then
+            Dim rec As dalDamageCost = New dalDamageCostDA().GetByAssosiacId(frmDmgDescription.SelectedValue.ToString)
+            If Not IsNothing(rec) Then
+                pnlFrameDamageCost.Visible = True
+                frmDmgMaterialCost.Text = rec.MaterialCost.ToString
+                frmDmgLaborCost.Text = rec.LaborCost.ToString
+                frmDamagedTotalCost.Text = "Total : " & (rec.MaterialCost + rec.LaborCost).ToString
+                dalFrameShared.frmDamageDescr = rec.AssosiacId
+                dalFrameShared.frmDamageMaterial = frmDmgMaterialCost.Text
+                dalFrameShared.frmDamageLabor = frmDmgLaborCost.Text
+            End If
+        End If
     End Sub
 
     ''' <summary>
     ''' Yes (index 0) needs no drywall description; No and Drawing Required show the description row.
     ''' </summary>
     Private Sub frmPenetration_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If frmPenetration.SelectedIndex = -1 Then Exit Sub
-        dalFrameShared.frmDW = frmPenetration.SelectedItem.ToString
-        pnlDryWall.Visible = frmPenetration.SelectedIndex <> 0
-        If frmPenetration.SelectedIndex = 0 Then pnlDryWallCost.Visible = False : dalFrameShared.frmDWDescr = Nothing
+        If frmPenetration.SelectedIndex <> -1 Then
+            dalFrameShared.frmDW = frmPenetration.SelectedItem.ToString
+            pnlDryWall.Visible = frmPenetration.SelectedIndex <> 0
+            If frmPenetration.SelectedIndex = 0 Then
+                pnlDryWallCost.Visible = False
+                dalFrameShared.frmDWDescr = Nothing
+            End If
+        End If
     End Sub
 
     ''' <summary>
     ''' Prices the drywall description from tblDrywallCost, as FrameRow6SelectDescription does.
     ''' </summary>
     Private Sub frmPenetrationDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IsNothing(frmPenetrationDescription.SelectedValue) Then Exit Sub
-        Dim rec As dalDrywallCost = New dalDrywallCostDA().GetByAssosiacId(frmPenetrationDescription.SelectedValue.ToString)
-        If IsNothing(rec) Then Exit Sub
-        pnlDryWallCost.Visible = True
-        txtDWMaterial.Text = rec.MaterialCost.ToString
-        txtDWLabor.Text = rec.LaborCost.ToString
-        dalFrameShared.frmDWDescr = rec.AssosiacId
+        If Not IsNothing(frmPenetrationDescription.SelectedValue) Then
+            Dim rec As dalDrywallCost = New dalDrywallCostDA().GetByAssosiacId(frmPenetrationDescription.SelectedValue.ToString)
+            If Not IsNothing(rec) Then
+                pnlDryWallCost.Visible = True
+                txtDWMaterial.Text = rec.MaterialCost.ToString
+                txtDWLabor.Text = rec.LaborCost.ToString
+                dalFrameShared.frmDWDescr = rec.AssosiacId
+            End If
+        End If
     End Sub
 
     ''' <summary>

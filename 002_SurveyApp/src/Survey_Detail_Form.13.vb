@@ -170,11 +170,15 @@ Partial Public Class Survey_Detail_Form
     ''' A transom or side light answered Yes (index 0) opens its row.
     ''' </summary>
     Private Sub frmTrans_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmTrans.SelectedIndexChanged
-        If frmTrans.SelectedIndex <> -1 Then pnlFrameTransomRow.Visible = frmTrans.SelectedIndex = 0
+        If frmTrans.SelectedIndex <> -1 Then
+            pnlFrameTransomRow.Visible = frmTrans.SelectedIndex = 0
+        End If
     End Sub
 
     Private Sub frmSideLight_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmSideLight.SelectedIndexChanged
-        If frmSideLight.SelectedIndex <> -1 Then pnlFrameSideLightRow.Visible = frmSideLight.SelectedIndex = 0
+        If frmSideLight.SelectedIndex <> -1 Then
+            pnlFrameSideLightRow.Visible = frmSideLight.SelectedIndex = 0
+        End If
     End Sub
 
     ''' <summary>
@@ -182,36 +186,43 @@ Partial Public Class Survey_Detail_Form
     ''' SetFrameValues shows them. No answer (-1) changes nothing.
     ''' </summary>
     Private Sub frmDamage_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmDamage.SelectedIndexChanged
-        If frmDamage.SelectedIndex = -1 Then Exit Sub
-        pnlFrameDamage.Visible = frmDamage.SelectedIndex = 0
-        If frmDamage.SelectedIndex > 0 Then
-            pnlFrameDamageCost.Visible = False
-            dalFrameShared.frmDamageDescr = Nothing
-            dalFrameShared.frmDamageMaterial = Nothing
-            dalFrameShared.frmDamageLabor = Nothing
+        If frmDamage.SelectedIndex <> -1 Then
+            pnlFrameDamage.Visible = frmDamage.SelectedIndex = 0
+            If frmDamage.SelectedIndex > 0 Then
+                pnlFrameDamageCost.Visible = False
+                dalFrameShared.frmDamageDescr = Nothing
+                dalFrameShared.frmDamageMaterial = Nothing
+                dalFrameShared.frmDamageLabor = Nothing
+            End If
         End If
     End Sub
 
     Private Sub frmHoles_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmHoles.SelectedIndexChanged
-        If frmHoles.SelectedIndex = -1 Then Exit Sub
-        pnlExcessiveHoles.Visible = frmHoles.SelectedIndex = 0
-        If frmHoles.SelectedIndex = 1 Then pnlExcessiveHolesCost.Visible = False : dalFrameShared.frmExHolesDescr = Nothing
+        If frmHoles.SelectedIndex <> -1 Then
+            pnlExcessiveHoles.Visible = frmHoles.SelectedIndex = 0
+            If frmHoles.SelectedIndex = 1 Then
+                pnlExcessiveHolesCost.Visible = False
+                dalFrameShared.frmExHolesDescr = Nothing
+            End If
+        End If
     End Sub
 
     ''' <summary>
     ''' Prices the excessive holes from tblExcessiveCost, as FrameRow5SelectDescription does.
     ''' </summary>
     Private Sub frmHolesDescription_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles frmHolesDescription.SelectedIndexChanged
-        If IsNothing(frmHolesDescription.SelectedValue) Then Exit Sub
-        Dim rec As dalExcessiveCost = New dalExcessiveCostDA().GetByAssosiacId(frmHolesDescription.SelectedValue.ToString)
-        If IsNothing(rec) Then Exit Sub
-        pnlExcessiveHolesCost.Visible = True
-        frmExcMaterialCost.Text = rec.MaterialCost.ToString
-        frmExcLaborCost.Text = rec.LaborCost.ToString
-        frmExcTotalCost.Text = "Total : " & (rec.MaterialCost + rec.LaborCost).ToString
-        dalFrameShared.frmExHolesDescr = rec.AssosiacId
-        dalFrameShared.frmExHolesMaterial = frmExcMaterialCost.Text
-        dalFrameShared.frmExHolesLabor = frmExcLaborCost.Text
+        If Not IsNothing(frmHolesDescription.SelectedValue) Then
+            Dim rec As dalExcessiveCost = New dalExcessiveCostDA().GetByAssosiacId(frmHolesDescription.SelectedValue.ToString)
+            If Not IsNothing(rec) Then
+                pnlExcessiveHolesCost.Visible = True
+                frmExcMaterialCost.Text = rec.MaterialCost.ToString
+                frmExcLaborCost.Text = rec.LaborCost.ToString
+                frmExcTotalCost.Text = "Total : " & (rec.MaterialCost + rec.LaborCost).ToString
+                dalFrameShared.frmExHolesDescr = rec.AssosiacId
+                dalFrameShared.frmExHolesMaterial = frmExcMaterialCost.Text
+                dalFrameShared.frmExHolesLabor = frmExcLaborCost.Text
+            End If
+        End If
     End Sub
 
     ''' <summary>
@@ -219,16 +230,20 @@ Partial Public Class Survey_Detail_Form
     ''' description are asked. No or N/A closes row 4 and clears it.
     ''' </summary>
     Private Sub drExcessive_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drExcessive.SelectedIndexChanged
-        If drExcessive.SelectedIndex = -1 Then Exit Sub
-        Dim yes As Boolean = drExcessive.SelectedIndex = 0
-        If Not yes Then SetDoorExMarginNO() : pnlDoorRow4Cost.Visible = False
-        If yes And formLoaded And AppUtility.PopUpFormsEnabled Then
-            DoorRow4SelectGap.ShowDialog()
-            DoorRow4SelectDescription.ShowDialog()
+        If drExcessive.SelectedIndex <> -1 Then
+            Dim yes As Boolean = drExcessive.SelectedIndex = 0
+            If Not yes Then
+                SetDoorExMarginNO()
+                pnlDoorRow4Cost.Visible = False
+            End If
+            If yes And formLoaded And AppUtility.PopUpFormsEnabled Then
+                DoorRow4SelectGap.ShowDialog()
+                DoorRow4SelectDescription.ShowDialog()
+            End If
+            pnlDoorRow4GAP.Visible = yes
+            pnlDoorRow4Description.Visible = yes
+            btnExMargin.Visible = yes
         End If
-        pnlDoorRow4GAP.Visible = yes
-        pnlDoorRow4Description.Visible = yes
-        btnExMargin.Visible = yes
     End Sub
 
     ''' <summary>
@@ -236,102 +251,139 @@ Partial Public Class Survey_Detail_Form
     ''' closes row 5 and clears it.
     ''' </summary>
     Private Sub drUndercut_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drUndercut.SelectedIndexChanged
-        If drUndercut.SelectedIndex = -1 Then Exit Sub
-        Dim yes As Boolean = drUndercut.SelectedIndex = 0
-        If Not yes Then SetDoorExUnderCutNo() : pnlDoorRow5Cost.Visible = False : pnlExcessiveUnercutQty.Visible = False
-        If yes And formLoaded And AppUtility.PopUpFormsEnabled Then
-            DoorRow5SelectGAP.ShowDialog()
-            DoorRow5SelectDescription.ShowDialog()
-        End If
-        pnlDoorRow5GAP.Visible = yes
-        PnlDoorRow5Description.Visible = yes
-    End Sub
-
-    ''' <summary>
-    ''' The Adj/Replace answer of a hardware row: Adj opens the row's adjustment, Replace its cost,
-    ''' priced from the item times the row's quantity as SetHWCloser prices it. The answer and the
-    ''' costs go to the row's hw*Compl, hw*Cost and hw*Labor. No answer (-1) changes nothing.
-    ''' </summary>
-    Private Sub SetCompl(ByVal pCompl As ComboBox, ByVal pItem As ComboBox, ByVal pQty As Double, ByVal pAdjustment As Panel, ByVal pCostPanel As Panel, ByVal pCost As TextBox, ByVal pLabor As TextBox, ByVal pShared As String)
-        If pCompl.SelectedIndex = -1 Then Exit Sub
-        pAdjustment.Visible = pCompl.SelectedIndex = 0
-        pCostPanel.Visible = pCompl.SelectedIndex = 1
-        If pCompl.SelectedIndex = 1 And Not IsNothing(pItem.SelectedValue) Then
-            Dim item As dalItem = New dalItemDA().GetByAssosiacId(pItem.SelectedValue.ToString)
-            If Not IsNothing(item) Then
-                pCost.Text = item.itemMaterialCost * Math.Max(pQty, 1)
-                pLabor.Text = item.itemLaborCost * Math.Max(pQty, 1)
+        If drUndercut.SelectedIndex <> -1 Then
+            Dim yes As Boolean = drUndercut.SelectedIndex = 0
+            If Not yes Then
+                SetDoorExUnderCutNo()
+                pnlDoorRow5Cost.Visible = False
+                pnlExcessiveUnercutQty.Visible = False
             End If
+            If yes And formLoaded And AppUtility.PopUpFormsEnabled Then
+                DoorRow5SelectGAP.ShowDialog()
+                DoorRow5SelectDescription.ShowDialog()
+            End If
+            pnlDoorRow5GAP.Visible = yes
+            PnlDoorRow5Description.Visible = yes
         End If
-        GetType(dalHardwareShared).GetProperty(pShared & "Compl").SetValue(Nothing, pCompl.Text, Nothing)
-        GetType(dalHardwareShared).GetProperty(pShared & "Cost").SetValue(Nothing, pCost.Text, Nothing)
-        GetType(dalHardwareShared).GetProperty(pShared & "Labor").SetValue(Nothing, pLabor.Text, Nothing)
     End Sub
 
     Private Sub hingeCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hingeCompl.SelectedIndexChanged
-        SetCompl(hingeCompl, HrdHinge, Val(hwHingeQty), pnlHingeAdjustment, pnlHingeCost, txtHingeCost, hingeLabor, "hwHinge")
+        If hingeCompl.SelectedIndex <> -1 Then
+            SetCompl(hingeCompl, HrdHinge, Val(hwHingeQty), pnlHingeAdjustment, pnlHingeCost, txtHingeCost, hingeLabor)
+            hwHingeCompl = hingeCompl.Text
+            hwHingeCost = txtHingeCost.Text
+            hwHingeLabor = hingeLabor.Text
+        End If
     End Sub
 
     Private Sub closerCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles closerCompl.SelectedIndexChanged
-        SetCompl(closerCompl, hrdCloser, hwCloserQty, pnlCloserAdjustment, pnlCloserCost, txtCloserCost, txtCloserLabor, "hwCloser")
+        If closerCompl.SelectedIndex <> -1 Then
+            SetCompl(closerCompl, hrdCloser, hwCloserQty, pnlCloserAdjustment, pnlCloserCost, txtCloserCost, txtCloserLabor)
+            hwCloserCompl = closerCompl.Text
+            hwCloserCost = txtCloserCost.Text
+            hwCloserLabor = txtCloserLabor.Text
+        End If
     End Sub
 
     Private Sub lockCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lockCompl.SelectedIndexChanged
-        SetCompl(lockCompl, hrdRepairLock, hwLockQty, pnlLockAdjustment, pnlLockCost, repairlockCost, repairlockLabor, "hwLocks")
+        If lockCompl.SelectedIndex <> -1 Then
+            SetCompl(lockCompl, hrdRepairLock, hwLockQty, pnlLockAdjustment, pnlLockCost, repairlockCost, repairlockLabor)
+            hwLocksCompl = lockCompl.Text
+            hwLocksCost = repairlockCost.Text
+            hwLocksLabor = repairlockLabor.Text
+        End If
     End Sub
 
     Private Sub protectionCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles protectionCompl.SelectedIndexChanged
-        SetCompl(protectionCompl, hrdProtection, Protection_label_qty, pnlProtectionAdjustment, pnlHWProtectionCost, protectionCost, protectionLabor, "hwProtection")
+        If protectionCompl.SelectedIndex <> -1 Then
+            SetCompl(protectionCompl, hrdProtection, Protection_label_qty, pnlProtectionAdjustment, pnlHWProtectionCost, protectionCost, protectionLabor)
+            hwProtectionCompl = protectionCompl.Text
+            hwProtectionCost = protectionCost.Text
+            hwProtectionLabor = protectionLabor.Text
+        End If
     End Sub
 
     Private Sub stopCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles stopCompl.SelectedIndexChanged
-        SetCompl(stopCompl, hrdStop, hwStopQty, pnlStopAdjustment, pnlStopCost, hrdstopCost, hrdstopLabor, "hwStops")
+        If stopCompl.SelectedIndex <> -1 Then
+            SetCompl(stopCompl, hrdStop, hwStopQty, pnlStopAdjustment, pnlStopCost, hrdstopCost, hrdstopLabor)
+            hwStopsCompl = stopCompl.Text
+            hwStopsCost = hrdstopCost.Text
+            hwStopsLabor = hrdstopLabor.Text
+        End If
     End Sub
 
     Private Sub drbtmCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles drbtmCompl.SelectedIndexChanged
-        SetCompl(drbtmCompl, hrdDoorBottom, hwDoorBottomQty, pnlDoorBottomAdjustment, pnlHWDBCost, hrdDrBtmCost, hrdDrBtmLabor, "hwDrBottom")
+        If drbtmCompl.SelectedIndex <> -1 Then
+            SetCompl(drbtmCompl, hrdDoorBottom, hwDoorBottomQty, pnlDoorBottomAdjustment, pnlHWDBCost, hrdDrBtmCost, hrdDrBtmLabor)
+            hwDrBottomCompl = drbtmCompl.Text
+            hwDrBottomCost = hrdDrBtmCost.Text
+            hwDrBottomLabor = hrdDrBtmLabor.Text
+        End If
     End Sub
 
     Private Sub pairCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pairCompl.SelectedIndexChanged
-        SetCompl(pairCompl, hrdPair, 1, pnlPairHardwareAdjustment, pnlHWPairCost, hrdpairCost, hrdpairLabor, "hwPairHW")
+        If pairCompl.SelectedIndex <> -1 Then
+            SetCompl(pairCompl, hrdPair, 1, pnlPairHardwareAdjustment, pnlHWPairCost, hrdpairCost, hrdpairLabor)
+            hwPairHWCompl = pairCompl.Text
+            hwPairHWCost = hrdpairCost.Text
+            hwPairHWLabor = hrdpairLabor.Text
+        End If
     End Sub
 
     Private Sub exitCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles exitCompl.SelectedIndexChanged
-        SetCompl(exitCompl, hrdDevice, hwExitDeviceQty, pnlExitDeviceAdjustment, pnlHWExitDeviceCost, hrddeviceCost, hrddeviceLabor, "hwExitDevice")
+        If exitCompl.SelectedIndex <> -1 Then
+            SetCompl(exitCompl, hrdDevice, hwExitDeviceQty, pnlExitDeviceAdjustment, pnlHWExitDeviceCost, hrddeviceCost, hrddeviceLabor)
+            hwExitDeviceCompl = exitCompl.Text
+            hwExitDeviceCost = hrddeviceCost.Text
+            hwExitDeviceLabor = hrddeviceLabor.Text
+        End If
     End Sub
 
     Private Sub HrdSelfClose_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdSelfClose.SelectedIndexChanged
-        If HrdSelfClose.SelectedIndex <> -1 Then hwSelfClosing = HrdSelfClose.Text
+        If HrdSelfClose.SelectedIndex <> -1 Then
+            hwSelfClosing = HrdSelfClose.Text
+        End If
     End Sub
 
     Private Sub HrdSelfLatching_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdSelfLatching.SelectedIndexChanged
-        If HrdSelfLatching.SelectedIndex <> -1 Then hwSelfLatching = HrdSelfLatching.Text
+        If HrdSelfLatching.SelectedIndex <> -1 Then
+            hwSelfLatching = HrdSelfLatching.Text
+        End If
     End Sub
 
     ''' <summary>
     ''' Missing screws Yes offers the screws list (MissingScrews).
     ''' </summary>
     Private Sub HrdScrews_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdScrews.SelectedIndexChanged
-        If HrdScrews.SelectedIndex <> -1 Then btnMissingScrews.Visible = HrdScrews.SelectedIndex = 0
+        If HrdScrews.SelectedIndex <> -1 Then
+            btnMissingScrews.Visible = HrdScrews.SelectedIndex = 0
+        End If
     End Sub
 
     ''' <summary>
     ''' Thru-bolts to replace show their cost from tblThruBoltCost.
     ''' </summary>
     Private Sub HrdThrubolts_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdThrubolts.SelectedIndexChanged
-        If IsNothing(HrdThrubolts.SelectedValue) Then Exit Sub
-        Dim rec As dalThruBoltCost = New dalThruBoltCostDA().GetByAssosiacId(HrdThrubolts.SelectedValue.ToString)
-        pnlThruBoltCost.Visible = HrdThrubolts.Text = "Replace"
-        If Not IsNothing(rec) Then txtThruBoltMaterial.Text = rec.MaterialCost.ToString : txtThruBoltLabor.Text = rec.LaborCost.ToString
+        If Not IsNothing(HrdThrubolts.SelectedValue) Then
+            Dim rec As dalThruBoltCost = New dalThruBoltCostDA().GetByAssosiacId(HrdThrubolts.SelectedValue.ToString)
+            pnlThruBoltCost.Visible = HrdThrubolts.Text = "Replace"
+            If Not IsNothing(rec) Then
+                txtThruBoltMaterial.Text = rec.MaterialCost.ToString
+                txtThruBoltLabor.Text = rec.LaborCost.ToString
+            End If
+        End If
     End Sub
 
     ''' <summary>
     ''' A fire pin (Yes) has its integrity row; any other answer closes and clears it.
     ''' </summary>
     Private Sub HrdPin_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdPin.SelectedIndexChanged
-        If HrdPin.SelectedIndex = -1 Then Exit Sub
-        pnlFirePinIntegrity.Visible = HrdPin.SelectedIndex = 0
-        If HrdPin.SelectedIndex <> 0 Then cmbFirePinIntegrity.SelectedIndex = -1
+        If HrdPin.SelectedIndex <> -1 Then
+            pnlFirePinIntegrity.Visible = HrdPin.SelectedIndex = 0
+            If HrdPin.SelectedIndex <> 0 Then
+                cmbFirePinIntegrity.SelectedIndex = -1
+            End If
+        End If
     End Sub
 
     ''' <summary>
@@ -339,9 +391,12 @@ Partial Public Class Survey_Detail_Form
     ''' and clears it.
     ''' </summary>
     Private Sub HrdULLabel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles HrdULLabel.SelectedIndexChanged
-        If HrdULLabel.SelectedIndex = -1 Then Exit Sub
-        pnlAuxHardware.Visible = HrdULLabel.SelectedIndex = 1
-        If HrdULLabel.SelectedIndex <> 1 Then cmbAuxHardwareCategory.SelectedIndex = -1
+        If HrdULLabel.SelectedIndex <> -1 Then
+            pnlAuxHardware.Visible = HrdULLabel.SelectedIndex = 1
+            If HrdULLabel.SelectedIndex <> 1 Then
+                cmbAuxHardwareCategory.SelectedIndex = -1
+            End If
+        End If
     End Sub
 
     ''' <summary>

@@ -459,34 +459,42 @@ Partial Public Class Survey_Detail_Form
     End Sub
 
     Private Sub drMater_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not IsNothing(drMater.SelectedValue) Then dalDoorShared.drMaterial = drMater.SelectedValue.ToString
+        If Not IsNothing(drMater.SelectedValue) Then
+            dalDoorShared.drMaterial = drMater.SelectedValue.ToString
+        End If
     End Sub
 
     Private Sub drHand_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not IsNothing(drHand.SelectedValue) Then dalDoorShared.drHandling = drHand.SelectedValue.ToString
+        If Not IsNothing(drHand.SelectedValue) Then
+            dalDoorShared.drHandling = drHand.SelectedValue.ToString
+        End If
     End Sub
 
     Private Sub drRecert_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If Not IsNothing(drRecert.SelectedValue) Then dalDoorShared.drRecert = drRecert.SelectedValue.ToString
+        If Not IsNothing(drRecert.SelectedValue) Then
+            dalDoorShared.drRecert = drRecert.SelectedValue.ToString
+        End If
     End Sub
 
     ''' <summary>
     ''' A labelled door shows its pressure row, and its label condition row unless it is N/R.
     ''' </summary>
     Private Sub drLabel_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If IsNothing(drLabel.SelectedValue) Then Exit Sub
-        dalDoorShared.drLabel = drLabel.SelectedValue.ToString
-        pnlDoorPressure.Visible = True
-        pnlDoorLabelCondition.Visible = Not drLabel.GetItemText(drLabel.SelectedItem).Equals("N/R")
+        If Not IsNothing(drLabel.SelectedValue) Then
+            dalDoorShared.drLabel = drLabel.SelectedValue.ToString
+            pnlDoorPressure.Visible = True
+            pnlDoorLabelCondition.Visible = Not drLabel.GetItemText(drLabel.SelectedItem).Equals("N/R")
+        End If
     End Sub
 
     ''' <summary>
     ''' Only a positive-pressure door has the intumescent seal row (hardware row 10).
     ''' </summary>
     Private Sub drPressure_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
-        If drPressure.SelectedIndex = -1 Then Exit Sub
-        dalDoorShared.drPressureLabel = drPressure.SelectedItem.ToString
-        pnlHwRow10.Visible = dalDoorShared.drPressureLabel.Equals("Positive Pressure")
+        If drPressure.SelectedIndex <> -1 Then
+            dalDoorShared.drPressureLabel = drPressure.SelectedItem.ToString
+            pnlHwRow10.Visible = dalDoorShared.drPressureLabel.Equals("Positive Pressure")
+        End If
     End Sub
 
 End Class

@@ -73,21 +73,6 @@ Partial Public Class Survey_Detail_Form
     End Sub
 
     ''' <summary>
-    ''' Selects a saved value: by AssosiacId in a bound list, by text in a fixed one; an empty value
-    ''' or one not in the list leaves nothing selected.
-    ''' </summary>
-    Private Sub SetCombo(ByVal pCombo As ComboBox, ByVal pValue As Object)
-        If IsNothing(pCombo.DataSource) Then
-            pCombo.SelectedIndex = -1
-            pCombo.SelectedIndex = pCombo.FindStringExact(CStr(pValue))
-        ElseIf CStr(pValue) = String.Empty Then
-            pCombo.SelectedIndex = -1
-        Else
-            pCombo.SelectedValue = pValue
-        End If
-    End Sub
-
-    ''' <summary>
     ''' Fills the form from the shared facility and frame records. Any exception inside the Try is
     ''' swallowed, so the form can be left partly filled with no message; only the custom frame
     ''' extension step after the Try still runs.

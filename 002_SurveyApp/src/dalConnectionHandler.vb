@@ -4,7 +4,7 @@ Imports System.Data.OleDb
 ''' use. Errors reach the callers, which log them.
 ''' </summary>
 Module dalConnectionHandler
-    Private Function Connection() As OleDbConnection
+    Function Connection() As OleDbConnection
         Return New OleDbConnection("Provider=Microsoft.Jet.OLEDB.4.0;Data Source=" & dalConnection.ConnectionString)
     End Function
     Function ExecuteFetch(ByVal sql As String) As DataTable
