@@ -159,7 +159,7 @@ Public Class Maintenance_tables
                 btnNew.Visible = False
                 btnDelete.Visible = False
                 adp = Nothing
-                dgvTableData.DataSource = Nothing
+                dgvTableData.Columns.Clear()
             End If
             ' Each Door and Frame query selects the id first and the description second. Cost
             ' tables add LaborCost then MaterialCost. The update and insert code reads cells 0 to
@@ -310,7 +310,19 @@ Public Class Maintenance_tables
             ' so Fill would throw.
             If (rdbtnHardware.Checked = False) And rdbtnSystem.Checked = False And (cmbTables.Text <> "Door System Cost") Then
                 adp.Fill(ds)
-                dgvTableData.DataSource = ds.Tables(0)
+                ' The grid holds copies of the rows instead of being bound to the table. Bound, Mono's
+                ' DataGridView replaces its new row with rows it adds to the table's view and then
+                ' drops them, which ends the program. Leaving the current cell first closes a new row
+                ' the user entered, so that the next New shows one again.
+                dgvTableData.CurrentCell = Nothing
+                dgvTableData.Columns.Clear()
+                For Each column As DataColumn In ds.Tables(0).Columns
+                    dgvTableData.Columns.Add(column.ColumnName, column.ColumnName)
+                    dgvTableData.Columns(column.Ordinal).ValueType = column.DataType
+                Next
+                For Each row As DataRow In ds.Tables(0).Rows
+                    dgvTableData.Rows.Add(row.ItemArray)
+                Next
                 ' Column 0 is the id. It is hidden but still read through Cells(0) by the update,
                 ' insert and delete code.
                 dgvTableData.Columns(0).Visible = False

@@ -1,3 +1,4 @@
+Imports System.Reflection
 Imports SurveyApp.My
 
 ''' <summary>Main menu, Edit Component Types (Maintenance_tables) and the dialogs its list opens, behind the licence check.</summary>
@@ -48,17 +49,40 @@ Public Class MaintenanceTests
         Ui.Run(Sub() Ui.Click(b), Function(f) If(Ui.MessageText(f) Is Nothing, DialogResult.None, DialogResult.Yes))
     End Sub
 
+    Private Shared Sub Raise(grid As DataGridView, handler As String, e As EventArgs)
+        Ui.Run(Sub() GetType(DataGridView).GetMethod(handler, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {e}))
+    End Sub
+
+    ''' <summary>Clicks a cell of the grid (column -1: its row header) as the mouse does.</summary>
+    Private Shared Sub ClickCell(grid As DataGridView, column As Integer, row As Integer)
+        Dim r = grid.GetCellDisplayRectangle(column, row, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        Raise(grid, "OnMouseDown", e)
+        Raise(grid, "OnMouseUp", e)
+        Raise(grid, "OnMouseClick", e)
+    End Sub
+
+    ''' <summary>Types text into the current cell (a keystroke starts the edit), then presses key (Tab or Enter).</summary>
+    Private Shared Sub TypeIn(grid As DataGridView, text As String, key As Keys)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = text
+        Ui.Run(Sub() GetType(DataGridView).GetMethod("ProcessDialogKey", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(grid, {key}))
+    End Sub
+
     <Fact>
     Public Sub GridRowsAreEditedAddedAndDeleted()
         Dim m = Open("Frame")
         Pick(m.cmbTables, "Frame Extension")
         Dim grid = m.dgvTableData
         Assert.Equal({"Standard Extension", "Custom Extension"}, grid.Rows.Cast(Of DataGridViewRow).Select(Function(r) CStr(r.Cells(1).Value)))
-        grid.Rows(0).Cells(1).Value = "Std Extension"
+        ClickCell(grid, 1, 0)
+        TypeIn(grid, "Std Extension", Keys.Enter)
         Press(m.btnSave)
         Ui.Click(m.btnNew)
-        ' What typing into the new row does: the grid adds a row to its table above the placeholder.
-        CType(grid.DataSource, DataTable).Rows.Add(Nothing, "Deep Extension", 90, 300)
+        ClickCell(grid, 1, 2)
+        TypeIn(grid, "Deep Extension", Keys.Tab)
+        TypeIn(grid, "90", Keys.Tab)
+        TypeIn(grid, "300", Keys.Enter)
         Press(m.btnSave)
         Assert.Equal("Std Extension:90:120 Custom Extension:150:240 Deep Extension:90:300", Db("SELECT Description,LaborCost,MaterialCost FROM tblFrameExtension"))
         Press(m.btnDelete)
@@ -67,6 +91,8 @@ Public Class MaintenanceTests
         Press(m.btnDelete)
         Assert.Equal("Std Extension Deep Extension", Db("SELECT Description FROM tblFrameExtension"))
         Assert.Equal(2, grid.Rows.Count)
+        Ui.Click(m.btnNew)
+        Assert.True(grid.Rows(2).IsNewRow)
     End Sub
 
     <Fact>
