@@ -503,6 +503,15 @@ Public Class Maintenance_tables
         btnDelete.Enabled = True
     End Sub
     ''' <summary>
+    ''' Mono's DataGridView raises no RowHeaderMouseClick, so a click that lands on a row header
+    ''' enables Delete here too.
+    ''' </summary>
+    Private Sub dgvTableData_MouseClick(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles dgvTableData.MouseClick
+        If dgvTableData.HitTest(e.X, e.Y).Type = DataGridViewHitTestType.RowHeader Then
+            btnDelete.Enabled = True
+        End If
+    End Sub
+    ''' <summary>
     ''' The form is hidden, not closed, so the instance and its current selection remain for the
     ''' next Show.
     ''' </summary>

@@ -85,9 +85,9 @@ Public Class MaintenanceTests
         TypeIn(grid, "300", Keys.Enter)
         Press(m.btnSave)
         Assert.Equal("Std Extension:90:120 Custom Extension:150:240 Deep Extension:90:300", Db("SELECT Description,LaborCost,MaterialCost FROM tblFrameExtension"))
-        Press(m.btnDelete)
-        Assert.StartsWith("Please select a complete row.", Ui.Messages.Last)
-        grid.Rows(1).Selected = True
+        Assert.False(m.btnDelete.Enabled)
+        ClickCell(grid, -1, 1)
+        Assert.True(m.btnDelete.Enabled)
         Press(m.btnDelete)
         Assert.Equal("Std Extension Deep Extension", Db("SELECT Description FROM tblFrameExtension"))
         Assert.Equal(2, grid.Rows.Count)
