@@ -845,8 +845,13 @@ Partial Public Class CreateTypicalDoor
                             'work the item data
                             If Not IsNothing(itemDm) Then
 
-                                txtHingeCost.Text = itemDm.itemMaterialCost
-                                hingeLabor.Text = itemDm.itemLaborCost
+                                If dalHardwareShared.hwHingeQty > 0 Then
+                                    txtHingeCost.Text = CStr(CDbl(itemDm.itemMaterialCost) * dalHardwareShared.hwHingeQty)
+                                    hingeLabor.Text = CStr(CDbl(itemDm.itemLaborCost) * dalHardwareShared.hwHingeQty)
+                                Else
+                                    txtHingeCost.Text = itemDm.itemMaterialCost
+                                    hingeLabor.Text = itemDm.itemLaborCost
+                                End If
                             End If
                         Else
                             pnlHingeCost.Visible = False

@@ -90,8 +90,8 @@ Public Class TypicalDoorTests
                      New dalHardwareDA().GetByFacility(id).hwCloserCost, New dalHardwareDA().GetByFacility(id).hwHingeCost})
         Ui.Run(Sub() Ui.Click(f.btnClose))
         Dim g = OpenFromSearch()
-        Assert.Equal({"Single", "15-30 min", "Wood", "30-45 min", "Closure", "Replace", "260"},
-                     {g.frmType.Text, g.frmDmgDescription.Text, g.drMater.Text, g.DoorDmgDescription.Text, g.hrdCloser.Text, g.closerCompl.Text, g.txtCloserCost.Text})
+        Assert.Equal({"Single", "15-30 min", "Wood", "30-45 min", "Closure", "Replace", "260", "54"},
+                     {g.frmType.Text, g.frmDmgDescription.Text, g.drMater.Text, g.DoorDmgDescription.Text, g.hrdCloser.Text, g.closerCompl.Text, g.txtCloserCost.Text, g.txtHingeCost.Text})
     End Sub
 
     <Fact>
