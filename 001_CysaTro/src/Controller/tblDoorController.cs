@@ -152,8 +152,8 @@ namespace CysaTro.Controller
         }
 
         /// <summary>
-        /// Reader version of the row mapping. Only facilityid is NULL-checked; every other column
-        /// is cast directly, so a NULL in any of them throws InvalidCastException. The reader must
+        /// Reader version of the row mapping. Only doorid is required; any other NULL column is
+        /// skipped and its property keeps the default of a new tblDoor. The reader must
         /// already be positioned on a row by Read().
         /// </summary>
         public static tblDoor BindObject(SqlCeDataReader _dr)
@@ -166,69 +166,101 @@ namespace CysaTro.Controller
             if (!_dr.IsDBNull(_dr.GetOrdinal("facilityid")))
                 _tblDoor.FacilityId = (int)_dr["facilityid"];
 
-            _tblDoor.drW = (string)_dr["drw"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drw")))
+                _tblDoor.drW = (string)_dr["drw"];
 
-            _tblDoor.drH = (string)_dr["drh"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drh")))
+                _tblDoor.drH = (string)_dr["drh"];
 
-            _tblDoor.drMaterial = (string)_dr["drmaterial"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drmaterial")))
+                _tblDoor.drMaterial = (string)_dr["drmaterial"];
 
-            _tblDoor.drHandling = (string)_dr["drhandling"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drhandling")))
+                _tblDoor.drHandling = (string)_dr["drhandling"];
 
-            _tblDoor.drLabel = (string)_dr["drlabel"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drlabel")))
+                _tblDoor.drLabel = (string)_dr["drlabel"];
 
-            _tblDoor.drRecert = (string)_dr["drrecert"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drrecert")))
+                _tblDoor.drRecert = (string)_dr["drrecert"];
 
-            _tblDoor.drSmokeLabel = (bool)_dr["drsmokelabel"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drsmokelabel")))
+                _tblDoor.drSmokeLabel = (bool)_dr["drsmokelabel"];
 
-            _tblDoor.drPressureLabel = (bool)_dr["drpressurelabel"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drpressurelabel")))
+                _tblDoor.drPressureLabel = (bool)_dr["drpressurelabel"];
 
-            _tblDoor.drVisionLight = (bool)_dr["drvisionlight"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drvisionlight")))
+                _tblDoor.drVisionLight = (bool)_dr["drvisionlight"];
 
-            _tblDoor.drVisionCompl = (string)_dr["drvisioncompl"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drvisioncompl")))
+                _tblDoor.drVisionCompl = (string)_dr["drvisioncompl"];
 
-            _tblDoor.drVisionMaterial = (string)_dr["drvisionmaterial"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drvisionmaterial")))
+                _tblDoor.drVisionMaterial = (string)_dr["drvisionmaterial"];
 
-            _tblDoor.drVisionLabor = (string)_dr["drvisionlabor"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drvisionlabor")))
+                _tblDoor.drVisionLabor = (string)_dr["drvisionlabor"];
 
-            _tblDoor.drVisionGlassCut = (bool)_dr["drvisionglasscut"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drvisionglasscut")))
+                _tblDoor.drVisionGlassCut = (bool)_dr["drvisionglasscut"];
 
-            _tblDoor.drVisionWireGlass = (bool)_dr["drvisionwireglass"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drvisionwireglass")))
+                _tblDoor.drVisionWireGlass = (bool)_dr["drvisionwireglass"];
 
-            _tblDoor.drExMargin = (bool)_dr["drexmargin"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexmargin")))
+                _tblDoor.drExMargin = (bool)_dr["drexmargin"];
 
-            _tblDoor.drExMarginSize = (string)_dr["drexmarginsize"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexmarginsize")))
+                _tblDoor.drExMarginSize = (string)_dr["drexmarginsize"];
 
-            _tblDoor.drExMarginDescr = (string)_dr["drexmargindescr"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexmargindescr")))
+                _tblDoor.drExMarginDescr = (string)_dr["drexmargindescr"];
 
-            _tblDoor.drExMarginMaterial = (string)_dr["drexmarginmaterial"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexmarginmaterial")))
+                _tblDoor.drExMarginMaterial = (string)_dr["drexmarginmaterial"];
 
-            _tblDoor.drExMarginLabor = (string)_dr["drexmarginlabor"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexmarginlabor")))
+                _tblDoor.drExMarginLabor = (string)_dr["drexmarginlabor"];
 
-            _tblDoor.drExUnderCut = (bool)_dr["drexundercut"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexundercut")))
+                _tblDoor.drExUnderCut = (bool)_dr["drexundercut"];
 
-            _tblDoor.drExUnderCutSizeUnder = (string)_dr["drexundercutsizeunder"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexundercutsizeunder")))
+                _tblDoor.drExUnderCutSizeUnder = (string)_dr["drexundercutsizeunder"];
 
-            _tblDoor.drExUnderCutBottom = (bool)_dr["drexundercutbottom"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexundercutbottom")))
+                _tblDoor.drExUnderCutBottom = (bool)_dr["drexundercutbottom"];
 
-            _tblDoor.drExUnderCutSizeBottom = (string)_dr["drexundercutsizebottom"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexundercutsizebottom")))
+                _tblDoor.drExUnderCutSizeBottom = (string)_dr["drexundercutsizebottom"];
 
-            _tblDoor.drExUnderCutOther = (string)_dr["drexundercutother"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexundercutother")))
+                _tblDoor.drExUnderCutOther = (string)_dr["drexundercutother"];
 
-            _tblDoor.drExUnderCutDescr = (string)_dr["drexundercutdescr"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexundercutdescr")))
+                _tblDoor.drExUnderCutDescr = (string)_dr["drexundercutdescr"];
 
-            _tblDoor.drExUnderCutMaterial = (string)_dr["drexundercutmaterial"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexundercutmaterial")))
+                _tblDoor.drExUnderCutMaterial = (string)_dr["drexundercutmaterial"];
 
-            _tblDoor.drExUnderCutLabor = (string)_dr["drexundercutlabor"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drexundercutlabor")))
+                _tblDoor.drExUnderCutLabor = (string)_dr["drexundercutlabor"];
 
-            _tblDoor.drDamageDescr = (string)_dr["drdamagedescr"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drdamagedescr")))
+                _tblDoor.drDamageDescr = (string)_dr["drdamagedescr"];
 
-            _tblDoor.drDamageMaterial = (string)_dr["drdamagematerial"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drdamagematerial")))
+                _tblDoor.drDamageMaterial = (string)_dr["drdamagematerial"];
 
-            _tblDoor.drDamageLabor = (string)_dr["drdamagelabor"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drdamagelabor")))
+                _tblDoor.drDamageLabor = (string)_dr["drdamagelabor"];
 
-            _tblDoor.drNotes = (string)_dr["drnotes"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drnotes")))
+                _tblDoor.drNotes = (string)_dr["drnotes"];
 
-            _tblDoor.drDamateItem = (string)_dr["drdamageitem"];
+            if (!_dr.IsDBNull(_dr.GetOrdinal("drdamageitem")))
+                _tblDoor.drDamateItem = (string)_dr["drdamageitem"];
             return _tblDoor;
         }
 
