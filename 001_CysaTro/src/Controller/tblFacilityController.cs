@@ -163,7 +163,7 @@ namespace CysaTro.Controller
         public static DataTable GetDataTableByFacilityCode(string pFacilityCode, DateTime pFromDate, DateTime pToDate)
         {
             string sSQL; DataTable dTable;
-            sSQL = "SELECT Facility,Building,Door,Floor FROM tblFacility WHERE Facility='" + SqlEscape(pFacilityCode) + "' AND " + " CreatedDate Between '" + pFromDate + "' AND '" + pToDate + "'";
+            sSQL = "SELECT Facility,Building,Door,Floor FROM tblFacility WHERE Facility='" + SqlEscape(pFacilityCode) + "' AND " + " CreatedDate Between '" + pFromDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) + "' AND '" + pToDate.ToString("yyyy-MM-dd HH:mm:ss", System.Globalization.CultureInfo.InvariantCulture) + "'";
             dTable = CysaTro.Database.DatabaseConnection.ExecuteQuery(sSQL);
             return dTable;
         }
