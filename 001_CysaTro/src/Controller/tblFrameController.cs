@@ -252,8 +252,8 @@ namespace CysaTro.Controller
 		}
 		
 		/// <summary>
-		/// Unlike the DataRow overload, this one casts every column without a DBNull check, so any
-		/// null column in the current record throws InvalidCastException. The reader must already
+		/// Like the DataRow overload, each optional column is copied only when not DBNull; key
+		/// columns are read without a null check. The reader must already
 		/// be positioned on a row.
 		/// </summary>
 		public static tblFrame BindObject(SqlCeDataReader _dr)
@@ -262,43 +262,43 @@ namespace CysaTro.Controller
 			
  			_tblFrame.FrameId =(Decimal)(int)_dr["frameid"];
 			_tblFrame.FacilityId =(Decimal)(int)_dr["facilityid"];
-			_tblFrame.frmType = (string)_dr["frmtype"];
-			_tblFrame.frmMaterials = (string)_dr["frmmaterials"];
-			_tblFrame.frmLabel = (string)_dr["frmlabel"];
-			_tblFrame.frmRecert = (string)_dr["frmrecert"];
-			_tblFrame.frmTransom = (bool)_dr["frmtransom"];
-			_tblFrame.frmTransomW = (string)_dr["frmtransomw"];
-			_tblFrame.frmTransomH = (string)_dr["frmtransomh"];
-			_tblFrame.frmTransomWireGlass = (bool)_dr["frmtransomwireglass"];
-			_tblFrame.frmTransomLabel = (bool)_dr["frmtransomlabel"];
-			_tblFrame.frmSideLight = (bool)_dr["frmsidelight"];
-			_tblFrame.frmSideLightW = (string)_dr["frmsidelightw"];
-			_tblFrame.frmSideLightH = (string)_dr["frmsidelighth"];
-			_tblFrame.frmSideLightWireGlass = (bool)_dr["frmsidelightwireglass"];
-			_tblFrame.frmSideLightLabel = (bool)_dr["frmsidelightlabel"];
-			_tblFrame.frmDamage = (bool)_dr["frmdamage"];
-			_tblFrame.frmDamageDescr = (string)_dr["frmdamagedescr"];
-			_tblFrame.frmDamageMaterial = (string)_dr["frmdamagematerial"];
-			_tblFrame.frmDamageLabor = (string)_dr["frmdamagelabor"];
-			_tblFrame.frmExHoles = (bool)_dr["frmextholes"];
-			_tblFrame.frmExHolesMaterial = (string)_dr["frmexholesmaterial"];
-			_tblFrame.frmExHolesDescr = (string)_dr["frmextholesdescr"];
-			_tblFrame.frmExHolesLabor = (string)_dr["frmextholeslabor"];
-			_tblFrame.frmDW = (bool)_dr["frmdw"];
-			_tblFrame.frmDWCost = (string)_dr["frmdwcost"];
-			_tblFrame.frmDWDescr = (string)_dr["frmdwdescr"];
-			_tblFrame.frmDWExtW = (string)_dr["frmdwextw"];
-			_tblFrame.frmDWExtH = (string)_dr["frmdwexth"];
-			_tblFrame.frmDWExtR = (string)_dr["frmdwextr"];
-			_tblFrame.frmDWExtDescr = (string)_dr["frmdwextdescr"];
-			_tblFrame.frmDWExtMaterial = (string)_dr["frmdwextmaterial"];
-			_tblFrame.frmDWExtLabor = (string)_dr["frmdwextlabor"];
-			_tblFrame.frmDWCusW = (string)_dr["frmdwcusw"];
-			_tblFrame.frmDWCusH = (string)_dr["frmdwcush"];
-			_tblFrame.frmDWCusR = (string)_dr["frmdwcusr"];
-			_tblFrame.frmDWCusInstall = (string)_dr["frmdwcusinstall"];
-			_tblFrame.frmNotes = (string)_dr["frmnotes"];
-			_tblFrame.frmADA = (bool)_dr["frmada"];
+			if (_dr["frmtype"] != DBNull.Value) _tblFrame.frmType = (string)_dr["frmtype"];
+			if (_dr["frmmaterials"] != DBNull.Value) _tblFrame.frmMaterials = (string)_dr["frmmaterials"];
+			if (_dr["frmlabel"] != DBNull.Value) _tblFrame.frmLabel = (string)_dr["frmlabel"];
+			if (_dr["frmrecert"] != DBNull.Value) _tblFrame.frmRecert = (string)_dr["frmrecert"];
+			if (_dr["frmtransom"] != DBNull.Value) _tblFrame.frmTransom = (bool)_dr["frmtransom"];
+			if (_dr["frmtransomw"] != DBNull.Value) _tblFrame.frmTransomW = (string)_dr["frmtransomw"];
+			if (_dr["frmtransomh"] != DBNull.Value) _tblFrame.frmTransomH = (string)_dr["frmtransomh"];
+			if (_dr["frmtransomwireglass"] != DBNull.Value) _tblFrame.frmTransomWireGlass = (bool)_dr["frmtransomwireglass"];
+			if (_dr["frmtransomlabel"] != DBNull.Value) _tblFrame.frmTransomLabel = (bool)_dr["frmtransomlabel"];
+			if (_dr["frmsidelight"] != DBNull.Value) _tblFrame.frmSideLight = (bool)_dr["frmsidelight"];
+			if (_dr["frmsidelightw"] != DBNull.Value) _tblFrame.frmSideLightW = (string)_dr["frmsidelightw"];
+			if (_dr["frmsidelighth"] != DBNull.Value) _tblFrame.frmSideLightH = (string)_dr["frmsidelighth"];
+			if (_dr["frmsidelightwireglass"] != DBNull.Value) _tblFrame.frmSideLightWireGlass = (bool)_dr["frmsidelightwireglass"];
+			if (_dr["frmsidelightlabel"] != DBNull.Value) _tblFrame.frmSideLightLabel = (bool)_dr["frmsidelightlabel"];
+			if (_dr["frmdamage"] != DBNull.Value) _tblFrame.frmDamage = (bool)_dr["frmdamage"];
+			if (_dr["frmdamagedescr"] != DBNull.Value) _tblFrame.frmDamageDescr = (string)_dr["frmdamagedescr"];
+			if (_dr["frmdamagematerial"] != DBNull.Value) _tblFrame.frmDamageMaterial = (string)_dr["frmdamagematerial"];
+			if (_dr["frmdamagelabor"] != DBNull.Value) _tblFrame.frmDamageLabor = (string)_dr["frmdamagelabor"];
+			if (_dr["frmextholes"] != DBNull.Value) _tblFrame.frmExHoles = (bool)_dr["frmextholes"];
+			if (_dr["frmexholesmaterial"] != DBNull.Value) _tblFrame.frmExHolesMaterial = (string)_dr["frmexholesmaterial"];
+			if (_dr["frmextholesdescr"] != DBNull.Value) _tblFrame.frmExHolesDescr = (string)_dr["frmextholesdescr"];
+			if (_dr["frmextholeslabor"] != DBNull.Value) _tblFrame.frmExHolesLabor = (string)_dr["frmextholeslabor"];
+			if (_dr["frmdw"] != DBNull.Value) _tblFrame.frmDW = (bool)_dr["frmdw"];
+			if (_dr["frmdwcost"] != DBNull.Value) _tblFrame.frmDWCost = (string)_dr["frmdwcost"];
+			if (_dr["frmdwdescr"] != DBNull.Value) _tblFrame.frmDWDescr = (string)_dr["frmdwdescr"];
+			if (_dr["frmdwextw"] != DBNull.Value) _tblFrame.frmDWExtW = (string)_dr["frmdwextw"];
+			if (_dr["frmdwexth"] != DBNull.Value) _tblFrame.frmDWExtH = (string)_dr["frmdwexth"];
+			if (_dr["frmdwextr"] != DBNull.Value) _tblFrame.frmDWExtR = (string)_dr["frmdwextr"];
+			if (_dr["frmdwextdescr"] != DBNull.Value) _tblFrame.frmDWExtDescr = (string)_dr["frmdwextdescr"];
+			if (_dr["frmdwextmaterial"] != DBNull.Value) _tblFrame.frmDWExtMaterial = (string)_dr["frmdwextmaterial"];
+			if (_dr["frmdwextlabor"] != DBNull.Value) _tblFrame.frmDWExtLabor = (string)_dr["frmdwextlabor"];
+			if (_dr["frmdwcusw"] != DBNull.Value) _tblFrame.frmDWCusW = (string)_dr["frmdwcusw"];
+			if (_dr["frmdwcush"] != DBNull.Value) _tblFrame.frmDWCusH = (string)_dr["frmdwcush"];
+			if (_dr["frmdwcusr"] != DBNull.Value) _tblFrame.frmDWCusR = (string)_dr["frmdwcusr"];
+			if (_dr["frmdwcusinstall"] != DBNull.Value) _tblFrame.frmDWCusInstall = (string)_dr["frmdwcusinstall"];
+			if (_dr["frmnotes"] != DBNull.Value) _tblFrame.frmNotes = (string)_dr["frmnotes"];
+			if (_dr["frmada"] != DBNull.Value) _tblFrame.frmADA = (bool)_dr["frmada"];
 
   			return _tblFrame;
 		}
