@@ -221,20 +221,28 @@ namespace CysaTro.Controller
             tblHardware Result=new tblHardware();
             Result.HardwareId = (int)_dr["hardwareid"];
             Result.FacilityId = (int)_dr["facilityid"];
-            // Unlike the DataRow overload, the reader overload casts the leading hinge and closer
-            // columns directly. A DBNull in any of them throws InvalidCastException rather than
-            // leaving the property at its default. Every row read here must carry values for these
-            // columns.
-            Result.hwHinge = (bool)_dr["hwhinge"];
-            Result.hwHingeFinishes = (string)_dr["hwhingefinishes"];
-            Result.hwHingeCompl = (string)_dr["hwhingecompl"];
-            Result.hwHingeCost = (string)_dr["hwhingecost"];
-            Result.hwHingeLabor = (string)_dr["hwhingelabor"];
-            Result.hwHingeQty = (string)_dr["hwhingeqty"];
-            Result.hwHingeAdj = (string)_dr["hwhingeadj"];
-            Result.hwCloser = (bool)_dr["hwcloser"];
-            Result.hwCloserFinishes = (string)_dr["hwcloserfinishes"];
-            Result.hwCloserCompl = (string)_dr["hwclosercompl"];
+            // As in the DataRow overload, a DBNull in any of the leading hinge and closer columns
+            // leaves the property at its default.
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwhinge")))
+                Result.hwHinge = (bool)_dr["hwhinge"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwhingefinishes")))
+                Result.hwHingeFinishes = (string)_dr["hwhingefinishes"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwhingecompl")))
+                Result.hwHingeCompl = (string)_dr["hwhingecompl"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwhingecost")))
+                Result.hwHingeCost = (string)_dr["hwhingecost"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwhingelabor")))
+                Result.hwHingeLabor = (string)_dr["hwhingelabor"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwhingeqty")))
+                Result.hwHingeQty = (string)_dr["hwhingeqty"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwhingeadj")))
+                Result.hwHingeAdj = (string)_dr["hwhingeadj"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwcloser")))
+                Result.hwCloser = (bool)_dr["hwcloser"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwcloserfinishes")))
+                Result.hwCloserFinishes = (string)_dr["hwcloserfinishes"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwclosercompl")))
+                Result.hwCloserCompl = (string)_dr["hwclosercompl"];
             // From the closer cost onward, a column that is DBNull leaves its property untouched.
             // String properties then keep whatever default tblHardware gives them, and booleans
             // stay false. A null in the database and a false flag therefore read back the same.
@@ -331,16 +339,20 @@ namespace CysaTro.Controller
                 Result.hwS88Damaged = (bool)_dr["hws88damaged"];
             if(!_dr.IsDBNull(_dr.GetOrdinal("hws88replace")))
                 Result.hwS88Replace = (bool)_dr["hws88replace"];
-            // From here the S88, installation, seal flag, through-bolt, self-closing,
-            // self-latching, label, screw and fire-penetration columns are cast with no DBNull
-            // check. Each must be non-null in the reader's row, or binding fails for the whole
-            // collection.
-            Result.hwS88Missing = (bool)_dr["hws88missing"];
-            Result.hwInstRequired = (bool)_dr["hwinstrequired"];
-            Result.hwInstDamaged = (bool)_dr["hwinstdamaged"];
-            Result.hwInstReplace = (bool)_dr["hwinstreplace"];
-            Result.hwInstMissing = (bool)_dr["hwinstmissing"];
-            Result.hwSeal = (bool)_dr["hwseal"];
+            // The S88, installation, seal flag, through-bolt, self-closing, self-latching, label,
+            // screw and fire-penetration columns are nullable, as in the DataRow overload.
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hws88missing")))
+                Result.hwS88Missing = (bool)_dr["hws88missing"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwinstrequired")))
+                Result.hwInstRequired = (bool)_dr["hwinstrequired"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwinstdamaged")))
+                Result.hwInstDamaged = (bool)_dr["hwinstdamaged"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwinstreplace")))
+                Result.hwInstReplace = (bool)_dr["hwinstreplace"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwinstmissing")))
+                Result.hwInstMissing = (bool)_dr["hwinstmissing"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwseal")))
+                Result.hwSeal = (bool)_dr["hwseal"];
             if(!_dr.IsDBNull(_dr.GetOrdinal("hwsealfinishes")))
                 Result.hwSealFinishes = (string)_dr["hwsealfinishes"];
             if(!_dr.IsDBNull(_dr.GetOrdinal("hwsealcompl")))
@@ -351,12 +363,18 @@ namespace CysaTro.Controller
                 Result.hwSealLabor = (string)_dr["hwseallabor"];
             if(!_dr.IsDBNull(_dr.GetOrdinal("hwsealadj")))
                 Result.hwSealAdj = (string)_dr["hwsealadj"];
-            Result.hwThruBolt = (string)_dr["hwthrubolt"];
-            Result.hwSelfClosing = (bool)_dr["hwselfclosing"];
-            Result.hwSelfLatching = (bool)_dr["hwselflatching"];
-            Result.hwULLabel = (bool)_dr["hwullabel"];
-            Result.hwMissingScrews = (bool)_dr["hwmissingscrews"];
-            Result.hwFirePen = (bool)_dr["hwfirepen"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwthrubolt")))
+                Result.hwThruBolt = (string)_dr["hwthrubolt"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwselfclosing")))
+                Result.hwSelfClosing = (bool)_dr["hwselfclosing"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwselflatching")))
+                Result.hwSelfLatching = (bool)_dr["hwselflatching"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwullabel")))
+                Result.hwULLabel = (bool)_dr["hwullabel"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwmissingscrews")))
+                Result.hwMissingScrews = (bool)_dr["hwmissingscrews"];
+            if(!_dr.IsDBNull(_dr.GetOrdinal("hwfirepen")))
+                Result.hwFirePen = (bool)_dr["hwfirepen"];
             if(!_dr.IsDBNull(_dr.GetOrdinal("hwnotes")))
                 Result.hwNotes = (string)_dr["hwnotes"];
             if(!_dr.IsDBNull(_dr.GetOrdinal("hwAdj")))
