@@ -109,12 +109,13 @@ namespace CysaTro.DALSync
 			DataTable dt = new DataTable();
 			try
 			{
-				// Any query error is swallowed, so callers get an empty table and cannot tell a
-				// failure from no matches.
+				// Any query error is passed on to the caller, so a failure is not mistaken for
+				// no matches.
 				dt = DatabaseConnection.ExecuteQuery(TABLENAME, Param);
 			}
 			catch (Exception)
 			{
+				throw;
 			}
 			return dt;
 		}
