@@ -30,7 +30,8 @@ namespace CysaTro.Tests
         {
             var f = new tblFacility { Line = 3, LPID = "LP", Facility = "F1", Building = "B", Floor = "2", Door = door, CreatedDate = new DateTime(2020, 5, 6, 7, 8, 9), AssosiacId = Guid.NewGuid() };
             Assert.True(tblFacilityController.Insert(f).Success);
-            return tblFacilityController.GetForFacility("F1", "B", door, "2");
+            Assert.Equal(f.FacilityId, tblFacilityController.GetForFacility("F1", "B", door, "2").FacilityId);
+            return f;
         }
 
         [Fact]

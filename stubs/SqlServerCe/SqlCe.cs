@@ -21,10 +21,12 @@ namespace System.Data.SqlServerCe
         internal SqlCeCommand(SqlCeConnection connection) { Connection = connection; c = connection.c.CreateCommand(); Parameters = new SqlCeParameterCollection(c); }
         public SqlCeConnection Connection { get; private set; }
         public SqlCeParameterCollection Parameters { get; private set; }
-        public string CommandText { get { return c.CommandText; } set { c.CommandText = value; } }
+        // SQL Server Compact's @@IDENTITY (the key of the connection's last insert) is SQLite's last_insert_rowid().
+        public string CommandText { get { return c.CommandText; } set { c.CommandText = value.Replace("@@IDENTITY", "last_insert_rowid()"); } }
         public CommandType CommandType { get { return c.CommandType; } set { c.CommandType = value; } }
         public SqlCeParameter CreateParameter() { return new SqlCeParameter(); }
         public int ExecuteNonQuery() { return c.ExecuteNonQuery(); }
+        public object ExecuteScalar() { return c.ExecuteScalar(); }
     }
 
     public class SqlCeParameterCollection
@@ -32,6 +34,7 @@ namespace System.Data.SqlServerCe
         SqliteCommand c;
         internal SqlCeParameterCollection(SqliteCommand command) { c = command; }
         public SqlCeParameter Add(SqlCeParameter value) { c.Parameters.Add(value.p); return value; }
+        public void Clear() { c.Parameters.Clear(); }
     }
 
     public class SqlCeParameter

@@ -83,6 +83,10 @@ namespace CysaTro.Database
                 command.CommandText = command.CommandText + columns + ")";
                 command.CommandText = command.CommandText + " values(" + queryParams + ")";
                 int r = command.ExecuteNonQuery();
+                command.Parameters.Clear();
+                command.CommandText = "SELECT @@IDENTITY";
+                object newId = command.ExecuteScalar();
+                if (newId != null && newId != DBNull.Value) Id = Convert.ToInt32(newId);
                 return r;
 
             }
@@ -619,7 +623,7 @@ namespace CysaTro.Database
                 parameter.ParameterName = "@item" + i.ToString();
                 parameter.Value = de.Value ;
 
-                conditions = conditions + de.Key.ToString() + "=?";
+                conditions = conditions + de.Key.ToString() + "=@item" + i.ToString();
                 command.Parameters.Add(parameter);
                 i++;
             }
