@@ -34,15 +34,22 @@ Public Class SyncTests
     ''' <summary>Opens the sync dialog from the menu, runs it one way (for one facility code if given) and gives the status it shows.</summary>
     Private Shared Function Sync(toHandheld As Boolean, Optional facility As String = Nothing) As String
         Dim status = ""
+        Dim started = False
         Ui.Run(Sub() Ui.Click(MyProject.Forms.frmWelcome.btnTest),
                Function(f)
                    If Not TypeOf f Is Syncprocess Then Return DialogResult.OK
+                   If started Then Return DialogResult.None
+                   started = True
                    Dim s = DirectCast(f, Syncprocess)
                    If toHandheld Then s.rdoToHandheld.Checked = True
                    If facility IsNot Nothing Then s.rdoFacility.Checked = True : s.txtFacility.Text = facility
-                   Ui.Click(s.btnSync)
-                   status = s.lblStatus.Text
-                   Return DialogResult.Cancel
+                   ' Clicked outside the timer's tick, so a message box the sync shows is answered too.
+                   s.BeginInvoke(Sub()
+                                     Ui.Click(s.btnSync)
+                                     status = s.lblStatus.Text
+                                     s.DialogResult = DialogResult.Cancel
+                                 End Sub)
+                   Return DialogResult.None
                End Function)
         Return status
     End Function
@@ -118,7 +125,7 @@ Public Class SyncTests
         Surveyed("101", "12")
         Dim labels = New dalQuery().GetAll("SELECT * FROM tblDoorLabel").Rows.Count
         PointAt(Path.GetFullPath("missing/handheld.sdf"))
-        Sync(False)
+        Assert.Equal("Synchronization failed.", Sync(False))
         Assert.Equal(0, New dalFacilityDA().GetAll().Rows.Count)
         Assert.Equal(labels, New dalQuery().GetAll("SELECT * FROM tblDoorLabel").Rows.Count)
     End Sub

@@ -71,9 +71,6 @@ namespace CysaTro.DALSync
             return __results;
         }
 
-        /// <summary>
-        /// Errors give back an empty table, the same as a query with no hits.
-        /// </summary>
         public static DataTable GetRecord(Hashtable Param)
         {
             DataTable dt = new DataTable();
@@ -81,7 +78,7 @@ namespace CysaTro.DALSync
             {
                 dt = CysaTro.Database.DatabaseConnection.ExecuteQuery(TABLENAME, Param);
             }
-            catch (System.Exception) { }
+            catch (System.Exception) { throw; }
             return dt;
         }
 

@@ -78,8 +78,7 @@ namespace CysaTro.DALSync
 
         #region Select Methods :
         /// <summary>
-        /// Any exception is swallowed and an empty table is returned, so a failed query looks the
-        /// same as a query with no results.
+        /// A failed query throws, so it is not mistaken for a query with no results.
         /// </summary>
         public static DataTable GetRecord(Hashtable Param)
         {
@@ -90,6 +89,7 @@ namespace CysaTro.DALSync
             }
             catch (Exception)
             {
+                throw;
             }
             return dt;
         }

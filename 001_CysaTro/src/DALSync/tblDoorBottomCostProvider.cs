@@ -86,15 +86,14 @@ namespace CysaTro.DALSync
         ///</summary>
         public static DataTable GetRecord(Hashtable Param)
         {
-            // Any query failure is swallowed and an empty table with no columns is returned,
-            // indistinguishable from no match.
             DataTable dt = new DataTable();
             try
             {				
                 dt = DatabaseConnection.ExecuteQuery(TABLENAME, Param);				
             }
             catch(Exception ex)
-            {				
+            {
+                throw;
             }
             return dt;			 
         }		

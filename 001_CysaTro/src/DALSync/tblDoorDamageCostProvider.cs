@@ -72,9 +72,6 @@ namespace CysaTro.DALSync
             return __results;
         }
 
-        /// <summary>
-        /// Swallows errors and returns an empty table, so failure looks like no rows.
-        /// </summary>
         public static DataTable GetRecord(Hashtable Param)
         {
             DataTable dt = new DataTable();
@@ -82,7 +79,7 @@ namespace CysaTro.DALSync
             {
                 dt = CysaTro.Database.DatabaseConnection.ExecuteQuery(TABLENAME, Param);
             }
-            catch (System.Exception) { }
+            catch (System.Exception) { throw; }
             return dt;
         }
 

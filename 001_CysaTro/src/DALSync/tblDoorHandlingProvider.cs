@@ -128,8 +128,6 @@ namespace CysaTro.DALSync
 			Hashtable Param )
 		{
 			
-			// This empty table is also returned when the query throws, so a failure looks like an
-			// empty result with no columns.
 			System.Data.DataTable table = new System.Data.DataTable ();
 			//Select data from database
 			try
@@ -138,7 +136,7 @@ namespace CysaTro.DALSync
 			}
 			catch(Exception)
 			{
-				return table;
+				throw;
 			}
 			return table;
 

@@ -72,9 +72,6 @@ namespace CysaTro.DALSync
             return __results;
         }
 
-        /// <summary>
-        /// Failures return an empty table and cannot be told apart from no match.
-        /// </summary>
         public static DataTable GetRecord(Hashtable Param)
         {
             DataTable dt = new DataTable();
@@ -82,7 +79,7 @@ namespace CysaTro.DALSync
             {
                 dt = CysaTro.Database.DatabaseConnection.ExecuteQuery(TABLENAME, Param);
             }
-            catch (System.Exception) { }
+            catch (System.Exception) { throw; }
             return dt;
         }
 

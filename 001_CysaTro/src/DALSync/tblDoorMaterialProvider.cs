@@ -92,10 +92,9 @@ namespace CysaTro.DALSync
 		{
 			DataTable dTable=new DataTable();
 			try{
-			// Any query failure is swallowed and an empty table is returned, so failures look the
-			// same as no match.
 			dTable=Database.DatabaseConnection.ExecuteQuery(TABLENAME,Param);
 			}catch(Exception){
+				throw;
 			}
 			return dTable;
 		}

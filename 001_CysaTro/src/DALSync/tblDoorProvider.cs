@@ -135,8 +135,6 @@ namespace CysaTro.DALSync
 			Hashtable Param )
 		{
 			
-			// This empty table is also returned when the query throws. A failure and a match of no
-			// rows both give an empty table with no columns, and callers cannot tell them apart.
 			System.Data.DataTable table = new System.Data.DataTable ();
 			//Select data from database
 			try
@@ -145,7 +143,7 @@ namespace CysaTro.DALSync
 			}
 			catch(Exception)
 			{
-				return table;
+				throw;
 			}
 			return table;
 

@@ -74,9 +74,6 @@ namespace CysaTro.DALSync
             return __results;
         }
 
-        /// <summary>
-        /// Errors are swallowed and give an empty table, the same as no matching rows.
-        /// </summary>
         public static DataTable GetRecord(Hashtable Param)
         {
             DataTable dt = new DataTable();
@@ -84,7 +81,7 @@ namespace CysaTro.DALSync
             {
                 dt = CysaTro.Database.DatabaseConnection.ExecuteQuery(TABLENAME, Param);
             }
-            catch (System.Exception) { }
+            catch (System.Exception) { throw; }
             return dt;
         }
 

@@ -78,9 +78,6 @@ namespace CysaTro.DALSync
         }
 
 
-        /// <summary>
-        /// Any failure is swallowed, which makes an error look the same as a query with no matches.
-        /// </summary>
         public static DataTable GetRecord(Hashtable Param)
         {
             DataTable dt = new DataTable();
@@ -90,6 +87,7 @@ namespace CysaTro.DALSync
             }
             catch (Exception)
             {
+                throw;
             }
             return dt;
         }

@@ -87,7 +87,8 @@ namespace CysaTro.DALSync
                 dt = DatabaseConnection.ExecuteQuery(TABLENAME, Param);				
             }
             catch(Exception ex)
-            {				
+            {
+                throw;
             }
             return dt;			 
         }		

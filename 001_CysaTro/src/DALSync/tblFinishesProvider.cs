@@ -100,16 +100,15 @@ namespace CysaTro.DALSync
         /// This function is used to provide the records matching the given column values.
         /// </summary>
         /// <param name="Param">This is the list of column values that select the records</param>
-        /// <returns> This returns the matching records, or an empty table on failure </returns>
+        /// <returns> This returns the matching records </returns>
         public static DataTable GetRecord(Hashtable Param)
         {
-            // The table starts empty, so a failed query returns an empty table instead of null.
             DataTable dt = new DataTable();
             try
             {
                 dt = DatabaseConnection.ExecuteQuery(TABLENAME, Param);
             }
-            catch (Exception) { }
+            catch (Exception) { throw; }
             return dt;
         }
 

@@ -80,10 +80,6 @@ namespace CysaTro.DALSync
         }
 
 
-        /// <summary>
-        /// Failures are swallowed here, so a caller sees an empty table either way and cannot tell
-        /// an error from a query with no matches.
-        /// </summary>
         public static DataTable GetRecord(Hashtable Param)
         {
             DataTable dt = new DataTable();
@@ -93,6 +89,7 @@ namespace CysaTro.DALSync
             }
             catch (Exception)
             {
+                throw;
             }
             return dt;
         }

@@ -89,19 +89,17 @@ namespace CysaTro.DALSync
 		/// Get Records with Hashtable Param
 		/// </summary>
 		/// <param name="Param">Valid Hashtable With Column-Key</param>
-		/// <returns>Table on Success Else Empty Table</returns>
+		/// <returns>Table on Success</returns>
 		public static DataTable GetRecord(Hashtable Param)
 		{
 			DataTable dTable= new DataTable();
 			try
 			{
-				// Failures are swallowed and an empty table comes back, so an error cannot be told
-				// apart from no matches.
 				dTable = DatabaseConnection.ExecuteQuery(TABLENAME, Param);
 			}
 			catch 
 			{
-				
+				throw;
 			}
 			return dTable;
 		}

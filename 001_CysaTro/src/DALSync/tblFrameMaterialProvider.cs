@@ -93,10 +93,9 @@ namespace CysaTro.DALSync
 		{
 			DataTable dTable=new DataTable();
 			try{
-			// Any query failure is swallowed and an empty table is returned, so callers cannot
-			// tell a failure from no match.
 			dTable=Database.DatabaseConnection.ExecuteQuery(TABLENAME,Param);
 			}catch(Exception){
+				throw;
 			}
 			return dTable;
 		}

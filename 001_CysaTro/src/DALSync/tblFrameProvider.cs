@@ -106,12 +106,11 @@ namespace CysaTro.DALSync
 			DataTable dt = new DataTable();
 			try
 			{
-				// Any query error is swallowed, so callers get an empty table and cannot tell a
-				// failure from no matches.
 				dt = DatabaseConnection.ExecuteQuery(TABLENAME, Param);
 			}
 			catch (Exception)
 			{
+				throw;
 			}
 			return dt;
 		}

@@ -109,11 +109,9 @@ namespace CysaTro.DALSync
 		/// This function is used to provide the records matching the given column values.
 		/// </summary>
 		/// <param name="Param">This is the list of column values that select the records</param>
-		/// <returns> This returns the matching records, or an empty table on failure </returns>
+		/// <returns> This returns the matching records </returns>
         public static DataTable GetRecord(Hashtable Param)
         {
-            // An empty table is created first so that a failed query still returns an empty table
-            // rather than null.
             DataTable dt = new DataTable();
             try
             {
@@ -121,9 +119,7 @@ namespace CysaTro.DALSync
                 // query result replaces the empty table.
                 dt = DatabaseConnection.ExecuteQuery(TABLENAME, Param);
             }
-            catch (Exception) {  }
-            // Failures are swallowed without any report, so an empty result can mean either no
-            // matching rows or a query error.
+            catch (Exception) { throw; }
             return dt;
         }
         

@@ -93,19 +93,17 @@ namespace CysaTro.DALSync
 		/// Get Records with Hashtable Param
 		/// </summary>
 		/// <param name="Param">Valid Hashtable With Column-Key</param>
-		/// <returns>Table on Success Else Empty Table</returns>
+		/// <returns>Table on Success</returns>
 		public static DataTable GetRecord(Hashtable Param)
 		{
 			DataTable dTable= new DataTable();
 			try
 			{
-				// Any failure is swallowed and an empty DataTable with no columns is returned, so
-				// an error looks the same as no matches.
 				dTable = DatabaseConnection.ExecuteQuery(TABLENAME, Param);
 			}
 			catch 
 			{
-				
+				throw;
 			}
 			return dTable;
 		}

@@ -102,6 +102,7 @@ namespace CysaTro.DALSync
             }
             catch (Exception)
             {
+                throw;
             }
 
             return dTable;

@@ -116,6 +116,7 @@ namespace CysaTro.DALSync
             }
             catch (Exception)
             {
+                throw;
             }
             // return the table:
             return dTable;

@@ -78,10 +78,6 @@ namespace CysaTro.DALSync
             return __results;
         }
 
-        /// <summary>
-        /// Any failure is swallowed and an empty table is returned, so an error looks the same as
-        /// no match.
-        /// </summary>
         public static DataTable GetRecord(Hashtable Param)
         {
             DataTable dt = new DataTable();
@@ -89,7 +85,7 @@ namespace CysaTro.DALSync
             {
                 dt = CysaTro.Database.DatabaseConnection.ExecuteQuery(TABLENAME, Param);
             }
-            catch (System.Exception) { }
+            catch (System.Exception) { throw; }
             return dt;
         }
 
