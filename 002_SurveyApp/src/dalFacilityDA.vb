@@ -516,7 +516,7 @@ Public Class dalFacilityDA
 
         Dim Sql As String = "SELECT Facility,CompanyName,FacilityName,BuildingName,Building,Door,Floor " & _
         "FROM tblFacility WHERE (Facility='" & mSqlText(pFacility) & "' OR FacilityName like'%" & mSqlText(pFacility) & "%'  OR CompanyName like'%" & mSqlText(pFacility) & "%' ) AND " & _
-        " CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "#"
+        " CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#"
 
         Try
             dt = dalConnectionHandler.ExecuteFetch(Sql)
@@ -548,7 +548,7 @@ Public Class dalFacilityDA
 
         Dim Sql As String = "SELECT Facility,CompanyName,FacilityName,count(*) as [Total Doors] " & _
         "FROM tblFacility WHERE (Facility='" & mSqlText(pFacility) & "' OR FacilityName like'%" & mSqlText(pFacility) & "%'  OR CompanyName like'%" & mSqlText(pFacility) & "%' ) " & _
-         " AND  CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "# " & _
+         " AND  CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# " & _
         " AND ((DoorName is null OR DoorName='') AND Door IS NOT NULL ) Group By Facility,CompanyName,FacilityName"
 
         Try
@@ -581,7 +581,7 @@ Public Class dalFacilityDA
 
         Dim Sql As String = "SELECT Facility,CompanyName,FacilityName,count(*) as [Total Doors] " & _
         "FROM tblFacility WHERE (Facility='" & mSqlText(pFacility) & "' OR FacilityName like'%" & mSqlText(pFacility) & "%'  OR CompanyName like'%" & mSqlText(pFacility) & "%' ) " & _
-         " AND  CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "# " & _
+         " AND  CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# " & _
         " AND ((DoorName is not null OR DoorName<>'') AND  Door =0 ) Group By Facility,CompanyName,FacilityName"
 
         Try
@@ -689,13 +689,13 @@ Public Class dalFacilityDA
                 "FROM tblFacility  " & _
                 "WHERE  (tblFacility.Facility like '%" & mSqlText(pFacility) & "%' OR tblFacility.FacilityName like '%" & mSqlText(pFacility) & "%') " & _
                 " AND  tblFacility.Door =" & mSqlNumber(pDoor) & " AND  tblFacility.DoorAlpha= " & dalUtility.Parse(pDoorAlpha) & _
-                "  AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "#  order by Door,DoorAlpha"
+                "  AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#  order by Door,DoorAlpha"
             Else
                 Sql = "SELECT tblFacility.Facility,tblFacility.PhaseId as Phase,tblFacility.Building, tblFacility.Wing, tblFacility.Floor,(tblFacility.Door & tblFacility.DoorAlpha) as Door  ,tblFacility.FacilityId    " & _
                 "FROM tblFacility  " & _
                 "WHERE  (tblFacility.Facility like '%" & mSqlText(pFacility) & "%' OR tblFacility.FacilityName like '%" & mSqlText(pFacility) & "%') " & _
                 " AND  tblFacility.Door= " & mSqlNumber(pDoor) & _
-                "  AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "#  order by Door,DoorAlpha"
+                "  AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#  order by Door,DoorAlpha"
             End If
 
         Else
@@ -705,13 +705,13 @@ Public Class dalFacilityDA
                     Sql = "SELECT tblFacility.Facility,tblFacility.PhaseId as Phase,tblFacility.Building, tblFacility.Wing, tblFacility.Floor,(tblFacility.Door & tblFacility.DoorAlpha) as Door,tblFacility.FacilityId    " & _
                     "FROM tblFacility  " & _
                     " WHERE   tblFacility.Door=" & mSqlNumber(pDoor) & " AND tblFacility.DoorAlpha= " & dalUtility.Parse(pDoorAlpha) & _
-                    " AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "#  " & _
+                    " AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#  " & _
                      "order by Door,DoorAlpha "
                 Else
                     Sql = "SELECT tblFacility.Facility,tblFacility.PhaseId as Phase,tblFacility.Building, tblFacility.Wing, tblFacility.Floor,(tblFacility.Door & tblFacility.DoorAlpha) as Door,tblFacility.FacilityId    " & _
                     "FROM tblFacility  " & _
                     " WHERE   tblFacility.Door=" & mSqlNumber(pDoor) & _
-                    "  AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "#  " & _
+                    "  AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#  " & _
                      "order by Door,DoorAlpha "
                 End If
             Else
@@ -721,14 +721,14 @@ Public Class dalFacilityDA
                     Sql = "SELECT tblFacility.Facility,tblFacility.PhaseId as Phase,tblFacility.Building, tblFacility.Wing, tblFacility.Floor,(tblFacility.Door & tblFacility.DoorAlpha) as Door,tblFacility.FacilityId    " & _
                         "FROM tblFacility  " & _
                         " WHERE  (tblFacility.Facility like '%" & mSqlText(pFacility) & "%' OR tblFacility.FacilityName like '%" & mSqlText(pFacility) & "%') And tblPhase.PhaseNumber=" & mSqlNumber(pPhase) & _
-                        " AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "#  AND ((tblFacility.DoorName is null OR tblFacility.DoorName='') AND  tblFacility.Door<>0 and  tblFacility.Door IS NOT NULL )  " & _
+                        " AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "#  AND ((tblFacility.DoorName is null OR tblFacility.DoorName='') AND  tblFacility.Door<>0 and  tblFacility.Door IS NOT NULL )  " & _
                         " order by Door,DoorAlpha"
                 Else
                     If pPhase.Trim <> String.Empty Then
                         Sql = "SELECT tblFacility.Facility,tblFacility.PhaseId as Phase,tblFacility.Building, tblFacility.Wing, tblFacility.Floor,(tblFacility.Door & tblFacility.DoorAlpha) as Door,tblFacility.FacilityId    " & _
                         "FROM tblFacility  " & _
                         " WHERE  tblPhase.PhaseNumber=" & mSqlNumber(pPhase) & _
-                        " AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "# " & _
+                        " AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# " & _
                         " AND ((tblFacility.DoorName is null OR tblFacility.DoorName='') AND  tblFacility.Door<>0 and  tblFacility.Door IS NOT NULL)  " & _
                         "order by Door,DoorAlpha "
                     Else
@@ -736,7 +736,7 @@ Public Class dalFacilityDA
                             Sql = "SELECT tblFacility.Facility,tblFacility.PhaseId as Phase,tblFacility.Building, tblFacility.Wing, tblFacility.Floor,(tblFacility.Door & tblFacility.DoorAlpha) as Door,tblFacility.FacilityId    " & _
                               "FROM tblFacility  " & _
                               " WHERE  (tblFacility.Facility like '%" & mSqlText(pFacility) & "%' OR tblFacility.FacilityName like '%" & mSqlText(pFacility) & "%') " & _
-                              " AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "# " & _
+                              " AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# " & _
                               " AND ((tblFacility.DoorName is null OR tblFacility.DoorName='') AND  tblFacility.Door<>0 and  tblFacility.Door IS NOT NULL )  " & _
                               "order by Door,DoorAlpha"
                         End If
@@ -815,7 +815,7 @@ Public Class dalFacilityDA
         " OR tblFacility.BuildingName like '%" & mSqlText(pSearch) & "%' " & _
         " OR tblFacility.PhaseId like '%" & mSqlText(pSearch) & "%' " & _
         " OR tblFacility.Building like '%" & mSqlText(pSearch) & "%' " & _
-        " OR tblFacility.Wing like '%" & mSqlText(pSearch) & "%' )  AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate) & "# AND #" & CDate(tempToDate) & "# " & _
+        " OR tblFacility.Wing like '%" & mSqlText(pSearch) & "%' )  AND  tblFacility.CreatedDate Between #" & CDate(tempfdDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# AND #" & CDate(tempToDate).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) & "# " & _
         " AND ((tblFacility.DoorName is null OR tblFacility.DoorName='') AND  tblFacility.Door IS NOT NULL ) "
 
         Try
