@@ -3,18 +3,21 @@ Public Class ChangeDoor
 
 
     ''' <summary>
-    ''' Accepts only when the number box is filled and the number and letter pair is not already
-    ''' used in the current facility. On either rejection, a message is shown and the dialog stays
+    ''' Accepts only when the number box holds a valid number and the number and letter pair is not already
+    ''' used in the current facility. On any rejection, a message is shown and the dialog stays
     ''' open.
     ''' </summary>
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim dalFacility As New dalFacility()
         Dim dalFacilityDA As New dalFacilityDA()
         Dim dt As New DataTable()
+        Dim doorNo As Integer
 
         If txtDoorNo.Text <> String.Empty Then
             ' Check door no exists in opening table
-            If dalFacilityDA.CheckIfDoorAlreadyExist(dalFacilityShared.Facility, CInt(txtDoorNo.Text), txtDoorAplha.Text, dalFacilityShared.FacilityId) Then
+            If Not Integer.TryParse(txtDoorNo.Text, doorNo) Then
+                MessageBox.Show("Please enter a valid Door No!")
+            ElseIf dalFacilityDA.CheckIfDoorAlreadyExist(dalFacilityShared.Facility, doorNo, txtDoorAplha.Text, dalFacilityShared.FacilityId) Then
                 MessageBox.Show("Door No already exists!")
             Else
                 ' The chosen values go back through AppUtility, so the caller should read them
