@@ -90,6 +90,7 @@ Public Class ChooseDoor
             dgvSearchedItems.Columns("Floor").Width = 60
             dgvSearchedItems.Columns("Door").Width = 60
             dgvSearchedItems.Columns("Door").Name = "Opening"
+            dgvSearchedItems.Columns("Opening").HeaderText = "Opening"
             dgvSearchedItems.Columns("Wing").Width = 60
             dgvSearchedItems.Columns("FacilityId").Visible = False
 
