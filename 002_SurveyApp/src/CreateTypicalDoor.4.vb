@@ -260,10 +260,9 @@ Partial Public Class CreateTypicalDoor
                     Me.frmDmgDescription.SelectedValue = dalFrameShared.frmDamageDescr
                     Me.frmDmgMaterialCost.Text = dalFrameShared.frmDamageMaterial
                     Me.frmDmgLaborCost.Text = dalFrameShared.frmDamageLabor
-                    ' CInt needs numeric text. For example, "120" and "45" show "Total : 165".
-                    ' Empty or non-numeric text throws, and the Catch then skips every step after
-                    ' this one.
-                    Me.frmDamagedTotalCost.Text = "Total : " + (CInt(dalFrameShared.frmDamageMaterial) + CInt(dalFrameShared.frmDamageLabor)).ToString()
+                    ' Val reads empty text as zero and keeps cents. For example, "120" and "45"
+                    ' show "Total : 165".
+                    Me.frmDamagedTotalCost.Text = "Total : " + (CDec(Val(dalFrameShared.frmDamageMaterial)) + CDec(Val(dalFrameShared.frmDamageLabor))).ToString()
                 Else
                     Me.pnlFrameDamageCost.Visible = False
                 End If
@@ -280,7 +279,7 @@ Partial Public Class CreateTypicalDoor
             AddHandler frmDmgDescription.SelectedIndexChanged, AddressOf frmDmgDescription_SelectedIndexChanged
 
             ' The holes panels are shown even when no description is stored. The total below then
-            ' needs numeric material and labor text, just as the damage total does.
+            ' counts empty or non-numeric material and labor text as 0, just as the damage total does.
             If dalFrameShared.frmExHoles = True Then
                 Me.frmHoles.SelectedIndex = 0
                 Me.pnlExcessiveHoles.Visible = True
@@ -296,7 +295,7 @@ Partial Public Class CreateTypicalDoor
                 Me.frmExcMaterialCost.Text = dalFrameShared.frmExHolesMaterial
                 Me.frmExcLaborCost.Text = dalFrameShared.frmExHolesLabor
                 ' For example, "30" and "10" show "Total : 40".
-                Me.frmExcTotalCost.Text = "Total : " + (CInt(dalFrameShared.frmExHolesMaterial) + CInt(dalFrameShared.frmExHolesLabor)).ToString()
+                Me.frmExcTotalCost.Text = "Total : " + (CDec(Val(dalFrameShared.frmExHolesMaterial)) + CDec(Val(dalFrameShared.frmExHolesLabor))).ToString()
             Else
                 Me.frmHoles.SelectedIndex = 1
                 Me.pnlExcessiveHoles.Visible = False
@@ -316,15 +315,15 @@ Partial Public Class CreateTypicalDoor
             Me.frmPenetration.SelectedIndex = -1
             AddHandler frmPenetration.SelectedIndexChanged, AddressOf frmPenetration_SelectedIndexChanged
 
-            ' frmDW must not be Nothing, because ToLower on it throws and the rest of the Try is
-            ' skipped. The indexes assume the list order yes = 0, no = 1, Drawing Required = 2.
-            If dalFrameShared.frmDW.ToLower = "yes" Then
+            ' A frmDW of Nothing falls through to the last branch. The indexes assume the list
+            ' order yes = 0, no = 1, Drawing Required = 2.
+            If String.Equals(dalFrameShared.frmDW, "yes", StringComparison.OrdinalIgnoreCase) Then
                 Me.pnlDryWallCost.Visible = False
                 frmPenetration.SelectedIndex = 0
                 flagextdes = 1
                 flag1 = 1
                 Me.pnlDryWall.Visible = False
-            ElseIf dalFrameShared.frmDW.ToLower = "no" Then
+            ElseIf String.Equals(dalFrameShared.frmDW, "no", StringComparison.OrdinalIgnoreCase) Then
                 frmPenetration.SelectedIndex = 1
                 flagextdes = 1
                 Me.pnlDryWall.Visible = True
@@ -358,7 +357,7 @@ Partial Public Class CreateTypicalDoor
                 End If
 
 
-            ElseIf dalFrameShared.frmDW.Equals("Drawing Required", StringComparison.OrdinalIgnoreCase) Then
+            ElseIf String.Equals(dalFrameShared.frmDW, "Drawing Required", StringComparison.OrdinalIgnoreCase) Then
                 frmPenetration.SelectedIndex = 2
                 flagextdes = 1
                 Me.pnlDryWall.Visible = True
