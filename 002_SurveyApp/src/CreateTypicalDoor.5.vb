@@ -282,8 +282,8 @@ Partial Public Class CreateTypicalDoor
                             drDmgLaborCost.Text = doorMatDM.LaborCost * dalUtility.DoorMaterialFactor
 
                             drDmgTotalCost.Text = "Total :  " & doorMatDM.MaterialCost * dalUtility.DoorMaterialFactor + doorMatDM.LaborCost * dalUtility.DoorMaterialFactor
-                            dalDoorShared.drDamageMaterial = drDmgMaterialCost.Text * Convert.ToDouble(dalUtility.DoorMaterialFactor)
-                            dalDoorShared.drDamageLabor = drDmgLaborCost.Text * Convert.ToDouble(dalUtility.DoorMaterialFactor)
+                            dalDoorShared.drDamageMaterial = Convert.ToDouble(drDmgMaterialCost.Text)
+                            dalDoorShared.drDamageLabor = Convert.ToDouble(drDmgLaborCost.Text)
 
 
                         ElseIf (frmType.Text.Equals("Pair") Or frmType.Text.Equals("Dual Egress")) Then
@@ -296,8 +296,8 @@ Partial Public Class CreateTypicalDoor
                                 drDmgLaborCost.Text = doorMatDM.LaborCost * dalDoorShared.drReplaceLeafQty
 
                                 drDmgTotalCost.Text = "Total :  " & doorMatDM.MaterialCost * dalDoorShared.drReplaceLeafQty + doorMatDM.LaborCost * dalDoorShared.drReplaceLeafQty
-                                dalDoorShared.drDamageMaterial = 2 * drDmgMaterialCost.Text * Convert.ToDouble(dalUtility.DoorMaterialFactor)
-                                dalDoorShared.drDamageLabor = 2 * drDmgLaborCost.Text * Convert.ToDouble(dalUtility.DoorMaterialFactor)
+                                dalDoorShared.drDamageMaterial = Convert.ToDouble(drDmgMaterialCost.Text)
+                                dalDoorShared.drDamageLabor = Convert.ToDouble(drDmgLaborCost.Text)
                             Else
                                 drDmgMaterialCost.Text = doorMatDM.MaterialCost
                                 drDmgLaborCost.Text = doorMatDM.LaborCost
