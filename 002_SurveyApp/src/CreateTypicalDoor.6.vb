@@ -77,7 +77,7 @@ Partial Public Class CreateTypicalDoor
                         Dim itm As New dalItem
                         itm = _ItemDA.GetByAssosiacId(hrdCloser.SelectedValue)
                         If Not IsNothing(itm) Then
-                            If dalHardwareShared.hwCloserQty > 0 Then
+                            If dalHardwareShared.hwCloserQty > 0 AndAlso IsNumeric(itm.itemMaterialCost) AndAlso IsNumeric(itm.itemLaborCost) Then
                                 ' Costs are the catalogue unit price times the saved quantity. For
                                 ' example, a material cost of 12.5 with quantity 3 shows "37.5".
                                 ' CDbl parses the catalogue text with the current culture.
