@@ -366,10 +366,11 @@ Partial Public Class CreateTypicalDoor
     Private Sub txtFacility_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFacility.TextChanged
         'validate and check if value is numeric.
         If IsNumeric(txtFacility.Text) = False Then
-            ' This fires on every keystroke. An empty box is not numeric, so clearing the field
-            ' also shows this message. A rejected value leaves dalFacilityShared.Facility at its
-            ' previous value.
-            MsgBox("Please enter numeric data.")
+            ' This fires on every keystroke. An empty box shows no message. A rejected value leaves
+            ' dalFacilityShared.Facility at its previous value.
+            If txtFacility.Text.Trim() <> String.Empty Then
+                MsgBox("Please enter numeric data.")
+            End If
             Exit Sub
         End If
 
@@ -493,8 +494,8 @@ Partial Public Class CreateTypicalDoor
         Dim gDA As New dalAdjustmentDA
 
         ' With a value, it is stored and its costs are looked up. If no adjustment record is
-        ' found, the cost boxes keep whatever they held. They are blanked only when nothing is
-        ' selected, and the shared field is not cleared then.
+        ' found, or nothing is selected, the cost boxes are blanked. The shared field is not
+        ' cleared when nothing is selected.
         If Not IsNothing(cmbHingeAdjustment.SelectedValue) Then
 
 
@@ -508,6 +509,9 @@ Partial Public Class CreateTypicalDoor
                 txtHingeAdjustment.Text = g.Cost
                 txtHingeLaborCost.Text = g.LaborCost
 
+            Else
+                txtHingeAdjustment.Text = String.Empty
+                txtHingeLaborCost.Text = String.Empty
             End If
         Else
             txtHingeAdjustment.Text = String.Empty
@@ -523,7 +527,7 @@ Partial Public Class CreateTypicalDoor
     '******************************************
     Private Sub cmbCloserAdjustment_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmbCloserAdjustment.SelectedIndexChanged
         ' Same rule as the hinge adjustment: costs are looked up for a selected value, and both
-        ' boxes are blanked only when nothing is selected.
+        ' boxes are blanked when no record is found or nothing is selected.
         Dim g As New dalAdjustment
         Dim gDA As New dalAdjustmentDA
 
@@ -539,6 +543,9 @@ Partial Public Class CreateTypicalDoor
                 txtCloserAdjustment.Text = g.Cost
                 txtCloserLaborCost.Text = g.LaborCost
 
+            Else
+                txtCloserAdjustment.Text = String.Empty
+                txtCloserLaborCost.Text = String.Empty
             End If
 
         Else
@@ -567,6 +574,9 @@ Partial Public Class CreateTypicalDoor
                 txtLockAdjustment.Text = g.Cost
                 txtLockLaborCost.Text = g.LaborCost
 
+            Else
+                txtLockAdjustment.Text = String.Empty
+                txtLockLaborCost.Text = String.Empty
             End If
         Else
             txtLockAdjustment.Text = String.Empty
@@ -595,6 +605,9 @@ Partial Public Class CreateTypicalDoor
                 txtProtectionAdjustment.Text = g.Cost
                 txtProtectionLaborCost.Text = g.LaborCost
 
+            Else
+                txtProtectionAdjustment.Text = String.Empty
+                txtProtectionLaborCost.Text = String.Empty
             End If
         Else
             txtProtectionAdjustment.Text = String.Empty
@@ -623,6 +636,9 @@ Partial Public Class CreateTypicalDoor
                 txtStopAdjustment.Text = g.Cost
                 txtStopLaborCost.Text = g.LaborCost
 
+            Else
+                txtStopAdjustment.Text = String.Empty
+                txtStopLaborCost.Text = String.Empty
             End If
         Else
             txtStopAdjustment.Text = String.Empty
@@ -651,6 +667,9 @@ Partial Public Class CreateTypicalDoor
                 txtDoorBottomAdjustment.Text = g.Cost
                 txtDBLaborCost.Text = g.LaborCost
 
+            Else
+                txtDoorBottomAdjustment.Text = String.Empty
+                txtDBLaborCost.Text = String.Empty
             End If
         Else
             txtDoorBottomAdjustment.Text = String.Empty
@@ -677,6 +696,9 @@ Partial Public Class CreateTypicalDoor
                 txtPairHardwareAdjustment.Text = g.Cost
                 txtPairLaborCost.Text = g.LaborCost
 
+            Else
+                txtPairHardwareAdjustment.Text = String.Empty
+                txtPairLaborCost.Text = String.Empty
             End If
         Else
             txtPairHardwareAdjustment.Text = String.Empty
@@ -705,6 +727,9 @@ Partial Public Class CreateTypicalDoor
                 txtExitDeviceAdjustment.Text = g.Cost
                 txtExitDeviceLaborCost.Text = g.LaborCost
 
+            Else
+                txtExitDeviceAdjustment.Text = String.Empty
+                txtExitDeviceLaborCost.Text = String.Empty
             End If
         Else
             txtExitDeviceAdjustment.Text = String.Empty
