@@ -390,6 +390,7 @@ Partial Public Class CreateTypicalDoor
         pnlStopAdjustment.Visible = False
         pnlStopCost.Visible = False
         stopCompl.Visible = False
+        cmbStopQty.Visible = False
     End Sub
 
     Private Sub DoorBottomCompVisible()
