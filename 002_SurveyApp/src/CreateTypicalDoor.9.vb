@@ -285,9 +285,9 @@ Partial Public Class CreateTypicalDoor
                 item = _ItemDA.GetByAssosiacId(CStr(hrdProtection.SelectedValue))
                 If Not IsNothing(item) Then
 
-                    If Not dalHardwareShared.hwDoorBottomQty < 0 Then
-                        ' The costs are multiplied by the label quantity, so a quantity of zero
-                        ' shows zero.
+                    If dalHardwareShared.Protection_label_qty > 0 Then
+                        ' The costs are multiplied by the label quantity. A quantity of zero
+                        ' shows the cost of one unit.
                         protectionCost.Text = (CDbl(item.itemMaterialCost) * dalHardwareShared.Protection_label_qty)
                         protectionLabor.Text = (CDbl(item.itemLaborCost) * dalHardwareShared.Protection_label_qty)
                     Else
