@@ -38,9 +38,11 @@ Public Class dalDBPathDA
         Dim strSQL As String = "SELECT * FROM tblDBPath WHERE Id=" & pId
 
         Try
-            ' Any exception here is dropped without a log entry, and dt stays Nothing.
+            ' Any exception here is logged and Nothing is returned.
             dt = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalDBPathDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         ' This class never assigns Status, so both checks reflect whatever state it already holds.
