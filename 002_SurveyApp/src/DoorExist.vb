@@ -370,7 +370,12 @@ Public Class DoorExist
                             objFacilityNew.Facility = Me.txtFacility.Text.Trim()
                             objFacilityNew.Building = Me.txtBldg.Text.Trim()
                             objFacilityNew.Floor = Me.txtFloor.Text.Trim()
-                            objFacilityNew.Door = CInt(Me.txtDoor.Text.Trim())
+                            Try
+                                objFacilityNew.Door = CInt(Me.txtDoor.Text.Trim())
+                            Catch ex As Exception
+                                MsgBox(Err.Number & " " & Err.Description)
+                                Exit Sub
+                            End Try
                             objFacilityNew.DoorAlpha = txtDoorAplha.Text.Trim()
                             objFacilityNew.AssosiacId = System.Guid.NewGuid().ToString()
 
