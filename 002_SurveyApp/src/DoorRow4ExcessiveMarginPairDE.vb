@@ -55,8 +55,9 @@ Public Class DoorRow4ExcessiveMarginPairDE
             objExMarginPosition.AssosiacId = Guid.NewGuid.ToString
             exMarginPositionDA.Insert(objExMarginPosition)
             ' The record is read back after inserting so the buttons are coloured from the stored
-            ' copy. This recursion ends only once GetByFacilityId finds the inserted row.
-            LoadExMarginPositionsForFacilityOpening()
+            ' copy. When the inserted row is not found, the new in-memory record is kept as is.
+            Dim objStored As dalExcessiveMarginPosition = exMarginPositionDA.GetByFacilityId(AppUtility.FacilityId)
+            If Not IsNothing(objStored) Then LoadExMarginPositionsForFacilityOpening()
         End If
     End Sub
 
