@@ -14,6 +14,11 @@ Namespace Global.CrystalDecisions.CrystalReports.Engine
         Public Sub SetDataSource(ds As DataSet)
             Data = ds
         End Sub
+
+        Public Sub Close()
+            FileName = Nothing
+            Data = Nothing
+        End Sub
     End Class
 
     Public Class ReportClass
