@@ -121,6 +121,19 @@ Public Class Facility_Report_All
     End Sub
 
 
+    Private Sub Facility_Report_All_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
+        Try
+            Dim rpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
+            If rpt IsNot Nothing Then
+                CrystalReportViewer1.ReportSource = Nothing
+                rpt.Close()
+                rpt.Dispose()
+            End If
+        Catch
+            MsgBox(Err.Number & Err.Description)
+        End Try
+    End Sub
+
     Private Sub btnClose_Click(sender As Object, e As EventArgs) Handles btnClose.Click
         Try
             Close()
