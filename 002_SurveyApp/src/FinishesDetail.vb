@@ -6,6 +6,10 @@ Public Class FinishesDetail
         If txtFinishes.Text <> String.Empty Then
             finishesobj.finishesDescr = txtFinishes.Text
             finishesobj.finishesType = Integer.Parse(AppUtility.ItemType)
+            Select Case Integer.Parse(AppUtility.ItemType)
+                Case 3, 5, 7, 8
+                    finishesobj.finishesType = 1
+            End Select
             ' A fresh identifier is made on every save, so each click adds a new record.
             finishesobj.AssosiacId = System.Guid.NewGuid().ToString
             finishesobjDA.Insert(finishesobj)
