@@ -8,7 +8,7 @@ Public Class FirePinMaterial
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim firepin As New dalFirepinMaterial
         Dim dalfirepin As New dalFirepinMaterialDA
-        If Me.txtFirepinMaterialCost.Text <> String.Empty Then
+        If Me.txtFirepinMaterialCost.Text <> String.Empty AndAlso Me.txtFirePinLaborCost.Text <> String.Empty Then
             firepin.Id = Me.id
             ' CDec parses with the current culture and throws on text that is not a number.
             firepin.MaterialCost = CDec(Me.txtFirepinMaterialCost.Text)
