@@ -44,7 +44,7 @@ Public Class FrameRow1SelectLabelCondition
         If Survey_Detail_Form.frmType.Text = "Single" Then
             btnRecert2.Visible = False
         Else
-            btnRecert2.Visible = False
+            btnRecert2.Visible = True
         End If
     End Sub
 
