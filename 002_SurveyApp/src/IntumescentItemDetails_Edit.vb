@@ -123,6 +123,7 @@ Public Class IntumescentItemDetails_Edit
             cmbDescription.SelectedIndex = -1
             cmbDescription.Text = ""
             txtCost.Text = ""
+            txtLabor.Text = ""
         End If
 
     End Sub
