@@ -8,6 +8,7 @@ Public Class Loading
         Me.callProcess()
         Dim childthread As New System.Threading.Thread(AddressOf openThread)
         childthread.IsBackground = True
+        childthread.SetApartmentState(ApartmentState.STA)
         childthread.Start()
     End Sub
 
@@ -39,6 +40,7 @@ Public Class Loading
     Public Sub openThread()
         Survey_Detail_Form.Show()
         Survey_Detail_Form.Focus()
+        Application.Run(Survey_Detail_Form)
 
     End Sub
 
