@@ -23,7 +23,7 @@ Public Class LogManager
             path = fi.DirectoryName
         Else
             fi = New FileInfo(ls_path)
-            If fi.Exists Then
+            If Directory.Exists(ls_path) Then
                 path = ls_path
             Else
                 fi = New FileInfo(System.Windows.Forms.Application.ExecutablePath)
