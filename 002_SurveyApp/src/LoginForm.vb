@@ -126,7 +126,7 @@ Public Class LoginForm
 
 
         Catch ex As Exception
-
+            MsgBox("Unable to prepare the database: " & ex.Message)
         End Try
 
     End Sub
