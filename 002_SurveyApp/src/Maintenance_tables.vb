@@ -151,10 +151,10 @@ Public Class Maintenance_tables
             If con.State = ConnectionState.Closed Then
                 con.Open()
             End If
-            ' Hardware tables are edited only in their dialogs. The buttons that
+            ' Hardware and System tables are edited only in their dialogs. The buttons that
             ' cmbTables_SelectedIndexChanged just showed are hidden again, and the grid is emptied
             ' so no earlier table stays editable.
-            If rdbtnHardware.Checked = True Then
+            If rdbtnHardware.Checked = True Or rdbtnSystem.Checked = True Then
                 btnSave.Visible = False
                 btnNew.Visible = False
                 btnDelete.Visible = False
@@ -305,7 +305,7 @@ Public Class Maintenance_tables
                 FirePinMaterial.ShowDialog()
             End If
             ' Fill runs only for Door and Frame entries that created an adapter above. For
-            ' Hardware entries adp was set to Nothing. For System entries and "Door System Cost",
+            ' Hardware and System entries adp was set to Nothing. For "Door System Cost",
             ' adp is still the adapter from the top of this method, which has no select command,
             ' so Fill would throw.
             If (rdbtnHardware.Checked = False) And rdbtnSystem.Checked = False And (cmbTables.Text <> "Door System Cost") Then
@@ -524,8 +524,8 @@ Public Class Maintenance_tables
         Bind_Data_Changes()
     End Sub
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
-        ' newRowFlag separates the insert path from the update path. New sets it, and every Save
-        ' clears it, whether or not the save succeeded.
+        ' newRowFlag separates the insert path from the update path. New sets it, and a Save
+        ' clears it once the placeholder row is gone, so a failed insert can be saved again.
         If newRowFlag = False Then
             Try
                 Dim validateData As Integer = 0
@@ -542,8 +542,8 @@ Public Class Maintenance_tables
             End Try
         Else
             Try
-                ' Exceptions from the insert helpers end in the empty Catch inside
-                ' InsertDoorAndFrameData, so this Catch sees none of them.
+                ' Exceptions from the insert helpers end in the Catch inside
+                ' InsertDoorAndFrameData, which reports them, so this Catch sees none of them.
                 InsertDoorAndFrameData()
             Catch ex As Exception
                 MsgBox(Err.Number & " " & Err.Description)
@@ -551,7 +551,7 @@ Public Class Maintenance_tables
         End If
         ' Runs after both paths and after any error, so New is always available again after Save.
         btnNew.Enabled = True
-        newRowFlag = False
+        newRowFlag = dgvTableData.AllowUserToAddRows
     End Sub
     Private Sub UpdateDoorAndFrameData()
         If cmbTables.Text = "Frame Type" Then
@@ -688,6 +688,9 @@ Public Class Maintenance_tables
                 InsertDoorHeight()
             End If
         Catch ex As Exception
+            MsgBox(Err.Number & " " & Err.Description)
+        Finally
+            con.Close()
         End Try
     End Sub
 
