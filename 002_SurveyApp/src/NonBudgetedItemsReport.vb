@@ -18,6 +18,7 @@ Public Class NonBudgetedItemsReport
     Dim st As String
     Dim versionId As String
     Dim releasedDate As String
+    Dim report As ReportDocument
 #End Region
 
     ''' <summary>
@@ -26,7 +27,7 @@ Public Class NonBudgetedItemsReport
     ''' </summary>
     Private Sub NonBudgetedItemsReport_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
         Try
-            Dim report As New ReportDocument
+            report = New ReportDocument
             Dim versionDT As New DataTable
             Dim versionDa As New dalVersionDA
             Dim revisionDT As New DataTable
@@ -49,12 +50,27 @@ Public Class NonBudgetedItemsReport
             CrystalReportViewer1.RefreshReport()
         Catch
             MsgBox(Err.Number & Err.Description)
+            If report IsNot Nothing Then
+                CrystalReportViewer1.ReportSource = Nothing
+                report.Close()
+                report.Dispose()
+                report = Nothing
+            End If
         End Try
 
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click
         Me.Close()
+    End Sub
+
+    Private Sub NonBudgetedItemsReport_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
+        If report IsNot Nothing Then
+            CrystalReportViewer1.ReportSource = Nothing
+            report.Close()
+            report.Dispose()
+            report = Nothing
+        End If
     End Sub
 
     Private Sub CrystalReportViewer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrystalReportViewer1.Load
