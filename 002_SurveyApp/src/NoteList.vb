@@ -116,6 +116,7 @@ Public Class NoteList
                 ' Only the clicked note is deleted, even when several rows are selected.
                 note.NoteId = noteId
                 notedal.DeleteById(note)
+                noteId = 0
                 LoadNotesList()
             End If
         Else
