@@ -114,15 +114,17 @@ Public Class PairHardware
         Catch
             MsgBox(Err.Number & " " & Err.Description)
         Finally
-            dr.Close()
+            If dr IsNot Nothing Then
+                dr.Close()
+            End If
             con.Close()
         End Try
      
     End Sub
 
     Private Sub pairCompl_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles pairCompl.SelectedIndexChanged
-        Dim HwmatCost As Integer = 0
-        Dim HwLaborCost As Integer = 0
+        Dim HwmatCost As Decimal = 0
+        Dim HwLaborCost As Decimal = 0
         Dim str As String
         ' No lookup without a hardware item, so both costs stay 0.
         If hrdPair.Text <> "" Then
