@@ -279,7 +279,7 @@ Public Class PairHardware_Edit
             hrdpairCost.Text = ""
             hrdpairLabor.Text = ""
         Catch
-            MsgBox("Please double click on the row header you want to update.")
+            MsgBox(Err.Number & " " & Err.Description & " btnUpdate")
         End Try
     End Sub
 
