@@ -5,12 +5,13 @@ Public Class PhaseList
     ''' </summary>
     Dim phaseId As Integer = 0
     Private Sub btnSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSearch.Click
-        ' Any failure while loading is swallowed with no message.
+        ' Any failure while loading is shown in a message box.
         Try
             If txtSearch.Text <> String.Empty Then
                 LoadPhase(txtSearch.Text)
             End If
-        Catch
+        Catch ex As Exception
+            MsgBox(Err.Number & " " & Err.Description)
         End Try
     End Sub
     Sub LoadPhase(ByVal pVal As String)
@@ -20,6 +21,8 @@ Public Class PhaseList
         Dim ovoFacility As New dalFacility
         Dim daoFacility As New dalFacilityDA
         Dim resultSet As New DataTable
+
+        phaseId = 0
 
         ' This tests the search box, not pVal, so a reload after Add, Edit or Delete does nothing
         ' while the box is empty.
@@ -101,12 +104,14 @@ Public Class PhaseList
             ' reload info 
             LoadPhase(txtSearch.Text)
         End If
+        NewForm.Dispose()
     End Sub
 
     Private Sub btnEdit_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEdit.Click
         If phaseId > 0 Then
             Dim NewForm As New SavePhase(phaseId)
             NewForm.ShowDialog()
+            NewForm.Dispose()
             LoadPhase(txtSearch.Text)
         End If
     End Sub
