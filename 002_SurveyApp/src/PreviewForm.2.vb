@@ -191,12 +191,13 @@ Partial Public Class PreviewForm
                                 oFrameType = oframeType1.GetByAssosiacId(dr("frmType").ToString)
                                 If Not IsNothing(oFrameType) Then
                                     facilityreportrecord.frmType = oFrameType.Description
+                                Else
+                                    facilityreportrecord.frmType = String.Empty
                                 End If
                             End If
 
                             ' A later step calls frmType.ToString, so frmType must not be Nothing.
-                            ' This can only still be Nothing on the first opening; after that, a
-                            ' failed lookup leaves the earlier opening's frame type in place.
+                            ' It can still be Nothing when the lookup returns no description.
                             If IsNothing(facilityreportrecord.frmType) Then
                                 facilityreportrecord.frmType = String.Empty
                             End If
@@ -283,6 +284,19 @@ Partial Public Class PreviewForm
 
                             End If
 
+                            facilityreportrecord.drExcessiveMarginPosition = String.Empty
+                            facilityreportrecord.Position1 = False
+                            facilityreportrecord.Position2 = False
+                            facilityreportrecord.Position3 = False
+                            facilityreportrecord.Position4 = False
+                            facilityreportrecord.Position5 = False
+                            facilityreportrecord.Position6 = False
+                            facilityreportrecord.Position7 = False
+                            facilityreportrecord.Position8 = False
+                            facilityreportrecord.Position9 = False
+                            facilityreportrecord.Position10 = False
+                            facilityreportrecord.Position11 = False
+                            facilityreportrecord.Position12 = False
                             If Not IsDBNull(dr("drExMargin")) Then
                                 Dim ExcessiveMarginPosition As String = ""
                                 facilityreportrecord.drExMargin = dr("drExMargin")
@@ -534,8 +548,8 @@ Partial Public Class PreviewForm
                                     ' text is also blanked so the report shows nothing for it. Any
                                     ' other combination is non-compliant.
                                     If facilityreportrecord.frmRecert.Equals("Compliant", StringComparison.OrdinalIgnoreCase) Or _
-                                        facilityreportrecord.frmLabel.Equals("N/R") Then
-                                        If facilityreportrecord.frmLabel.Equals("N/R") Then
+                                        String.Equals(facilityreportrecord.frmLabel, "N/R") Then
+                                        If String.Equals(facilityreportrecord.frmLabel, "N/R") Then
                                             facilityreportrecord.frmRecert = ""
                                         End If
                                     Else
@@ -577,10 +591,11 @@ Partial Public Class PreviewForm
 
                             If Not IsDBNull(dr("frmExtHoles")) Then
                                 facilityreportrecord.frmExtHoles = dr("frmExtHoles")
+                            Else
+                                facilityreportrecord.frmExtHoles = False
                             End If
 
-                            ' This test sits outside the null check above, so a null frmExtHoles
-                            ' column uses whatever value the record already holds.
+                            ' A null frmExtHoles column counts as no extra holes.
                             If facilityreportrecord.frmExtHoles Then
                                 IsNonComp = True
                             End If
