@@ -14,8 +14,8 @@ Partial Public Class PreviewForm
 		Dim objQuery As New dalQuery
 		
 		' Every delete shares this one Try. The first one that throws skips all the deletes after
-		' it, so those tables keep their old rows, and the error is dropped silently so the
-		' preview still runs.
+		' it, so those tables keep their old rows, and the error is passed to the caller so
+		' no preview is built from those rows.
 		Try
 			' A new temporary report table needs its own delete added here. Tables not listed keep
 			' their rows between previews.
@@ -136,7 +136,7 @@ Partial Public Class PreviewForm
 			
 			
 		Catch ex As Exception
-			
+			Throw
 		End Try
 	End Sub
 End Class
