@@ -205,8 +205,8 @@ Partial Public Class PreviewForm
                             Dim cnt As Integer
                             Dim drWidth As String
                             Dim drHeight As String
-                            Dim drReplaceQty As Integer
-                            Dim doorReplaceCost As Decimal
+                            Dim drReplaceQty As Integer = 0
+                            Dim doorReplaceCost As Decimal = 0
 
 
                             ' DT1 supplies the per-opening quantity and survey columns. Only its
@@ -1199,7 +1199,7 @@ Partial Public Class PreviewForm
                                     Dim dlService As dalDoorLabel = New dalDoorLabel
                                     Dim dlataService As dalDoorLabelDA = New dalDoorLabelDA
                                     If Not IsDBNull(DT1.Rows(0)("drLabel").ToString) Then
-                                        If DT1.Rows(0)("drLabel") <> String.Empty Then
+                                        If DT1.Rows(0)("drLabel").ToString <> String.Empty Then
                                             dlService = dlataService.GetByAssosiacId(DT1.Rows(0)("drLabel"))
 
                                             If Not IsNothing(dlService) Then
@@ -1305,7 +1305,7 @@ Partial Public Class PreviewForm
                                                 ' two standard doors. Note that the 1.5 and
                                                 ' leaf-count scaling above only checks Pair and Dual
                                                 ' Egress.
-                                                If drDamageDescr.Equals("Pair") Or drDamageDescr.Equals("Dual Egress") Or drDamageDescr.Equals("Dutch") Then
+                                                If Not IsNothing(doorhService) AndAlso (drDamageDescr.Equals("Pair") Or drDamageDescr.Equals("Dual Egress") Or drDamageDescr.Equals("Dutch")) Then
                                                     drWidth = String.Empty
                                                     drHeight = String.Empty
 
@@ -1317,7 +1317,7 @@ Partial Public Class PreviewForm
                                                     ' For example, a standard cost of 600 for one leaf
                                                     ' gives a doorReplaceCost of 1200.
                                                     doorReplaceCost = (falseCost * 2)
-                                                ElseIf drDamageDescr.Equals("Single") Then
+                                                ElseIf Not IsNothing(doorhService) AndAlso drDamageDescr.Equals("Single") Then
                                                     drWidth = String.Empty
                                                     drHeight = String.Empty
 
