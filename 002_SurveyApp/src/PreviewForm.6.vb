@@ -13,9 +13,8 @@ Partial Public Class PreviewForm
         Dim dtHardwareFinished As DataTable = Nothing
 
         Dim dalQuery As New dalQuery
-        ' This one record object is reused for every checked door. A field is only set when its
-        ' query returns a row, so any field not set for the current door keeps the value from the
-        ' previous checked door in the same click.
+        ' A new record object is created for every checked door. A field is only set when its
+        ' query returns a row, so any field not set for the current door keeps its default value.
         Dim OffReportDal As New dalOfficeReport
         Dim OffReportDalDA As New dalOfficeReportDA
         Dim frmTransWirGlsDal As New dalFrameGlassType
@@ -72,6 +71,7 @@ Partial Public Class PreviewForm
                         dtOfficeItem = New DataTable
                         dtHardWareDoorItem = New DataTable
                         dtHardwareFinished = New DataTable
+                        OffReportDal = New dalOfficeReport
 
 
                         ' A door is identified by all four of Facility, Building, Floor and Door.
@@ -165,7 +165,7 @@ Partial Public Class PreviewForm
                                     frmTransWirGlsDal = frmTranswiregDalDA.GetByAssosiacId(dtOffReport.Rows(0)("frmTransomWireGlass").ToString)
                                     If Not IsNothing(frmTransWirGlsDal) Then
                                         ' If the lookup finds nothing, frmTransomWireGlass is left
-                                        ' unchanged, which may be the previous door's description.
+                                        ' at its default value.
                                         OffReportDal.frmTransomWireGlass = frmTransWirGlsDal.Description
                                     End If
                                 End If
@@ -319,6 +319,8 @@ Partial Public Class PreviewForm
             ' Err holds the caught exception. Its number and description are shown joined with no
             ' separator.
             MsgBox(Err.Number & Err.Description)
+            Call con.Close()
+            btnOffReport.Cursor = Cursors.Default
         End Try
 
     End Sub
