@@ -730,7 +730,7 @@ Partial Public Class PreviewForm
         facilityC = mdblCost
 
         ' A door label described as "N/R" clears the recert text, so drRecert is stored empty.
-        If Not IsNothing(mddl.Description) Then
+        If Not IsNothing(mddl) AndAlso Not IsNothing(mddl.Description) Then
             If mddl.Description.Equals("N/R") Then strRecert = ""
         End If
 
@@ -739,7 +739,7 @@ Partial Public Class PreviewForm
         ' The report row was read by facility, door and alpha only, but this update also
         ' filters on building and floor. When no row matches all four, nothing is written.
         ' When several rows match, they all get the same cost.
-        cSQL = "Update tblFacilityReport set Cost = " & mdblCost & ", " & "drRecert = '" & Replace(strRecert, "'", "''") & "' Where facility = '" & Replace(facility, "'", "''") & "' And " & "door = '" & Replace(door & doorAlpha, "'", "''") & "' And building = '" & Replace(building, "'", "''") & "' And floor = '" & Replace(floor, "'", "''") & "'"
+        cSQL = "Update tblFacilityReport set Cost = " & mdblCost.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", " & "drRecert = '" & Replace(strRecert, "'", "''") & "' Where facility = '" & Replace(facility, "'", "''") & "' And " & "door = '" & Replace(door & doorAlpha, "'", "''") & "' And building = '" & Replace(building, "'", "''") & "' And floor = '" & Replace(floor, "'", "''") & "'"
 
         dalConnectionHandler.ExecuteNonQuery(cSQL)
 
