@@ -178,16 +178,24 @@ Partial Public Class PreviewForm
 
                             If Not IsDBNull(dt.Rows(0)("Wing")) Then
                                 dalfr.Wing = CType(dt.Rows(0)("Wing"), String)
+                            Else
+                                dalfr.Wing = String.Empty
                             End If
 
                             If Not IsDBNull(dt.Rows(0)("UserId")) Then
                                 dalfr.UserId = CType(dt.Rows(0)("UserId"), Integer)
+                            Else
+                                dalfr.UserId = Nothing
                             End If
                             If Not IsDBNull(dt.Rows(0)("FirstName")) Then
                                 dalfr.FirstName = CType(dt.Rows(0)("FirstName"), String)
+                            Else
+                                dalfr.FirstName = String.Empty
                             End If
                             If Not IsDBNull(dt.Rows(0)("LastName")) Then
                                 dalfr.LastName = CType(dt.Rows(0)("LastName"), String)
+                            Else
+                                dalfr.LastName = String.Empty
                             End If
                             If Not IsNothing(dt.Rows(0)("frmType").ToString()) Then
                                 Dim dalft As New dalFrameType
@@ -195,6 +203,8 @@ Partial Public Class PreviewForm
                                 dalft = daft.GetByAssosiacId(CType(dt.Rows(0)("frmType").ToString(), String))
                                 If Not IsNothing(dalft) Then
                                     dalfr.frmType = dalft.Description
+                                Else
+                                    dalfr.frmType = String.Empty
                                 End If
                             End If
                             ' frmType must never stay Nothing, because the pair, coordinator and
@@ -292,6 +302,19 @@ Partial Public Class PreviewForm
                             ' ascending order after the frame type. For example, positions 2, 5
                             ' and 11 on a "Pair" frame give "* Pair 2,5,11". With a record but no
                             ' positions set, the text is "* Pair " with a trailing space.
+                            dalfr.drExcessiveMarginPosition = String.Empty
+                            dalfr.Position1 = False
+                            dalfr.Position2 = False
+                            dalfr.Position3 = False
+                            dalfr.Position4 = False
+                            dalfr.Position5 = False
+                            dalfr.Position6 = False
+                            dalfr.Position7 = False
+                            dalfr.Position8 = False
+                            dalfr.Position9 = False
+                            dalfr.Position10 = False
+                            dalfr.Position11 = False
+                            dalfr.Position12 = False
                             If Not IsDBNull(dt.Rows(0)("drExMargin")) Then
                                 Dim drPosition As String
                                 drPosition = ""
@@ -530,8 +553,8 @@ Partial Public Class PreviewForm
                                     ' or when the frame label is exactly "N/R". With "N/R" the
                                     ' recert text is blanked so it does not print. Any other
                                     ' recert description fails the opening.
-                                    If dalfr.frmRecert.Equals("Compliant", StringComparison.OrdinalIgnoreCase) Or dalfr.frmLabel.Equals("N/R") Then
-                                        If dalfr.frmLabel.Equals("N/R") Then
+                                    If dalfr.frmRecert.Equals("Compliant", StringComparison.OrdinalIgnoreCase) Or String.Equals(dalfr.frmLabel, "N/R") Then
+                                        If String.Equals(dalfr.frmLabel, "N/R") Then
                                             dalfr.frmRecert = ""
                                         End If
                                     Else
@@ -573,6 +596,8 @@ Partial Public Class PreviewForm
 
                             If Not IsDBNull(dt.Rows(0)("frmExtHoles")) Then
                                 dalfr.frmExtHoles = CType(dt.Rows(0)("frmExtHoles"), Boolean)
+                            Else
+                                dalfr.frmExtHoles = False
                             End If
 
                             ' Holes in the frame always fail the opening. The flag is read only
@@ -806,7 +831,8 @@ Partial Public Class PreviewForm
                             ' Neutral Pressure openings never get an HSS entry. Otherwise "Cat A"
                             ' leaves it blank and cannot fail. "Cat B" looks up hwHss2000, and
                             ' that fails unless its description is "Comp" or empty. Any other seal
-                            ' category leaves hwIntumescentMiss unassigned.
+                            ' category leaves hwIntumescentMiss blank.
+                            dalfr.hwIntumescentMiss = String.Empty
                             If drRemovedType Then
                                 dalfr.hwIntumescentMiss = String.Empty
 
@@ -814,7 +840,7 @@ Partial Public Class PreviewForm
                                 If dalfr.hwIntumescentSeal.Equals("Cat A", StringComparison.OrdinalIgnoreCase) Then
                                     dalfr.hwIntumescentMiss = String.Empty
                                 ElseIf dalfr.hwIntumescentSeal.Equals("Cat B", StringComparison.OrdinalIgnoreCase) Then
-                                    If Not IsNothing(dt.Rows(0)("hwHss2000")) Then
+                                    If Not IsDBNull(dt.Rows(0)("hwHss2000")) Then
                                         dalIT = daIT.GetByAssosiacId(CType(dt.Rows(0)("hwHss2000"), String))
                                         If Not IsNothing(dalIT) Then
                                             dalfr.hwIntumescentMiss = dalIT.itemDescription
