@@ -89,6 +89,7 @@ Public Class Protection
             Else
                 lblProtectionFinishes.Visible = True
                 protectionFinishes.Visible = True
+                lblComplFinishes.Visible = True
                 protectionCompl.Visible = True
                 ' A protection with no status yet defaults to "C".
                 If protectionCompl.Text = "" Then
@@ -126,7 +127,9 @@ Public Class Protection
             MsgBox(Err.Number & " " & Err.Description)
         Finally
             ' Closing here frees the shared connection and reader for the next handler.
-            dr.Close()
+            If dr IsNot Nothing Then
+                dr.Close()
+            End If
             con.Close()
         End Try
 
