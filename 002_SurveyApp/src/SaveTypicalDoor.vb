@@ -6,8 +6,8 @@ Public Class SaveTypicalDoor
     Private Sub btnSave_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSave.Click
         Dim objfacility As New dalFacility
         Dim objdalfacility As New dalFacilityDA
-        If txtDoorName.Text <> String.Empty Then
-            objfacility = objdalfacility.GetFacilityByDoorName(txtDoorName.Text)
+        If txtDoorName.Text.Trim <> String.Empty Then
+            objfacility = objdalfacility.GetFacilityByDoorName(txtDoorName.Text.Trim)
             ' A found facility means the name is taken, so the dialog stays open for another try.
             If Not IsNothing(objfacility) Then
                 MessageBox.Show("Door name already exists!")
