@@ -29,6 +29,7 @@ Public Class SearchFacilityInfo
             btnSearch.Cursor = Cursors.Default
 
         Catch ex As Exception
+            btnSearch.Cursor = Cursors.Default
             MsgBox(Err.Number & " " & Err.Description)
         End Try
     End Sub
@@ -113,7 +114,7 @@ Public Class SearchFacilityInfo
 
                 ' This hides the first bound column, whatever it is.
                 dgvSearchedItems.Columns(0).Visible = False
-                dgvSearchedItems.Columns("FacilityCode").Width = 60
+                dgvSearchedItems.Columns("Facility").Width = 60
                 dgvSearchedItems.Columns("FacilityName").Width = 70
                 dgvSearchedItems.Columns("CompanyName").Width = 90
                 dgvSearchedItems.Columns("ContactName").Width = 90
@@ -192,9 +193,8 @@ Public Class SearchFacilityInfo
     End Sub
     Public Sub LoadFacilityInfo(ByVal RowIndex As Integer)
         Try
-            ' This reads the "Facility" column that showBind_Data binds. showBind_Data_facility
-            ' binds "FacilityCode" instead, so this name must match whichever search filled the
-            ' grid.
+            ' This reads the "Facility" column that showBind_Data binds, so this name must match
+            ' whichever search filled the grid.
             Dim facilityCode As String = Me.dgvSearchedItems.Rows.Item(RowIndex).Cells("Facility").FormattedValue.ToString
 
             Dim frmfacility As New frmFacilityInfo("edit", facilityCode)
