@@ -394,6 +394,9 @@ Public Class SearchLoad
         dalFrameShared.frmTransomWireGlass = Nothing
         dalFrameShared.frmType = Nothing
         dalFrameShared.frmADA = False
+        dalFrameShared.frmTransomCompl = Nothing
+        dalFrameShared.frmSideLightCompl = Nothing
+        dalFrameShared.frmCoordinator = Nothing
         dalFrameShared.frmCoordinatorCompl = Nothing
         dalFrameShared.frmCustomFrameExtension = Nothing
 
@@ -432,6 +435,11 @@ Public Class SearchLoad
         dalDoorShared.drVisionMaterial = Nothing
         dalDoorShared.drVisionWireGlass = False
         dalDoorShared.drW = Nothing
+        dalDoorShared.drMaterialType = Nothing
+        dalDoorShared.drVisionCompliance = Nothing
+        dalDoorShared.drSignage = Nothing
+        dalDoorShared.drSignageComp = Nothing
+        dalDoorShared.drSignageDescr = Nothing
         ' Quantities return to 0 so counts from the previous facility do not carry over.
         dalDoorShared.drReplaceLeafQty = 0
         dalDoorShared.drExcessiveUndercutQty = 0
@@ -533,6 +541,20 @@ Public Class SearchLoad
         dalHardwareShared.hwStopsAdjustment = Nothing
         dalHardwareShared.hwThruBolt = Nothing
         dalHardwareShared.hwULLabel = Nothing
+        dalHardwareShared.hwSealAdjustment = Nothing
+        dalHardwareShared.hwHss2000 = Nothing
+        dalHardwareShared.hwIntumescentSeal = Nothing
+        dalHardwareShared.hwAuxHardwareCategory = Nothing
+        dalHardwareShared.hwMissingScrewCloser = Nothing
+        dalHardwareShared.hwMissingScrewDoorBottom = Nothing
+        dalHardwareShared.hwMissingScrewHinge = Nothing
+        dalHardwareShared.hwMissingScrewLock = Nothing
+        dalHardwareShared.hwMissingScrewProtection = Nothing
+        dalHardwareShared.hwMissingScrewSmokeSeal = Nothing
+        dalHardwareShared.hwMissingScrewAstragal = Nothing
+        dalHardwareShared.hwMissingScrewThreshold = Nothing
+        dalHardwareShared.hwFirePinIntegrity = Nothing
+        dalHardwareShared.Protection_label_qty = Nothing
 
         ' These quantity counters are reset to 0 together with the per-component fields above.
         dalHardwareShared.hwCloserQty = 0
