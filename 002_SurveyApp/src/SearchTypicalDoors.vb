@@ -270,7 +270,7 @@ Public Class SearchTypicalDoors
             Dim intFacilityId As Integer
             ' TryParse leaves 0 on an empty or non-numeric cell, so the check below skips the
             ' delete.
-            Int32.TryParse(dgv.SelectedCells(5).Value, intFacilityId)
+            If e.RowIndex >= 0 Then Int32.TryParse(dgv.Rows(e.RowIndex).Cells("FacilityId").FormattedValue.ToString(), intFacilityId)
             If intFacilityId > 0 Then
                 If MessageBox.Show("Are you sure to delete the Selected record?", "Delete Facility Opening", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = Windows.Forms.DialogResult.Yes Then
                     objDal.FacilityId = intFacilityId
