@@ -62,7 +62,7 @@ Partial Class SelectForVisionLightQty
         Me.MinimizeBox = False
         Me.Name = "SelectForCloserQty"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
-        Me.Text = "Row#3 - Lock Qty"
+        Me.Text = "Vision Light Qty"
         Me.ResumeLayout(False)
 
     End Sub
