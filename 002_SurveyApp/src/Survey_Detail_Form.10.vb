@@ -577,9 +577,8 @@ Partial Public Class Survey_Detail_Form
             dalHardwareShared.hwProtectionAdjustment = Me.cmbProtectionAdjustment.SelectedValue.ToString
             dalAdj = dao.GetByAssosiacId(Me.cmbProtectionAdjustment.SelectedValue.ToString)
             If Not IsNothing(dalAdj) Then
-                ' The test is >= 0, so a quantity of 0 gives a cost of 0. Only a negative quantity
-                ' falls back to the unit cost.
-                If dalHardwareShared.Protection_label_qty >= 0 Then
+                ' A quantity of 0 or less falls back to the unit cost.
+                If dalHardwareShared.Protection_label_qty > 0 Then
                     Me.txtProtectionAdjustment.Text = dalAdj.Cost * dalHardwareShared.Protection_label_qty
                     Me.txtProtectionLaborCost.Text = dalAdj.LaborCost * dalHardwareShared.Protection_label_qty
                 Else
