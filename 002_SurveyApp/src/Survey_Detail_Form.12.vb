@@ -52,7 +52,7 @@ Partial Public Class Survey_Detail_Form
                 protectionL = _ItemDA.GetByAssosiacId(hrdProtection.SelectedValue)
 
                 If Not IsNothing(protectionL) Then
-                    If (dalHardwareShared.hwDoorBottomQty >= 0) Then
+                    If (dalHardwareShared.Protection_label_qty > 0) Then
                         ' Material 12.50 with a label quantity of 3 gives 37.5.
                         protectionCost.Text = protectionL.itemMaterialCost * dalHardwareShared.Protection_label_qty
                         protectionLabor.Text = protectionL.itemLaborCost * dalHardwareShared.Protection_label_qty
