@@ -471,7 +471,7 @@ Partial Public Class Survey_Detail_Form
             Dim dtErDoorHeight As New DataTable("drDoorHeightTable")
             Dim DoorHeightList As New Dictionary(Of String, String)
             Dim dhe As New dalDoorHeightDA()
-            ' Door-height failures are swallowed with no message. The list is then left unbound,
+            ' Door-height failures are shown in a message. The list is then left unbound,
             ' but the handler is still reattached below.
             Try
                 dtErDoorHeight = dhe.GetAll()
@@ -480,7 +480,7 @@ Partial Public Class Survey_Detail_Form
                 cmbDoorHeight.ValueMember = "AssosiacId"
                 cmbDoorHeight.SelectedIndex = -1
             Catch ex As Exception
-
+                MessageBox.Show(ex.Message)
             End Try
 
             ' Repeated outside the inner Try so that nothing is preselected even when the binding
@@ -568,7 +568,7 @@ Partial Public Class Survey_Detail_Form
 
             Dim dtExcessive As New DataTable("drExcMrgn")
             Dim dexm As New dalExcessiveMarginCostDA()
-            ' Unlike door height, a failure here is shown to the user, and loading continues with
+            ' As with door height, a failure here is shown to the user, and loading continues with
             ' the remaining lists.
             Try
                 dtExcessive = dexm.GetAll()
