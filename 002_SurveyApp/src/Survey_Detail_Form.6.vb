@@ -53,7 +53,7 @@ Partial Public Class Survey_Detail_Form
 
             Else
 
-                pnlCloserCost.Visible = False
+                pnlCloserCost.Visible = (closerCompl.SelectedIndex = 1)
                 pnlCloserFinishes.Visible = True
 
                 If formLoaded Then
