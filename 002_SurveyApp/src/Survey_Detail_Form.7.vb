@@ -74,7 +74,7 @@ Partial Public Class Survey_Detail_Form
 
     ''' <summary>
     ''' Fills the form from the shared facility and frame records. Any exception inside the Try is
-    ''' swallowed, so the form can be left partly filled with no message; only the custom frame
+    ''' shown in a message box, and the form can be left partly filled; only the custom frame
     ''' extension step after the Try still runs.
     ''' </summary>
     Private Sub SetFrameValues()
@@ -334,12 +334,10 @@ Partial Public Class Survey_Detail_Form
                     Me.frmDmgDescription.SelectedValue = dalFrameShared.frmDamageDescr
                     Me.frmDmgMaterialCost.Text = dalFrameShared.frmDamageMaterial
                     Me.frmDmgLaborCost.Text = dalFrameShared.frmDamageLabor
-                    ' CInt throws on empty or non-numeric text, and the Catch below then skips
-                    ' every later step of the Try, leaving holes, drywall, notes and coordinator
-                    ' unfilled. For example "120" and "45" show "Total : 165"; CInt rounds to
-                    ' even, so "12.5" counts as 12.
+                    ' Val reads empty text as zero and keeps cents. For example "120" and "45"
+                    ' show "Total : 165", and "12.5" counts as 12.5.
                     Me.frmDamagedTotalCost.Text = "Total : " & _
-                    (CInt(dalFrameShared.frmDamageMaterial) + CInt(dalFrameShared.frmDamageLabor)).ToString
+                    (CDec(Val(dalFrameShared.frmDamageMaterial)) + CDec(Val(dalFrameShared.frmDamageLabor))).ToString
                 Else
                     Me.pnlFrameDamageCost.Visible = False
                 End If
@@ -370,7 +368,7 @@ Partial Public Class Survey_Detail_Form
                 Me.frmExcMaterialCost.Text = dalFrameShared.frmExHolesMaterial
                 Me.frmExcLaborCost.Text = dalFrameShared.frmExHolesLabor
                 Me.frmExcTotalCost.Text = "Total : " & _
-                (CInt(dalFrameShared.frmExHolesMaterial) + CInt(dalFrameShared.frmExHolesLabor)).ToString
+                (CDec(Val(dalFrameShared.frmExHolesMaterial)) + CDec(Val(dalFrameShared.frmExHolesLabor))).ToString
             Else
                 Me.frmHoles.SelectedIndex = 1
                 Me.pnlExcessiveHoles.Visible = False
@@ -391,15 +389,15 @@ Partial Public Class Survey_Detail_Form
             ' visibility lines that follow each index change decide the final state.
             AddHandler Me.frmPenetration.SelectedIndexChanged, AddressOf Me.frmPenetration_SelectedIndexChanged
 
-            ' ToLower throws when frmDW is Nothing, which ends the Try early through the Catch.
+            ' A frmDW of Nothing matches none of the values and falls to the Else branch.
             ' Only this branch sets flag1.
-            If dalFrameShared.frmDW.ToLower = "yes" Then
+            If LCase(dalFrameShared.frmDW) = "yes" Then
                 Me.pnlDryWallCost.Visible = False
                 Me.frmPenetration.SelectedIndex = 0
                 flagextdes = 1
                 flag1 = 1
                 Me.pnlDryWall.Visible = False
-            ElseIf dalFrameShared.frmDW.ToLower = "no" Then
+            ElseIf LCase(dalFrameShared.frmDW) = "no" Then
                 Me.frmPenetration.SelectedIndex = 1
                 flagextdes = 1
                 Me.pnlDryWall.Visible = True
@@ -428,7 +426,7 @@ Partial Public Class Survey_Detail_Form
                     Me.pnlDryWallCost.Visible = False
                 End If
 
-            ElseIf dalFrameShared.frmDW.Equals("Drawing Required", StringComparison.OrdinalIgnoreCase) Then
+            ElseIf String.Equals(dalFrameShared.frmDW, "Drawing Required", StringComparison.OrdinalIgnoreCase) Then
 
                 Me.frmPenetration.SelectedIndex = 2
                 flagextdes = 1
@@ -482,6 +480,7 @@ Partial Public Class Survey_Detail_Form
                 Me.pnlCoordinatorCost.Visible = False
             End If
         Catch ex As Exception
+            System.Windows.Forms.MessageBox.Show(ex.Message)
         End Try
 
         ' This runs outside the Try, so an exception here reaches the caller. The condition reads
