@@ -119,7 +119,7 @@ Partial Public Class Survey_Detail_Form
 
             If IsNothing(dalDoorShared.drRecert) Or dalDoorShared.drRecert = String.Empty Then
 
-                drRecert.SelectedText = String.Empty
+                drRecert.SelectedIndex = -1
 
             Else
                 drRecert.SelectedValue = dalDoorShared.drRecert
@@ -298,8 +298,8 @@ Partial Public Class Survey_Detail_Form
                             drDmgMaterialCost.Text = (dalMaterial.MaterialCost * dalUtility.DoorMaterialFactor).ToString
                             drDmgLaborCost.Text = (dalMaterial.LaborCost * dalUtility.DoorMaterialFactor).ToString
                             drDmgTotalCost.Text = ("Total :  ") & ((dalMaterial.MaterialCost * dalUtility.DoorMaterialFactor) + (dalMaterial.LaborCost * dalUtility.DoorMaterialFactor)).ToString
-                            dalDoorShared.drDamageMaterial = CDbl(drDmgMaterialCost.Text) * Convert.ToDouble(dalUtility.DoorMaterialFactor)
-                            dalDoorShared.drDamageLabor = CDbl(drDmgLaborCost.Text) * Convert.ToDouble(dalUtility.DoorMaterialFactor)
+                            dalDoorShared.drDamageMaterial = CDbl(drDmgMaterialCost.Text)
+                            dalDoorShared.drDamageLabor = CDbl(drDmgLaborCost.Text)
                         ElseIf frmType.Text.Equals("Pair") Or frmType.Text.Equals("Dual Egress") Then
                             ' A quantity of 0 or less shows the single-leaf catalog cost. For
                             ' example, material 150 with 2 leaves shows 300.
@@ -307,8 +307,8 @@ Partial Public Class Survey_Detail_Form
                                 drDmgMaterialCost.Text = (dalMaterial.MaterialCost * dalDoorShared.drReplaceLeafQty).ToString
                                 drDmgLaborCost.Text = (dalMaterial.LaborCost * dalDoorShared.drReplaceLeafQty).ToString
                                 drDmgTotalCost.Text = ("Total :  ") & ((dalMaterial.MaterialCost * dalDoorShared.drReplaceLeafQty) + (dalMaterial.LaborCost * dalDoorShared.drReplaceLeafQty)).ToString
-                                dalDoorShared.drDamageMaterial = 2 * CDbl(drDmgMaterialCost.Text) * Convert.ToDouble(dalUtility.DoorMaterialFactor)
-                                dalDoorShared.drDamageLabor = 2 * CDbl(drDmgLaborCost.Text) * Convert.ToDouble(dalUtility.DoorMaterialFactor)
+                                dalDoorShared.drDamageMaterial = CDbl(drDmgMaterialCost.Text)
+                                dalDoorShared.drDamageLabor = CDbl(drDmgLaborCost.Text)
                             Else
                                 drDmgMaterialCost.Text = (dalMaterial.MaterialCost).ToString
                                 drDmgLaborCost.Text = (dalMaterial.LaborCost).ToString
@@ -322,7 +322,7 @@ Partial Public Class Survey_Detail_Form
                     drDmgTotalCost.Text = String.Empty
                 End If
             Else
-                drDamage.SelectedText = String.Empty
+                drDamage.SelectedIndex = -1
                 pnlDoorDamageCost.Visible = False
                 pnlDoorDamage.Visible = False
                 pnlDoorReplaceQty.Visible = False
@@ -352,9 +352,9 @@ Partial Public Class Survey_Detail_Form
                             cmbSignageDescription.Text = dalSignageDescription.Description
                             txtSignageMaterialCost.Text = dalSignageDescription.MaterialCost
                             txtSignageLaborCost.Text = dalSignageDescription.LaborCost
-                            ' The catalog costs are parsed as integers here. A non-numeric cost
+                            ' The catalog costs are parsed as numbers here. A non-numeric cost
                             ' throws and ends the method.
-                            drSignageTotalCost.Text = ("Total :  ") & ((Integer.Parse(dalSignageDescription.MaterialCost) + Integer.Parse(dalSignageDescription.LaborCost)).ToString)
+                            drSignageTotalCost.Text = ("Total :  ") & ((CDbl(dalSignageDescription.MaterialCost) + CDbl(dalSignageDescription.LaborCost)).ToString)
                         End If
                     End If
                 End If
@@ -374,6 +374,7 @@ Partial Public Class Survey_Detail_Form
                 ' its change logic does not run mid-load. The handler is reattached at the end of
                 ' this block.
                 RemoveHandler DoorbtmDescription.SelectedIndexChanged, AddressOf DoorbtmDescription_SelectedIndexChanged
+                Try
                 If Not IsNothing(dalDoorShared.drExUnderCutDescr) And dalDoorShared.drExUnderCutDescr <> String.Empty Then
                     PnlDoorRow5Description.Visible = True
                     Dim dalBtmDescription As New dalDoorBottomCost
@@ -417,7 +418,9 @@ Partial Public Class Survey_Detail_Form
                 Else
                     drBtmTotalCost.Text = String.Empty
                 End If
+                Finally
                 AddHandler DoorbtmDescription.SelectedIndexChanged, AddressOf DoorbtmDescription_SelectedIndexChanged
+                End Try
             End If
             ' Runs last so it overrides the label-condition visibility set above.
             If AppUtility.IsNewDoor2 Then
@@ -552,6 +555,7 @@ Partial Public Class Survey_Detail_Form
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
