@@ -280,6 +280,7 @@ Public Class SyncDesktop
                 End If
             Else
                 Frame.FacilityId = pId
+                SqlcFrame = New tblFrame
                 SqlcFrame.FacilityId = pSqlceID
                 daFrame.Insert(Frame)
                 CysaTro.Controller.tblFrameController.Insert(SqlcFrame)
@@ -376,8 +377,9 @@ Public Class SyncDesktop
                     End If
                 End If
             Else
-                _DaDoor.DoorId = pId
-                _SqlceDoor.DoorId = pSqlceID
+                _DaDoor.FacilityId = pId
+                _SqlceDoor = New tblDoor
+                _SqlceDoor.FacilityId = pSqlceID
                 _DaDoorDA.Insert(_DaDoor)
                 CysaTro.Controller.tblDoorController.Insert(_SqlceDoor)
             End If
@@ -517,8 +519,9 @@ Public Class SyncDesktop
                     End If
                 End If
             Else
-                Hardware.HardwareId = pId
-                SCEHardware.HardwareId = pSqlceID
+                Hardware.FacilityId = pId
+                SCEHardware = New tblHardware
+                SCEHardware.FacilityId = pSqlceID
                 daHardware.Insert(Hardware)
                 CysaTro.Controller.tblHardwareController.Insert(SCEHardware)
 
