@@ -281,6 +281,7 @@ n:
                 End If
 
             Else
+                _dalframe = New dalFrame
                 _dalframe.FacilityId = pId
                 _Framereturn.FacilityId = pSqlceID
                 _dalframeda.Insert(_dalframe)
@@ -388,8 +389,9 @@ n:
                     End If
                 End If
             Else
-                _dalDoor.DoorId = pId
-                _door.DoorId = pSqlceID
+                _dalDoor = New dalDoor
+                _dalDoor.FacilityId = pId
+                _door.FacilityId = pSqlceID
                 _dalDoorDA.Insert(_dalDoor)
                 CysaTro.Controller.tblDoorController.Insert(_door)
             End If
@@ -537,8 +539,9 @@ n:
                     End If
                 End If
             Else
-                _dalHardware.HardwareId = pId
-                _hardware.HardwareId = pSqlceID
+                _dalHardware = New dalHardware
+                _dalHardware.FacilityId = pId
+                _hardware.FacilityId = pSqlceID
                 _dalHardwareDA.Insert(_dalHardware)
                 CysaTro.Controller.tblHardwareController.Insert(_hardware)
             End If
@@ -565,15 +568,16 @@ n:
         Dim _pairHW As New CysaTro.BLL.tblPairHardware
         Dim _errors As New CysaTro.Common.Errors
 
-        ' The Try wraps the whole loop. An exception on one row, such as CBool on a DBNull
-        ' phFirePin or a malformed AssosiacId, skips that row and every row after it for this
-        ' facility. Rows already written stay written.
+        ' Each row has its own Try. An exception on one row, such as CBool on a DBNull
+        ' phFirePin or a malformed AssosiacId, skips only that row, and the remaining rows for
+        ' this facility still run. Rows already written stay written.
         Try
 
             _dataTable = _dalPairHardwareDA.GetAllForFacilityId(pId)
             ' This only guards a missing table. An empty table runs the loop zero times.
             If Not IsNothing(_dataTable) Then
                 For Each dr As DataRow In _dataTable.Rows
+                  Try
                     ' _pairHW is reused across rows. The fields below are overwritten on each
                     ' pass.
                     _pairHW.FacilityId = pSqlceID
@@ -605,6 +609,9 @@ n:
                     ElseIf pMode = 1 Then
                         CysaTro.Controller.tblPairHardwareController.Insert(_pairHW)
                     End If
+                  Catch rowEx As Exception
+                    message = 0
+                  End Try
                 Next
             End If
         Catch ex As Exception
@@ -630,7 +637,7 @@ n:
         Dim _protection As New CysaTro.BLL.tblProtection
         Dim _errors As New CysaTro.Common.Errors
 
-        ' As with pair hardware, one failing row stops the remaining rows for this facility.
+        ' One failing row stops the remaining rows for this facility.
         ' Earlier rows stay written.
         Try
             _dataTable = _dalProtectionDA.GetAllForFacilityId(pId)
