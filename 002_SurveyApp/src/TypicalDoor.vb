@@ -94,6 +94,7 @@ Public Class TypicalDoor
                 frameDA.DeleteByFacilityId(frame)
                 doorDA.DeleteByFacilityId(door)
                 hardwareDA.DeleteByFacilityId(hardware)
+                FacilityId = 0
                 LoadDoors()
             End If
 
