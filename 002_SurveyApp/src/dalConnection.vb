@@ -12,6 +12,9 @@ Public Class dalConnection
             Return mConnString
         End Get
         Set(ByVal Value As String)
+            If IsNothing(mObjConn) Then
+                mObjConn = New dalConnection
+            End If
             mConnString = Value
         End Set
     End Property
