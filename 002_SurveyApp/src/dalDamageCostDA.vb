@@ -43,7 +43,8 @@ Public Class dalDamageCostDA
         Try
             Table = dalConnectionHandler.ExecuteFetch(SqlString)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDamageCostDA" + vbCrLf + ex.Message + vbCrLf + ex.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -77,7 +78,8 @@ Public Class dalDamageCostDA
         Try
             Table = dalConnectionHandler.ExecuteFetch(SqlString)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDamageCostDA" + vbCrLf + ex.Message + vbCrLf + ex.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -111,7 +113,8 @@ Public Class dalDamageCostDA
         Try
             Table = dalConnectionHandler.ExecuteFetch(SqlString)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDamageCostDA" + vbCrLf + ex.Message + vbCrLf + ex.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
