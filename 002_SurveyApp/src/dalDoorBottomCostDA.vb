@@ -54,7 +54,7 @@ Public Class dalDoorBottomCostDA
 
     ''' <summary>
     ''' When no row matches, the result is a new dalDoorBottomCost with default values, not Nothing.
-    ''' Nothing comes back only when Status is not OK.
+    ''' Nothing comes back when Status is not OK or when the fetch throws; the error is then logged.
     ''' </summary>
     Public Function GetById(ByVal pId As Integer) As dalDoorBottomCost
 
@@ -67,6 +67,9 @@ Public Class dalDoorBottomCostDA
         Try
             vDataTable = dalConnectionHandler.ExecuteFetch(vSelect)
         Catch vException As Exception
+            LogManager.CreateLog("dalDoorBottomCostDA" & vbCrLf & _
+                                     vException.Message & vbCrLf & vException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -108,6 +111,9 @@ Public Class dalDoorBottomCostDA
         Try
             vDataTable = dalConnectionHandler.ExecuteFetch(vSelect)
         Catch vException As Exception
+            LogManager.CreateLog("dalDoorBottomCostDA" & vbCrLf & _
+                                     vException.Message & vbCrLf & vException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -148,6 +154,9 @@ Public Class dalDoorBottomCostDA
         Try
             vDataTable = dalConnectionHandler.ExecuteFetch(vSelect)
         Catch vException As Exception
+            LogManager.CreateLog("dalDoorBottomCostDA" & vbCrLf & _
+                                     vException.Message & vbCrLf & vException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
