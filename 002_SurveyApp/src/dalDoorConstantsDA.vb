@@ -62,6 +62,9 @@ Public Class dalDoorConstantsDA
         Try
             vDataTable = dalConnectionHandler.ExecuteFetch(vSelect)
         Catch vException As Exception
+            LogManager.CreateLog("dalDoorConstantsDA" & vbCrLf & _
+                                                   vException.Message & vbCrLf & vException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -103,6 +106,9 @@ Public Class dalDoorConstantsDA
         Try
             vDataTable = dalConnectionHandler.ExecuteFetch(vSelect)
         Catch vException As Exception
+            LogManager.CreateLog("dalDoorConstantsDA" & vbCrLf & _
+                                                   vException.Message & vbCrLf & vException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
