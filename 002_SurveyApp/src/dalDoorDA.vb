@@ -92,6 +92,8 @@ Public Class dalDoorDA
         Try
             dtResults = dalConnectionHandler.ExecuteFetch(strSql)
         Catch ex As Exception
+            Call LogManager.CreateLog("dalDoorDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If Me.Status.IsOk Then
@@ -114,7 +116,7 @@ Public Class dalDoorDA
 
     ''' <summary>
     ''' Same contract as GetByFacility, keyed on DoorId: a blank dalDoor when no row matches and
-    ''' Status is OK, Nothing only when Status is not OK.
+    ''' Status is OK, Nothing when Status is not OK or the fetch throws.
     ''' </summary>
     Public Function GetById(ByVal pId As Integer) As dalDoor
         Dim dtResults As DataTable = Nothing
@@ -126,6 +128,8 @@ Public Class dalDoorDA
         Try
             dtResults = dalConnectionHandler.ExecuteFetch(strSql)
         Catch ex As Exception
+            Call LogManager.CreateLog("dalDoorDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If Me.Status.IsOk Then
