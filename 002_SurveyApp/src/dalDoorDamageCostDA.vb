@@ -40,6 +40,9 @@ Public Class dalDoorDamageCostDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            Dim lMsg As String = "dalDoorDamageCostDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace
+            LogManager.CreateLog(lMsg)
+            Return Nothing
         End Try
 
 
@@ -72,6 +75,9 @@ Public Class dalDoorDamageCostDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            Dim lMsg As String = "dalDoorDamageCostDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace
+            LogManager.CreateLog(lMsg)
+            Return Nothing
         End Try
 
 
@@ -104,6 +110,9 @@ Public Class dalDoorDamageCostDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            Dim lMsg As String = "dalDoorDamageCostDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace
+            LogManager.CreateLog(lMsg)
+            Return Nothing
         End Try
 
 
