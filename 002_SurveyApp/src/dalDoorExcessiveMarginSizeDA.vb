@@ -62,6 +62,9 @@ Public Class dalDoorExcessiveMarginSizeDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            Dim lMsg As String = "dalDoorExcessiveMarginSizeDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace
+            LogManager.CreateLog(lMsg)
+            Return Nothing
         End Try
 
 
@@ -94,6 +97,9 @@ Public Class dalDoorExcessiveMarginSizeDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            Dim lMsg As String = "dalDoorExcessiveMarginSizeDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace
+            LogManager.CreateLog(lMsg)
+            Return Nothing
         End Try
 
 
@@ -126,6 +132,9 @@ Public Class dalDoorExcessiveMarginSizeDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            Dim lMsg As String = "dalDoorExcessiveMarginSizeDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace
+            LogManager.CreateLog(lMsg)
+            Return Nothing
         End Try
 
 
