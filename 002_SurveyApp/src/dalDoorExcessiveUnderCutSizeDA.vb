@@ -61,6 +61,9 @@ Public Class dalDoorExcessiveUnderCutSizeDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            Dim lMsg As String = "dalDoorExcessiveUnderCutSizeDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace
+            LogManager.CreateLog(lMsg)
+            Return Nothing
         End Try
 
 
@@ -93,6 +96,9 @@ Public Class dalDoorExcessiveUnderCutSizeDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            Dim lMsg As String = "dalDoorExcessiveUnderCutSizeDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace
+            LogManager.CreateLog(lMsg)
+            Return Nothing
         End Try
 
 
