@@ -46,7 +46,7 @@ Public Class dalDoorHandlingDA
 
 	''' <summary>
 	''' If no row matches, the result is a new object with id 0, not Nothing, so callers must check
-	''' id. Nothing comes back only when Status is not ok. Only the first matching row is used.
+	''' id. Nothing comes back when Status is not ok or the fetch throws. Only the first matching row is used.
 	''' </summary>
 	Public Function GetById(ByVal pId As Int32) As dalDoorHandling
 		Dim myDT As DataTable = Nothing
@@ -57,6 +57,8 @@ Public Class dalDoorHandlingDA
 		Try
 			myDT = dalConnectionHandler.ExecuteFetch(query)
 		Catch ex As Exception
+			LogManager.CreateLog("dalDoorHandlingDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+			Return Nothing
 
 		End Try
 		If Me.Status.IsOk Then
@@ -86,6 +88,8 @@ Public Class dalDoorHandlingDA
 		Try
 			myDT = dalConnectionHandler.ExecuteFetch(query)
 		Catch ex As Exception
+			LogManager.CreateLog("dalDoorHandlingDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+			Return Nothing
 
 		End Try
 		If Me.Status.IsOk Then
@@ -116,6 +120,8 @@ Public Class dalDoorHandlingDA
 		Try
 			myDT = dalConnectionHandler.ExecuteFetch(query)
 		Catch ex As Exception
+			LogManager.CreateLog("dalDoorHandlingDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+			Return Nothing
 
 		End Try
 		If Me.Status.IsOk Then
