@@ -80,10 +80,10 @@ Public Class dalDoorHeightDA
 		Try
 			myDT = dalConnectionHandler.ExecuteFetch(query)
 		Catch ex As Exception
-
+			LogManager.CreateLog("dalDoorHeightDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
 		End Try
 		If Me.Status.IsOk Then
-			If myDT.Rows.Count > 0 Then
+			If Not IsNothing(myDT) AndAlso myDT.Rows.Count > 0 Then
 				myRow = myDT.Rows(0)
 				mMakeRowCurrent(myRow, myOb)
 			Else
@@ -109,10 +109,10 @@ Public Class dalDoorHeightDA
 		Try
 			myDT = dalConnectionHandler.ExecuteFetch(query)
 		Catch ex As Exception
-
+			LogManager.CreateLog("dalDoorHeightDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
 		End Try
 		If Me.Status.IsOk Then
-			If myDT.Rows.Count > 0 Then
+			If Not IsNothing(myDT) AndAlso myDT.Rows.Count > 0 Then
 				myRow = myDT.Rows(0)
 				mMakeRowCurrent(myRow, myOb)
 			Else
@@ -142,10 +142,10 @@ Public Class dalDoorHeightDA
         Try
             myDT = dalConnectionHandler.ExecuteFetch(query)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDoorHeightDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
         End Try
         If Me.Status.IsOk Then
-            If myDT.Rows.Count > 0 Then
+            If Not IsNothing(myDT) AndAlso myDT.Rows.Count > 0 Then
                 myRow = myDT.Rows(0)
                 mMakeRowCurrent(myRow, myOb)
             Else
