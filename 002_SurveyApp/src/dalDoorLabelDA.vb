@@ -57,7 +57,8 @@ Public Class dalDoorLabelDA
 		Try
 			myDT = dalConnectionHandler.ExecuteFetch(query)
 		Catch ex As Exception
-
+			LogManager.CreateLog("dalDoorLabelDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+			Return Nothing
 		End Try
 		If Me.Status.IsOk Then
 			If myDT.Rows.Count > 0 Then
@@ -86,7 +87,8 @@ Public Class dalDoorLabelDA
 		Try
 			myDT = dalConnectionHandler.ExecuteFetch(query)
 		Catch ex As Exception
-
+			LogManager.CreateLog("dalDoorLabelDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+			Return Nothing
 		End Try
 		If Me.Status.IsOk Then
 			If myDT.Rows.Count > 0 Then
@@ -115,7 +117,8 @@ Public Class dalDoorLabelDA
 		Try
 			myDT = dalConnectionHandler.ExecuteFetch(query)
 		Catch ex As Exception
-
+			LogManager.CreateLog("dalDoorLabelDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+			Return Nothing
 		End Try
 		If Me.Status.IsOk Then
 			If myDT.Rows.Count > 0 Then
