@@ -82,7 +82,8 @@ Public Class dalDoorMaterialDA
         Try
             rTable = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDoorMaterialDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
@@ -118,7 +119,8 @@ Public Class dalDoorMaterialDA
         Try
             rTable = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDoorMaterialDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
@@ -154,7 +156,8 @@ Public Class dalDoorMaterialDA
         Try
             rTable = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDoorMaterialDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
