@@ -63,7 +63,8 @@ Public Class dalDoorMaterialTypeDA
         Try
             rTable = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDoorMaterialTypeDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
@@ -99,7 +100,8 @@ Public Class dalDoorMaterialTypeDA
         Try
             rTable = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDoorMaterialTypeDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
@@ -136,7 +138,8 @@ Public Class dalDoorMaterialTypeDA
         Try
             rTable = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDoorMaterialTypeDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
