@@ -68,6 +68,8 @@ Public Class dalDoorSignageDA
         Try
             lDt = dalConnectionHandler.ExecuteFetch(lStrSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalDoorSignageDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If status.IsOk Then
             If lDt.Rows.Count > 0 Then
@@ -77,7 +79,7 @@ Public Class dalDoorSignageDA
 
             End If
         End If
-        ' Nothing is returned only when Status reports not OK.
+        ' Nothing is returned when the fetch fails or Status reports not OK.
         If status.IsOk Then
             Return lDoorSignage
         Else
@@ -97,6 +99,8 @@ Public Class dalDoorSignageDA
         Try
             lDt = dalConnectionHandler.ExecuteFetch(lStrSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalDoorSignageDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If status.IsOk Then
             If lDt.Rows.Count > 0 Then
@@ -125,6 +129,8 @@ Public Class dalDoorSignageDA
         Try
             lDt = dalConnectionHandler.ExecuteFetch(lStrSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalDoorSignageDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If status.IsOk Then
             If lDt.Rows.Count > 0 Then
