@@ -64,6 +64,8 @@ Public Class dalDoorSizeDA
         Try
             lDt = dalConnectionHandler.ExecuteFetch(lStrSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalDoorSizeDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If status.IsOk Then
             If lDt.Rows.Count > 0 Then
@@ -92,6 +94,8 @@ Public Class dalDoorSizeDA
         Try
             lDt = dalConnectionHandler.ExecuteFetch(lStrSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalDoorSizeDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If status.IsOk Then
             If lDt.Rows.Count > 0 Then
