@@ -84,6 +84,8 @@ Public Class dalDoorVisionCostDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalDoorVisionCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
@@ -119,6 +121,8 @@ Public Class dalDoorVisionCostDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalDoorVisionCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
@@ -152,6 +156,8 @@ Public Class dalDoorVisionCostDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalDoorVisionCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
