@@ -43,10 +43,10 @@ Public Class dalDrywallCostDA
         Try
             Table = dalConnectionHandler.ExecuteFetch(SqlString)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDrywallCostDA" + vbCrLf + ex.Message + vbCrLf + ex.StackTrace)
         End Try
 
-        If Status.IsOk Then
+        If Status.IsOk AndAlso Table IsNot Nothing Then
             If Table.Rows.Count > 0 Then
                 Dim vRow As DataRow = Table.Rows(0)
                 mMakeRowCurrent(vRow, vDrywallCostObj)
@@ -77,10 +77,10 @@ Public Class dalDrywallCostDA
         Try
             Table = dalConnectionHandler.ExecuteFetch(SqlString)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDrywallCostDA" + vbCrLf + ex.Message + vbCrLf + ex.StackTrace)
         End Try
 
-        If Status.IsOk Then
+        If Status.IsOk AndAlso Table IsNot Nothing Then
             If Table.Rows.Count > 0 Then
                 Dim vRow As DataRow = Table.Rows(0)
                 mMakeRowCurrent(vRow, vDrywallCostObj)
@@ -111,10 +111,10 @@ Public Class dalDrywallCostDA
         Try
             Table = dalConnectionHandler.ExecuteFetch(SqlString)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalDrywallCostDA" + vbCrLf + ex.Message + vbCrLf + ex.StackTrace)
         End Try
 
-        If Status.IsOk Then
+        If Status.IsOk AndAlso Table IsNot Nothing Then
             If Table.Rows.Count > 0 Then
                 Dim vRow As DataRow = Table.Rows(0)
                 mMakeRowCurrent(vRow, vDrywallCostObj)
