@@ -50,6 +50,9 @@ Public Class dalExcessiveCostDA
        Try
           lDt = dalConnectionHandler.ExecuteFetch(lStrSQL)
        Catch ex As Exception
+          LogManager.CreateLog("dalExcessiveCostDA" & vbCrLf & ex.Message & _
+                      vbCrLf & ex.StackTrace)
+          Return Nothing
        End Try
        If Status.IsOk = True Then
           If lDt.Rows.Count > 0 Then
@@ -77,6 +80,9 @@ Public Class dalExcessiveCostDA
        Try
           lDt = dalConnectionHandler.ExecuteFetch(lStrSQL)
        Catch ex As Exception
+          LogManager.CreateLog("dalExcessiveCostDA" & vbCrLf & ex.Message & _
+                      vbCrLf & ex.StackTrace)
+          Return Nothing
        End Try
        If Status.IsOk = True Then
           If lDt.Rows.Count > 0 Then
@@ -104,6 +110,9 @@ Public Class dalExcessiveCostDA
        Try
           lDt = dalConnectionHandler.ExecuteFetch(lStrSQL)
        Catch ex As Exception
+          LogManager.CreateLog("dalExcessiveCostDA" & vbCrLf & ex.Message & _
+                      vbCrLf & ex.StackTrace)
+          Return Nothing
        End Try
        If Status.IsOk = True Then
           If lDt.Rows.Count > 0 Then
