@@ -85,6 +85,8 @@ Public Class dalExcessiveMarginCostDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalExcessiveMarginCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
@@ -119,6 +121,8 @@ Public Class dalExcessiveMarginCostDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalExcessiveMarginCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
@@ -153,6 +157,8 @@ Public Class dalExcessiveMarginCostDA
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalExcessiveMarginCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If (Status.IsOk) Then
