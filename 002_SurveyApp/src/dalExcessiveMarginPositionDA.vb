@@ -110,7 +110,10 @@ Public Class dalExcessiveMarginPositionDA
         Try
             lDataTable = dalConnectionHandler.ExecuteFetch(lSelectQuery)
         Catch lobjException As Exception
-
+            LogManager.CreateLog("dalExcessiveMarginPositionDA" & ControlChars.NewLine & _
+                                    lobjException.Message & ControlChars.NewLine & _
+                                    lobjException.StackTrace)
+            Return Nothing
         End Try
         ' When no row matches, the newly constructed object is returned unfilled rather than
         ' Nothing, so an empty result is not signalled by Nothing here.
@@ -151,7 +154,10 @@ Public Class dalExcessiveMarginPositionDA
         Try
             lDataTable = dalConnectionHandler.ExecuteFetch(lSelectQuery)
         Catch lobjException As Exception
-
+            LogManager.CreateLog("dalExcessiveMarginPositionDA" & ControlChars.NewLine & _
+                                    lobjException.Message & ControlChars.NewLine & _
+                                    lobjException.StackTrace)
+            Return Nothing
         End Try
         If Me.Status.IsOk Then
             If lDataTable.Rows.Count > 0 Then
@@ -191,7 +197,9 @@ Public Class dalExcessiveMarginPositionDA
         Try
             lDataTable = dalConnectionHandler.ExecuteFetch(lSelectQuery)
         Catch lobjException As Exception
-
+            LogManager.CreateLog("dalExcessiveMarginPositionDA" & ControlChars.NewLine & _
+                                    lobjException.Message & ControlChars.NewLine & _
+                                    lobjException.StackTrace)
         End Try
         If Me.Status.IsOk Then
             ' Unlike GetById and GetByAssosiacId, this lookup returns Nothing both when no table
