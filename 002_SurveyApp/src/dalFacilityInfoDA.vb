@@ -121,7 +121,7 @@ Public Class dalFacilityInfoDA
         toDateString = toDateString + " 23:59:59"
         cTable = Nothing
         cSQl = "SELECT * FROM tblFacilityInfo WHERE " _
-                + " CreatedDate Between #" + CStr(CDate(fromDateString)) + "# AND #" + CStr(CDate(toDateString)) + "#"
+                + " CreatedDate Between #" + CDate(fromDateString).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) + "# AND #" + CDate(toDateString).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) + "#"
 
         Try
             cTable = dalConnectionHandler.ExecuteFetch(cSQl)
@@ -146,7 +146,7 @@ Public Class dalFacilityInfoDA
 
         cSQl = "SELECT ID,FacilityCode as Facility,CompanyName, FacilityName,ContactName,State,SupportPhone,Email FROM tblFacilityInfo WHERE (FacilityCode='" + cFacilityText + _
                   "' OR FacilityName like'%" + cFacilityText + "%'  OR CompanyName like'%" + cFacilityText + "%' ) AND " _
-                  + " CreatedDate Between #" + CStr(CDate(fromDateString)) + "# AND #" + CStr(CDate(toDateString)) + "#"
+                  + " CreatedDate Between #" + CDate(fromDateString).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) + "# AND #" + CDate(toDateString).ToString("yyyy-MM-dd HH:mm:ss", Globalization.CultureInfo.InvariantCulture) + "#"
 
         Try
             cTable = dalConnectionHandler.ExecuteFetch(cSQl)
@@ -193,7 +193,9 @@ Public Class dalFacilityInfoDA
             cTable = dalConnectionHandler.ExecuteFetch(cSQl)
 
         Catch xEx As Exception
-
+            LogManager.CreateLog("dalFacilityInfoDA" + ControlChars.NewLine + _
+                xEx.Message + ControlChars.NewLine + xEx.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -203,6 +205,7 @@ Public Class dalFacilityInfoDA
                 mMakeRowCurrent(cRow, cFacility)
 
             Else
+                cFacility = Nothing
             End If
         End If
 
@@ -226,7 +229,8 @@ Public Class dalFacilityInfoDA
             cTable = dalConnectionHandler.ExecuteFetch(cSQl)
 
         Catch xEx As Exception
-
+            LogManager.CreateLog("dalFacilityInfoDA" + ControlChars.NewLine + _
+                xEx.Message + ControlChars.NewLine + xEx.StackTrace)
         End Try
 
         If Status.IsOk Then
@@ -266,7 +270,8 @@ Public Class dalFacilityInfoDA
             cTable = dalConnectionHandler.ExecuteFetch(cSQl)
 
         Catch xEx As Exception
-
+            LogManager.CreateLog("dalFacilityInfoDA" + ControlChars.NewLine + _
+                xEx.Message + ControlChars.NewLine + xEx.StackTrace)
         End Try
 
         If Status.IsOk Then
@@ -307,7 +312,8 @@ Public Class dalFacilityInfoDA
             cTable = dalConnectionHandler.ExecuteFetch(cSQl)
 
         Catch xEx As Exception
-
+            LogManager.CreateLog("dalFacilityInfoDA" + ControlChars.NewLine + _
+                xEx.Message + ControlChars.NewLine + xEx.StackTrace)
         End Try
 
         If Status.IsOk Then
