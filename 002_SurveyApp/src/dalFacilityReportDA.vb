@@ -164,6 +164,8 @@ Public Class dalFacilityReportDA
         Try
             vDataTable = dalConnectionHandler.ExecuteFetch(vSql)
         Catch ex As Exception
+            LogManager.CreateLog("dalFacilityReportDA" + vbNewLine + ex.Message + vbNewLine + ex.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
