@@ -47,6 +47,8 @@ Public Class dalFinishesDA
         Try
             tbl = dalConnectionHandler.ExecuteFetch(lSQL)
         Catch ex As Exception
+            LogManager.CreateLog( _
+                "dalFinishesDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
 
         End Try
 
@@ -75,11 +77,13 @@ Public Class dalFinishesDA
         Try
             tbl = dalConnectionHandler.ExecuteFetch(lSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog( _
+                "dalFinishesDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
-            If tbl.Rows.Count > 0 Then
+            If Not IsNothing(tbl) AndAlso tbl.Rows.Count > 0 Then
                 lRow = tbl.Rows(0)
                 mMakeRowCurrent(lRow, lFinishes)
             Else
@@ -102,6 +106,8 @@ Public Class dalFinishesDA
         Try
             tbl = dalConnectionHandler.ExecuteFetch(lSQL)
         Catch ex As Exception
+            LogManager.CreateLog( _
+                "dalFinishesDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
         End Try
         If Status.IsOk Then
             If Not IsNothing(tbl) Then
