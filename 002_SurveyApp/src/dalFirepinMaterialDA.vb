@@ -35,7 +35,9 @@ Public Class dalFirepinMaterialDA
         Try
             tbl = dalConnectionHandler.ExecuteFetch(lSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog( _
+                "dalFirepinMaterialDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
