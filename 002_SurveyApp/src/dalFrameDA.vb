@@ -189,6 +189,8 @@ Public Class dalFrameDA
         Try
             vTable = dalConnectionHandler.ExecuteFetch(sql)
         Catch ex As Exception
+            LogManager.CreateLog("dalFrameDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+            Return Nothing
         End Try
         ' Status is checked twice: once before reading the table and once to choose between
         ' the record and Nothing.
@@ -217,6 +219,8 @@ Public Class dalFrameDA
         Try
             vTable = dalConnectionHandler.ExecuteFetch(sql)
         Catch ex As Exception
+            LogManager.CreateLog("dalFrameDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+            Return Nothing
         End Try
         If Status.IsOk Then
             If vTable.Rows.Count > 0 Then
