@@ -52,7 +52,7 @@ Public Class dalFrameDamageReplaceCostDA
 
 	''' <summary>
 	''' When no row matches, this still returns a new object holding default values. It returns
-	''' Nothing only when Status.IsOk is false.
+	''' Nothing when Status.IsOk is false or when the fetch throws, after logging the error.
 	''' </summary>
 	Public Function GetById(ByVal pId As Integer) As dalFrameDamageReplaceCost
 		Dim vDamageCost As dalFrameDamageReplaceCost = New dalFrameDamageReplaceCost
@@ -65,7 +65,8 @@ Public Class dalFrameDamageReplaceCostDA
 		Try
 			vTable = dalConnectionHandler.ExecuteFetch(vStrSQL)
 		Catch ex As Exception
-
+			LogManager.CreateLog("dalFrameDamageReplaceCostDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+			Return Nothing
 		End Try
 
 		If Status.IsOk = True Then
@@ -96,7 +97,8 @@ Public Class dalFrameDamageReplaceCostDA
            Try
                vTable = dalConnectionHandler.ExecuteFetch(vStrSQL)
            Catch ex As Exception
-
+               LogManager.CreateLog("dalFrameDamageReplaceCostDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+               Return Nothing
            End Try
 
            If Status.IsOk = True Then
@@ -127,7 +129,8 @@ Public Class dalFrameDamageReplaceCostDA
            Try
                vTable = dalConnectionHandler.ExecuteFetch(vStrSQL)
            Catch ex As Exception
-
+               LogManager.CreateLog("dalFrameDamageReplaceCostDA" & vbNewLine & ex.Message & vbNewLine & ex.StackTrace)
+               Return Nothing
            End Try
 
            If Status.IsOk = True Then
