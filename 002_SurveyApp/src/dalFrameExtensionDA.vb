@@ -143,7 +143,7 @@ Public Class dalFrameExtensionDA
                            ", MaterialCost = " & dalUtility.Parse(pFrameExtensionObj.MaterialCost) & _
                            ", LaborCost = " & dalUtility.Parse(pFrameExtensionObj.LaborCost) & _
                            ", AssosiacId = " & dalUtility.Parse(pFrameExtensionObj.AssosiacId) & _
-                           "WHERE id = " & pFrameExtensionObj.id
+                           " WHERE id = " & pFrameExtensionObj.id
                Try
                    vReturnValue = dalConnectionHandler.ExecuteNonQuery(vStrSQL)
                Catch ex As Exception
