@@ -30,7 +30,7 @@ Public Class dalFrameExtensionHeightDA
             If Not IsNothing(dt) Then
                 Dim dr As DataRow
                 For Each dr In dt.Rows
-                    Dic.Add(dr("AssosiacId").ToString, dr("Description"))
+                    Dic(dr("AssosiacId").ToString) = dr("Description").ToString
                 Next
             End If
         Catch lEx As Exception
@@ -124,7 +124,7 @@ Public Class dalFrameExtensionHeightDA
         If pFrameExtensionHeightObj Is Nothing Then
         Else
             lCmd = "UPDATE tblFrameExtensionHeight" & " SET " & _
-                "Description = " & "'" & pFrameExtensionHeightObj.Description.ToString.Replace("'", "`") & "'" & " WHERE id = " & pFrameExtensionHeightObj.id
+                "Description = " & "'" & ("" & pFrameExtensionHeightObj.Description).Replace("'", "`") & "'" & " WHERE id = " & pFrameExtensionHeightObj.id
             Try
                 lNoOfRows = dalConnectionHandler.ExecuteNonQuery(lCmd)
             Catch lEx As Exception
