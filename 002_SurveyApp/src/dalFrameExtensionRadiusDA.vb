@@ -30,7 +30,7 @@ Public Class dalFrameExtensionRadiusDA
             If Not IsNothing(dt) Then
                 Dim dr As DataRow
                 For Each dr In dt.Rows
-                    Dic.Add(dr("AssosiacId").ToString, dr("Description"))
+                    Dic(dr("AssosiacId").ToString) = dr("Description").ToString
                 Next
             End If
         Catch lEx As Exception
@@ -124,7 +124,7 @@ Public Class dalFrameExtensionRadiusDA
         If pFrameExtensionRadiusObj Is Nothing Then
         Else
             lCmd = "UPDATE tblFrameExtensionRadius" & " SET " & _
-                "Description = " & "'" & pFrameExtensionRadiusObj.Description.ToString.Replace("'", "`") & "'" & " WHERE id = " & pFrameExtensionRadiusObj.id
+                "Description = " & "'" & ("" & pFrameExtensionRadiusObj.Description).Replace("'", "`") & "'" & " WHERE id = " & pFrameExtensionRadiusObj.id
             Try
                 lNoOfRows = dalConnectionHandler.ExecuteNonQuery(lCmd)
             Catch lEx As Exception
