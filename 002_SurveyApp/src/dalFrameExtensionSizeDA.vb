@@ -123,7 +123,7 @@ Public Class dalFrameExtensionSizeDA
         If pFrameExtensionSizeObj Is Nothing Then
         Else
             lCmd = "UPDATE tblFrameExtensionSize SET " & _
-                "Description = " & "'" & pFrameExtensionSizeObj.Description.ToString.Replace("'", "`") & "' " & _
+                "Description = " & "'" & ("" & pFrameExtensionSizeObj.Description).Replace("'", "`") & "' " & _
                 " WHERE id = " & pFrameExtensionSizeObj.id
             Try
                 lNoOfRows = dalConnectionHandler.ExecuteNonQuery(lCmd)
