@@ -44,7 +44,7 @@ Public Class dalFrameGlassTypeDA
     End Function
 
     ''' <summary>
-    ''' Only the first matching row is used. Unlike GetAll, failures here are not logged.
+    ''' Only the first matching row is used. If the fetch throws, the error is logged and Nothing is returned.
     ''' </summary>
     Public Function GetById(ByVal pId As Integer) As dalFrameGlassType
         Dim dt As DataTable = Nothing
@@ -56,9 +56,11 @@ Public Class dalFrameGlassTypeDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalFrameGlassTypeDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
-        ' Whether the object or Nothing is returned depends only on Status.IsOk. When no row
-        ' matches, the caller still gets the object, unfilled.
+        ' After a successful fetch, whether the object or Nothing is returned depends only on
+        ' Status.IsOk. When no row matches, the caller still gets the object, unfilled.
         If Status.IsOk Then
             If dt.Rows.Count() > 0 Then
                 dr = dt.Rows(0)
@@ -88,6 +90,8 @@ Public Class dalFrameGlassTypeDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalFrameGlassTypeDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If Status.IsOk Then
             If dt.Rows.Count() > 0 Then
@@ -117,6 +121,8 @@ Public Class dalFrameGlassTypeDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalFrameGlassTypeDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If Status.IsOk Then
             If dt.Rows.Count() > 0 Then
