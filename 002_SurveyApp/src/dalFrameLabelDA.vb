@@ -42,7 +42,8 @@ Public Class dalFrameLabelDA
     End Function
 
     ''' <summary>
-    ''' Only the first matching row is used, and failures are not logged.
+    ''' Only the first matching row is used. If the fetch throws, the error is logged and Nothing is
+    ''' returned.
     ''' </summary>
     Public Function GetById(ByVal pId As Integer) As dalFrameLabel
         Dim dt As DataTable = Nothing
@@ -54,9 +55,11 @@ Public Class dalFrameLabelDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalFrameLabelDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
-        ' Whether the object or Nothing is returned depends only on Status.IsOk. With no matching
-        ' row the caller still gets the unfilled object, with id 0.
+        ' After a fetch, whether the object or Nothing is returned depends only on Status.IsOk. With
+        ' no matching row the caller still gets the unfilled object, with id 0.
         If Status.IsOk Then
             If dt.Rows.Count() > 0 Then
                 dr = dt.Rows(0)
@@ -86,6 +89,8 @@ Public Class dalFrameLabelDA
             Try
                 dt = dalConnectionHandler.ExecuteFetch(strSQL)
             Catch ex As Exception
+                LogManager.CreateLog("dalFrameLabelDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+                Return Nothing
             End Try
             If Status.IsOk Then
                 ' When several rows share the code, only the first is used.
@@ -121,6 +126,8 @@ Public Class dalFrameLabelDA
             Try
                 dt = dalConnectionHandler.ExecuteFetch(strSQL)
             Catch ex As Exception
+                LogManager.CreateLog("dalFrameLabelDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+                Return Nothing
             End Try
             If Status.IsOk Then
                 If dt.Rows.Count() > 0 Then
