@@ -42,7 +42,8 @@ Public Class dalFrameMaterialDA
     End Function
 
     ''' <summary>
-    ''' Only the first matching row is used, and failures are not logged.
+    ''' Only the first matching row is used. If the fetch throws, the error is logged and Nothing is
+    ''' returned.
     ''' </summary>
     Public Function GetById(ByVal pId As Integer) As dalFrameMaterial
         Dim dt As DataTable = Nothing
@@ -54,8 +55,11 @@ Public Class dalFrameMaterialDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalFrameMaterialDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
-        ' Whether the object or Nothing is returned depends only on Status.IsOk. With no matching
+        ' After a successful fetch, whether the object or Nothing is returned depends only on
+        ' Status.IsOk. With no matching
         ' row the caller still gets the unfilled object, with id 0.
         If Status.IsOk Then
             If dt.Rows.Count() > 0 Then
@@ -86,6 +90,8 @@ Public Class dalFrameMaterialDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalFrameMaterialDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If Status.IsOk Then
             If dt.Rows.Count() > 0 Then
@@ -115,6 +121,8 @@ Public Class dalFrameMaterialDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalFrameMaterialDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If Status.IsOk Then
             If dt.Rows.Count() > 0 Then
