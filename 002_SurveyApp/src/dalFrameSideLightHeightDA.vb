@@ -47,6 +47,8 @@ Public Class dalFrameSideLightHeightDA
         Try
             pDataTable = dalConnectionHandler.ExecuteFetch(pQuery)
         Catch AppException As Exception
+            LogManager.CreateLog("dalFrameSideLightHeightDA" & vbNewLine & AppException.Message & vbNewLine & AppException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -74,6 +76,8 @@ Public Class dalFrameSideLightHeightDA
         Try
             pDataTable = dalConnectionHandler.ExecuteFetch(pQuery)
         Catch AppException As Exception
+            LogManager.CreateLog("dalFrameSideLightHeightDA" & vbNewLine & AppException.Message & vbNewLine & AppException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -124,7 +128,7 @@ Public Class dalFrameSideLightHeightDA
         Dim str As String = String.Empty
         Dim pNomero As Integer = 0
         If Not pFrameSideLightHeightObj Is Nothing Then
-            str = "UPDATE tblFrameSideLightHeight SET Description = " & "'" & pFrameSideLightHeightObj.Description.Replace("'", "`") & "' WHERE id = " & pFrameSideLightHeightObj.id
+            str = "UPDATE tblFrameSideLightHeight SET Description = " & "'" & If(pFrameSideLightHeightObj.Description, String.Empty).Replace("'", "`") & "' WHERE id = " & pFrameSideLightHeightObj.id
             Try
                 pNomero = dalConnectionHandler.ExecuteNonQuery(str)
             Catch AppException As Exception
