@@ -47,6 +47,8 @@ Public Class dalFrameSideLightSizeDA
         Try
             pDataTable = dalConnectionHandler.ExecuteFetch(pQuery)
         Catch AppException As Exception
+            LogManager.CreateLog("dalFrameSideLightSizeDA" & vbNewLine & AppException.Message & vbNewLine & AppException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -74,6 +76,8 @@ Public Class dalFrameSideLightSizeDA
         Try
             pDataTable = dalConnectionHandler.ExecuteFetch(pQuery)
         Catch AppException As Exception
+            LogManager.CreateLog("dalFrameSideLightSizeDA" & vbNewLine & AppException.Message & vbNewLine & AppException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -124,8 +128,8 @@ Public Class dalFrameSideLightSizeDA
         Dim str As String = String.Empty
         Dim pNomero As Integer = 0
         If Not pFrameSideLightSizeObj Is Nothing Then
-            str = "UPDATE tblFrameSideLightSize SET Description = " & "'" & pFrameSideLightSizeObj.Description.ToString.Replace("'", "`") & "' WHERE id = " & pFrameSideLightSizeObj.id
             Try
+                str = "UPDATE tblFrameSideLightSize SET Description = " & "'" & pFrameSideLightSizeObj.Description.ToString.Replace("'", "`") & "' WHERE id = " & pFrameSideLightSizeObj.id
                 pNomero = dalConnectionHandler.ExecuteNonQuery(str)
             Catch AppException As Exception
                 LogManager.CreateLog("dalFrameSideLightSizeDA" & vbNewLine & AppException.Message & vbNewLine & AppException.StackTrace)
