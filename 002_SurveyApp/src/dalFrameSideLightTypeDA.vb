@@ -32,6 +32,8 @@ Public Class dalFrameSideLightTypeDA
         Try
             pDataTable = dalConnectionHandler.ExecuteFetch(pQuery)
         Catch AppException As Exception
+            LogManager.CreateLog("dalFrameSideLightTypeDA" & vbNewLine & AppException.Message & vbNewLine & AppException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -59,6 +61,8 @@ Public Class dalFrameSideLightTypeDA
         Try
             pDataTable = dalConnectionHandler.ExecuteFetch(pQuery)
         Catch AppException As Exception
+            LogManager.CreateLog("dalFrameSideLightTypeDA" & vbNewLine & AppException.Message & vbNewLine & AppException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -86,6 +90,8 @@ Public Class dalFrameSideLightTypeDA
         Try
             pDataTable = dalConnectionHandler.ExecuteFetch(pQuery)
         Catch AppException As Exception
+            LogManager.CreateLog("dalFrameSideLightTypeDA" & vbNewLine & AppException.Message & vbNewLine & AppException.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
