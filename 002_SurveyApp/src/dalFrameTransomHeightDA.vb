@@ -67,6 +67,8 @@ Public Class dalFrameTransomHeightDA
     Try
       lDataTable = ExecuteFetch(lsql)
     Catch eExcept As Exception
+      LogManager.CreateLog("dalFrameTransomHeightDA" & vbCrLf & eExcept.Message & vbCrLf & eExcept.StackTrace)
+      Return Nothing
     End Try
     If Status.IsOk Then
       If lDataTable.Rows.Count > 0 Then
@@ -92,6 +94,8 @@ Public Class dalFrameTransomHeightDA
     Try
       lDataTable = ExecuteFetch(lsql)
     Catch eExcept As Exception
+      LogManager.CreateLog("dalFrameTransomHeightDA" & vbCrLf & eExcept.Message & vbCrLf & eExcept.StackTrace)
+      Return Nothing
     End Try
     If Status.IsOk Then
       If lDataTable.Rows.Count > 0 Then
@@ -154,7 +158,7 @@ Public Class dalFrameTransomHeightDA
     Dim lUpdateCount As Integer = 0
     Dim lsql As String = ""
     If Not (pFrameTransomHeightObj Is Nothing) Then
-      lsql = "UPDATE tblFrameTransomHeight SET Description = '" & pFrameTransomHeightObj.Description.Replace("'", "`") & "' WHERE id = " & pFrameTransomHeightObj.id
+      lsql = "UPDATE tblFrameTransomHeight SET Description = " & Parse(pFrameTransomHeightObj.Description) & " WHERE id = " & pFrameTransomHeightObj.id
       Try
         lUpdateCount = ExecuteNonQuery(lsql)
       Catch eExcept As Exception
