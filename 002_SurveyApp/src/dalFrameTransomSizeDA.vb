@@ -67,7 +67,10 @@ Public Class dalFrameTransomSizeDA
     Try
       lDataTable = ExecuteFetch(lsql)
     Catch eExcept As Exception
+      LogManager.CreateLog("dalFrameTransomSizeDA" & vbCrLf & eExcept.Message & vbCrLf & eExcept.StackTrace)
+      Return Nothing
     End Try
+    If IsNothing(lDataTable) Then Return Nothing
     If Status.IsOk Then
       If lDataTable.Rows.Count > 0 Then
         lDataRow = lDataTable.Rows(0)
@@ -92,7 +95,10 @@ Public Class dalFrameTransomSizeDA
     Try
       lDataTable = ExecuteFetch(lsql)
     Catch eExcept As Exception
+      LogManager.CreateLog("dalFrameTransomSizeDA" & vbCrLf & eExcept.Message & vbCrLf & eExcept.StackTrace)
+      Return Nothing
     End Try
+    If IsNothing(lDataTable) Then Return Nothing
     If Status.IsOk Then
       If lDataTable.Rows.Count > 0 Then
         lDataRow = lDataTable.Rows(0)
@@ -154,7 +160,7 @@ Public Class dalFrameTransomSizeDA
     Dim lUpdateCount As Integer = 0
     Dim lsql As String = ""
     If Not (pFrameTransomSizeObj Is Nothing) Then
-      lsql = "UPDATE tblFrameTransomSize SET Description = '" & pFrameTransomSizeObj.Description.ToString().Replace("'", "`") & "' WHERE id = " & pFrameTransomSizeObj.id
+      lsql = "UPDATE tblFrameTransomSize SET Description = " & Parse(pFrameTransomSizeObj.Description) & " WHERE id = " & pFrameTransomSizeObj.id
       Try
         lUpdateCount = ExecuteNonQuery(lsql)
       Catch eExcept As Exception
