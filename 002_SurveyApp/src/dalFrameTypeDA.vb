@@ -45,6 +45,8 @@ Public Class dalFrameTypeDA
     Try
       lDataTable = ExecuteFetch(lsql)
     Catch eExcept As Exception
+      LogManager.CreateLog("dalFrameTypeDA" & vbCrLf & eExcept.Message & vbCrLf & eExcept.StackTrace)
+      Return Nothing
     End Try
     If Status.IsOk Then
       If lDataTable.Rows.Count > 0 Then
@@ -70,6 +72,8 @@ Public Class dalFrameTypeDA
     Try
       lDataTable = ExecuteFetch(lsql)
     Catch eExcept As Exception
+      LogManager.CreateLog("dalFrameTypeDA" & vbCrLf & eExcept.Message & vbCrLf & eExcept.StackTrace)
+      Return Nothing
     End Try
     If Status.IsOk Then
       If lDataTable.Rows.Count > 0 Then
@@ -95,6 +99,8 @@ Public Class dalFrameTypeDA
     Try
       lDataTable = ExecuteFetch(lsql)
     Catch eExcept As Exception
+      LogManager.CreateLog("dalFrameTypeDA" & vbCrLf & eExcept.Message & vbCrLf & eExcept.StackTrace)
+      Return Nothing
     End Try
     If Status.IsOk Then
       If lDataTable.Rows.Count > 0 Then
