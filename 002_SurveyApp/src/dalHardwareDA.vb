@@ -397,7 +397,7 @@ Public Class dalHardwareDA
     ''' Loads the hardware record for one facility. If several rows share the FacilityId, only the
     ''' first is used, and with no ORDER BY the database decides which row that is. When no row
     ''' matches, a new dalHardware with default values is returned, not Nothing. Nothing is returned
-    ''' only when Status is not OK.
+    ''' when Status is not OK or when the fetch throws, in which case the error is logged.
     ''' </summary>
     Public Function GetByFacility(ByVal pFacilityId As Integer) As dalHardware
         Dim objDT As DataTable = Nothing
@@ -409,7 +409,8 @@ Public Class dalHardwareDA
         Try
             objDT = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch objexp
-            'nothing to handle here
+            LogManager.CreateLog("dalHardwareDA" & vbCrLf & objexp.Message & vbCrLf & objexp.StackTrace)
+            Return Nothing
         End Try
 
         ' Status is checked once before the table is touched and again before the record is
@@ -441,7 +442,8 @@ Public Class dalHardwareDA
         Try
             objDT = dalConnectionHandler.ExecuteFetch(strSQL)
         Catch objexp
-            'nothing to handle here
+            LogManager.CreateLog("dalHardwareDA" & vbCrLf & objexp.Message & vbCrLf & objexp.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
