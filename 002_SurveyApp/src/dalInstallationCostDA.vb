@@ -59,6 +59,8 @@ Public Class dalInstallationCostDA
         Try
             aResult = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalInstallationCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
 
         End Try
 
@@ -95,6 +97,8 @@ Public Class dalInstallationCostDA
         Try
             aResult = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalInstallationCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
 
         End Try
 
@@ -358,6 +362,8 @@ Public Class dalAdjustmentDA
         Try
             aResult = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalAdjustmentDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
 
         End Try
 
@@ -389,6 +395,8 @@ Public Class dalAdjustmentDA
         Try
             aResult = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalAdjustmentDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
 
         End Try
 
@@ -424,6 +432,8 @@ Public Class dalAdjustmentDA
         Try
             aResult = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalAdjustmentDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
 
         End Try
 
@@ -647,6 +657,8 @@ Public Class dalAuxHardwareDA
         Try
             aResult = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalAuxHardwareDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
 
         End Try
 
@@ -678,6 +690,8 @@ Public Class dalAuxHardwareDA
         Try
             aResult = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalAuxHardwareDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
 
         End Try
 
@@ -713,6 +727,8 @@ Public Class dalAuxHardwareDA
         Try
             aResult = dalConnectionHandler.ExecuteFetch(sSQL)
         Catch ex As Exception
+            LogManager.CreateLog("dalAuxHardwareDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
 
         End Try
 
