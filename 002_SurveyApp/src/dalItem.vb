@@ -209,7 +209,8 @@ Public Class dalItemDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(sql)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalItemDA" & System.Environment.NewLine & ex.Message & System.Environment.NewLine & ex.StackTrace)
+            Return Nothing
         End Try
         If Status.IsOk Then
             If dt.Rows.Count > 0 Then
@@ -244,7 +245,8 @@ Public Class dalItemDA
 
                 dt = dalConnectionHandler.ExecuteFetch(sql)
             Catch ex As Exception
-
+                LogManager.CreateLog("dalItemDA" & System.Environment.NewLine & ex.Message & System.Environment.NewLine & ex.StackTrace)
+                Return Nothing
             End Try
             If Status.IsOk Then
                 If dt.Rows.Count > 0 Then
@@ -280,7 +282,8 @@ Public Class dalItemDA
 
                 dt = dalConnectionHandler.ExecuteFetch(sql)
             Catch ex As Exception
-
+                LogManager.CreateLog("dalItemDA" & System.Environment.NewLine & ex.Message & System.Environment.NewLine & ex.StackTrace)
+                Return Nothing
             End Try
             If Status.IsOk Then
                 If dt.Rows.Count > 0 Then
@@ -315,7 +318,8 @@ Public Class dalItemDA
 
                 dt = dalConnectionHandler.ExecuteFetch(sql)
             Catch ex As Exception
-
+                LogManager.CreateLog("dalItemDA" & System.Environment.NewLine & ex.Message & System.Environment.NewLine & ex.StackTrace)
+                Return Nothing
             End Try
             If Status.IsOk Then
                 If dt.Rows.Count > 0 Then
@@ -350,7 +354,8 @@ Public Class dalItemDA
 
                 dt = dalConnectionHandler.ExecuteFetch(sql)
             Catch ex As Exception
-
+                LogManager.CreateLog("dalItemDA" & System.Environment.NewLine & ex.Message & System.Environment.NewLine & ex.StackTrace)
+                Return Nothing
             End Try
             If Status.IsOk Then
                 If dt.Rows.Count > 0 Then
