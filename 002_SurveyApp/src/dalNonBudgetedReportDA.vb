@@ -108,6 +108,8 @@ Public Class dalNonBudgetReportDA
         Try
             oTable = dalConnectionHandler.ExecuteFetch(sSelect)
         Catch ex As Exception
+            CreateLog("dalNonBudgetReportDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If Status.IsOk Then
             If oTable.Rows.Count > 0 Then
