@@ -28,14 +28,14 @@ Public Class dalNonCompliantFacilityRecordsDA
     End Sub
 
     '
-    '   [1] Get all rows from tblCompliantFacilityRecords
+    '   [1] Get all rows from tblNonCompliantFacilityRecords
     '
     Public Function GetAll() As DataTable
 
         Dim mTable As DataTable = Nothing
         Dim mStrSQL As String
 
-        mStrSQL = "SELECT * FROM tblCompliantFacilityRecords"
+        mStrSQL = "SELECT * FROM tblNonCompliantFacilityRecords"
 
         Try
             mTable = dalConnectionHandler.ExecuteFetch(mStrSQL)
