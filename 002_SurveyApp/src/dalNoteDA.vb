@@ -92,6 +92,8 @@ Public Class dalNoteDA
             Try
                 mTable = dalConnectionHandler.ExecuteFetch(mStrSQL)
             Catch mExcept As Exception
+                LogManager.CreateLog("dalNoteDA" & vbNewLine & mExcept.Message & vbNewLine & mExcept.StackTrace)
+                Return Nothing
             End Try
 
             If Status.IsOk = True Then
@@ -132,6 +134,8 @@ Public Class dalNoteDA
             Try
                 mTable = dalConnectionHandler.ExecuteFetch(mStrSQL)
             Catch mExcept As Exception
+                LogManager.CreateLog("dalNoteDA" & vbNewLine & mExcept.Message & vbNewLine & mExcept.StackTrace)
+                Return Nothing
             End Try
 
             If Status.IsOk = True Then
