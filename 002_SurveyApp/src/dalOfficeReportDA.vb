@@ -184,7 +184,8 @@ Public Class dalOfficeReportDA
 		Try
 			dtOfficeReport = dalConnectionHandler.ExecuteFetch(sql)
 		Catch ex As Exception
-
+			Call LogManager.CreateLog("dalOfficeReportDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+			Return Nothing
 		End Try
 
 		If Status.IsOk Then
@@ -192,7 +193,7 @@ Public Class dalOfficeReportDA
 				dr = dtOfficeReport.Rows(0)
 				Call mMakeRowCurrent(dr, obj)
 			Else
-
+				obj = Nothing
 			End If
 		End If
 
