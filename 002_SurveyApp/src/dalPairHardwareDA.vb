@@ -91,7 +91,8 @@ Public Class dalPairHardwareDA
         Try
             mResultTable = dalConnectionHandler.ExecuteFetch(mSQLString)
         Catch mEX As Exception
-
+            Call LogManager.CreateLog("dalPairHardwareDA" & vbCrLf & mEX.Message & vbCrLf & mEX.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -130,7 +131,8 @@ Public Class dalPairHardwareDA
         Try
             mResultTable = dalConnectionHandler.ExecuteFetch(mSQLString)
         Catch mEX As Exception
-
+            Call LogManager.CreateLog("dalPairHardwareDA" & vbCrLf & mEX.Message & vbCrLf & mEX.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
