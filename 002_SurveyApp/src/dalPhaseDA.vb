@@ -111,7 +111,8 @@ Public Class dalPhaseDA
             Try
                 mTable = dalConnectionHandler.ExecuteFetch(mSQL)
             Catch ex As Exception
-
+                LogManager.CreateLog("dalPhaseDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+                Return Nothing
             End Try
 
             If Status.IsOk = True Then
