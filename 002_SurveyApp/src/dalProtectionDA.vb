@@ -95,7 +95,8 @@ Public Class dalProtectionDA
         Try
             mResultTable = dalConnectionHandler.ExecuteFetch(mSQLString)
         Catch mEX As Exception
-
+            Call LogManager.CreateLog("dalProtectionDA" & vbCrLf & mEX.Message & vbCrLf & mEX.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
@@ -134,7 +135,8 @@ Public Class dalProtectionDA
         Try
             mResultTable = dalConnectionHandler.ExecuteFetch(mSQLString)
         Catch mEX As Exception
-
+            Call LogManager.CreateLog("dalProtectionDA" & vbCrLf & mEX.Message & vbCrLf & mEX.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk Then
