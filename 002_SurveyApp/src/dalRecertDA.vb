@@ -59,7 +59,8 @@ Public Class dalRecertDA
         Try
             mTable = dalConnectionHandler.ExecuteFetch(mSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalRecertDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk = True Then
@@ -90,7 +91,8 @@ Public Class dalRecertDA
             Try
                 mTable = dalConnectionHandler.ExecuteFetch(mSQL)
             Catch ex As Exception
-
+                LogManager.CreateLog("dalRecertDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+                Return Nothing
             End Try
 
             If Status.IsOk Then
@@ -125,7 +127,8 @@ Public Class dalRecertDA
             Try
                 mTable = dalConnectionHandler.ExecuteFetch(mSQL)
             Catch ex As Exception
-
+                LogManager.CreateLog("dalRecertDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+                Return Nothing
             End Try
 
             If Status.IsOk Then
