@@ -41,7 +41,8 @@ Public Class dalRevisionNumberDA
         Try
             mTable = dalConnectionHandler.ExecuteFetch(mSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalRevisionNumberDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk = True Then
