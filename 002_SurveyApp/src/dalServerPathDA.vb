@@ -40,7 +40,8 @@ Public Class dalServerPathDA
         Try
             mTable = dalConnectionHandler.ExecuteFetch(mSQL)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalServerPathDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
 
         If Status.IsOk = True Then
