@@ -60,10 +60,11 @@ Public Class dalSupportInfoDA
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
 
         Catch ex As Exception
-
+            lSupportInfoObj = Nothing
+            LogManager.CreateLog("dalSupportInfoDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
         End Try
         If Status.IsOk Then
-            If lTable.Rows.Count > 0 Then
+            If Not IsNothing(lTable) AndAlso lTable.Rows.Count > 0 Then
                 Dim lRow As DataRow = lTable.Rows(0)
                 mMakeRowCurrent(lRow, lSupportInfoObj)
             Else
