@@ -37,6 +37,8 @@ Public Class dalThruBoltCostDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(sql)
         Catch ex As Exception
+            LogManager.CreateLog("dalThruBoltCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If (Status.IsOk = True) Then
             If (dt.Rows.Count > 0) Then
@@ -61,6 +63,8 @@ Public Class dalThruBoltCostDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(sql)
         Catch ex As Exception
+            LogManager.CreateLog("dalThruBoltCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If (Status.IsOk = True) Then
             If (dt.Rows.Count > 0) Then
@@ -85,6 +89,8 @@ Public Class dalThruBoltCostDA
         Try
             dt = dalConnectionHandler.ExecuteFetch(sql)
         Catch ex As Exception
+            LogManager.CreateLog("dalThruBoltCostDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If (Status.IsOk = True) Then
             If (dt.Rows.Count > 0) Then
