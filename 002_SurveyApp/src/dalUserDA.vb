@@ -32,7 +32,8 @@ Public Class dalUserDA
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
 
         Catch ex As Exception
-
+            LogManager.CreateLog("dalUserDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If Status.IsOk Then
             If lTable.Rows.Count > 0 Then
