@@ -73,7 +73,8 @@ Public Class dalVersionDA
         Try
             mDataTable = dalConnectionHandler.ExecuteFetch(mQuery)
         Catch ex As Exception
-
+            LogManager.CreateLog("dalVersionDA" & vbCrLf & ex.Message & vbCrLf & ex.StackTrace)
+            Return Nothing
         End Try
         If (Status.IsOk) Then
             If (mDataTable.Rows.Count > 0) Then
