@@ -209,7 +209,10 @@ Public Class dalCoordinatorCostDA
         Try
             lDataTable = dalConnectionHandler.ExecuteFetch(lSelectQuery)
         Catch lobjException As Exception
-
+            LogManager.CreateLog("dalCoordinatorCostDA" & ControlChars.NewLine & _
+                                    lobjException.Message & ControlChars.NewLine & _
+                                    lobjException.StackTrace)
+            Return Nothing
         End Try
         ' If no row has this id, the new object comes back unfilled, with id 0, rather than
         ' Nothing.
@@ -251,7 +254,10 @@ Public Class dalCoordinatorCostDA
         Try
             lDataTable = dalConnectionHandler.ExecuteFetch(lSelectQuery)
         Catch lobjException As Exception
-
+            LogManager.CreateLog("dalCoordinatorCostDA" & ControlChars.NewLine & _
+                                    lobjException.Message & ControlChars.NewLine & _
+                                    lobjException.StackTrace)
+            Return Nothing
         End Try
         If Me.Status.IsOk Then
             ' When several rows share the AssosiacId, only the first one returned is used. Without
