@@ -195,7 +195,7 @@ Public Class frmFacilityInfo
                 Dim dt As New DataTable
                 Dim fda As New dalFacilityDA
                 dt = fda.GetAllFacilityOpening(Id)
-                If Not IsNothing(dt) And dt.Rows.Count > 0 Then
+                If Not IsNothing(dt) AndAlso dt.Rows.Count > 0 Then
                     infoId = 0
                     txtFacilityCode.Text = dt.Rows(0).Item("Facility")
                     txtFacilityName.Text = dt.Rows(0).Item("FacilityName")
