@@ -426,7 +426,7 @@ Partial Public Class CreateTypicalDoor
                 dalHardwareShared.hwCloserCost = Nothing
                 SetHwCloserNone()
             Else
-                pnlCloserCost.Visible = False
+                pnlCloserCost.Visible = (closerCompl.SelectedIndex = 1)
                 pnlCloserFinishes.Visible = True
                 If formLoaded Then
                     cmbCloserCompliance.Visible = True

@@ -10,8 +10,8 @@ Partial Public Class CreateTypicalDoor
 
     ''' <summary>
     ''' Copies the current opening from dalFacilityShared and dalFrameShared into the frame section.
-    ''' Any exception inside the Try silently ends the remaining steps, so later fields keep
-    ''' whatever they held before.
+    ''' Any exception inside the Try is shown in a message box and ends the remaining steps, so
+    ''' later fields keep whatever they held before.
     ''' </summary>
     Private Sub SetFrameValues()
         Try
@@ -423,6 +423,7 @@ Partial Public Class CreateTypicalDoor
 
 #End Region
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
         ' This sits outside the Try, so it runs even after an earlier step fails, and an exception

@@ -109,7 +109,7 @@ Partial Public Class CreateTypicalDoor
             End If
 
             If IsNothing(dalDoorShared.drRecert) Or dalDoorShared.drRecert = String.Empty Then
-                drRecert.SelectedText = String.Empty
+                drRecert.SelectedIndex = -1
             Else
                 drRecert.SelectedValue = dalDoorShared.drRecert
             End If
@@ -316,7 +316,7 @@ Partial Public Class CreateTypicalDoor
                 End If
 
             Else
-                drDamage.SelectedText = String.Empty
+                drDamage.SelectedIndex = -1
                 pnlDoorDamageCost.Visible = False
                 pnlDoorDamage.Visible = False
                 pnlDoorReplaceQty.Visible = False
@@ -351,9 +351,9 @@ Partial Public Class CreateTypicalDoor
                             cmbSignageDescription.Text = drSignageDM.Description
                             txtSignageMaterialCost.Text = drSignageDM.MaterialCost
                             txtSignageLaborCost.Text = drSignageDM.LaborCost
-                            ' Both catalog costs must parse as whole numbers here, or the rest of
-                            ' the fill is skipped.
-                            drSignageTotalCost.Text = "Total :  " & Integer.Parse(drSignageDM.MaterialCost) + Integer.Parse(drSignageDM.LaborCost)
+                            ' Both catalog costs must parse as numbers here, or the rest of the
+                            ' fill is skipped.
+                            drSignageTotalCost.Text = "Total :  " & CDbl(drSignageDM.MaterialCost) + CDbl(drSignageDM.LaborCost)
                         End If
                     Else
 
@@ -370,6 +370,7 @@ Partial Public Class CreateTypicalDoor
             ' description does not run its change logic.
             If Not dalDoorShared.drDamageDescr.ToString.Equals("Replace", StringComparison.OrdinalIgnoreCase) Then
                 RemoveHandler DoorbtmDescription.SelectedIndexChanged, AddressOf DoorbtmDescription_SelectedIndexChanged
+                Try
                 If Not IsNothing(dalDoorShared.drExUnderCutDescr) And Not dalDoorShared.drExUnderCutDescr = String.Empty Then
 
                     PnlDoorRow5Description.Visible = True
@@ -420,7 +421,9 @@ Partial Public Class CreateTypicalDoor
                 Else
                     drBtmTotalCost.Text = String.Empty
                 End If
+                Finally
                 AddHandler DoorbtmDescription.SelectedIndexChanged, AddressOf DoorbtmDescription_SelectedIndexChanged
+                End Try
             End If
 
 
@@ -876,7 +879,7 @@ Partial Public Class CreateTypicalDoor
 
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
