@@ -276,10 +276,12 @@ Partial Public Class Survey_Detail_Form
     Private Sub txtFacility_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtFacility.TextChanged
 
 
-        ' Runs on every keystroke. IsNumeric is False for an empty box, so clearing the field
-        ' raises the message and leaves the shared Facility value unchanged.
+        ' Runs on every keystroke. An empty box shows no message. A rejected value leaves the
+        ' shared Facility value unchanged.
         If Not IsNumeric(txtFacility.Text) Then
-            MsgBox("Please enter numeric data.")
+            If txtFacility.Text.Trim <> String.Empty Then
+                MsgBox("Please enter numeric data.")
+            End If
         Else
             dalFacilityShared.Facility = txtFacility.Text.Trim
         End If
@@ -502,7 +504,7 @@ Partial Public Class Survey_Detail_Form
 
             dalHardwareShared.hwHingeAdjustment = Me.cmbHingeAdjustment.SelectedValue.ToString
             dalAdj = dao.GetByAssosiacId(Me.cmbHingeAdjustment.SelectedValue.ToString)
-            ' When no record is found, the cost boxes keep their previous values.
+            ' When no record is found, the cost boxes are blanked.
             If Not IsNothing(dalAdj) Then
                 ' Cost is unit cost times the quantity read from shared state at selection time.
                 ' For example, a cost of 12.5 with a hinge quantity of 3 gives 37.5. A quantity of
@@ -516,6 +518,9 @@ Partial Public Class Survey_Detail_Form
                     Me.txtHingeLaborCost.Text = dalAdj.LaborCost
                 End If
 
+            Else
+                Me.txtHingeAdjustment.Text = String.Empty
+                Me.txtHingeLaborCost.Text = String.Empty
             End If
         Else
             Me.txtHingeAdjustment.Text = String.Empty
@@ -538,6 +543,9 @@ Partial Public Class Survey_Detail_Form
                     Me.txtCloserLaborCost.Text = dalAdj.LaborCost
                 End If
 
+            Else
+                Me.txtCloserLaborCost.Text = String.Empty
+                Me.txtCloserAdjustment.Text = String.Empty
             End If
         Else
             Me.txtCloserLaborCost.Text = String.Empty
@@ -561,6 +569,9 @@ Partial Public Class Survey_Detail_Form
                     Me.txtLockLaborCost.Text = dalAdj.LaborCost
                 End If
 
+            Else
+                Me.txtLockAdjustment.Text = String.Empty
+                Me.txtLockLaborCost.Text = String.Empty
             End If
         Else
             Me.txtLockAdjustment.Text = String.Empty
@@ -586,8 +597,10 @@ Partial Public Class Survey_Detail_Form
                     Me.txtProtectionLaborCost.Text = dalAdj.LaborCost
                 End If
 
+            Else
+                Me.txtProtectionAdjustment.Text = String.Empty
+                Me.txtProtectionLaborCost.Text = String.Empty
             End If
-
         Else
             Me.txtProtectionAdjustment.Text = String.Empty
             Me.txtProtectionLaborCost.Text = String.Empty
@@ -610,6 +623,9 @@ Partial Public Class Survey_Detail_Form
                     Me.txtStopLaborCost.Text = dalAdj.LaborCost
                 End If
 
+            Else
+                Me.txtStopAdjustment.Text = String.Empty
+                Me.txtStopLaborCost.Text = String.Empty
             End If
         Else
             Me.txtStopAdjustment.Text = String.Empty
@@ -635,6 +651,9 @@ Partial Public Class Survey_Detail_Form
                     Me.txtDBLaborCost.Text = dalAdj.LaborCost
                 End If
 
+            Else
+                Me.txtDoorBottomAdjustment.Text = String.Empty
+                Me.txtDBLaborCost.Text = String.Empty
             End If
         Else
             Me.txtDoorBottomAdjustment.Text = String.Empty
@@ -654,6 +673,9 @@ Partial Public Class Survey_Detail_Form
                 Me.txtPairHardwareAdjustment.Text = dalAdj.Cost
                 Me.txtPairLaborCost.Text = dalAdj.LaborCost
 
+            Else
+                Me.txtPairHardwareAdjustment.Text = String.Empty
+                Me.txtPairLaborCost.Text = String.Empty
             End If
         Else
             Me.txtPairHardwareAdjustment.Text = String.Empty

@@ -14,7 +14,7 @@ Partial Public Class Survey_Detail_Form
         Dim proceed As Boolean = Not IsNothing(cmbExitDeviceAdjustment.SelectedValue)
         If proceed Then
             ' The selection is stored before the lookup, so it is kept even when no adjustment row
-            ' matches. In that case the cost boxes keep whatever they held before.
+            ' matches. In that case the cost boxes are blanked.
             dalHardwareShared.hwExitDeviceAdjustment = cmbExitDeviceAdjustment.SelectedValue.ToString
             exitDeviceAdjust = exitDeviceAjustDA.GetByAssosiacId(cmbExitDeviceAdjustment.SelectedValue.ToString)
             proceed = Not IsNothing(exitDeviceAdjust)
@@ -27,6 +27,9 @@ Partial Public Class Survey_Detail_Form
                     txtExitDeviceLaborCost.Text = exitDeviceAdjust.LaborCost
                 End If
 
+            Else
+                txtExitDeviceAdjustment.Text = String.Empty
+                txtExitDeviceLaborCost.Text = String.Empty
             End If
 
         Else

@@ -77,7 +77,7 @@ Partial Public Class Survey_Detail_Form
                         If Not IsNothing(hardwareCloser) Then
 
                             ' Added for the Qty changes
-                            If dalHardwareShared.hwCloserQty > 0 Then
+                            If dalHardwareShared.hwCloserQty > 0 AndAlso IsNumeric(hardwareCloser.itemMaterialCost) AndAlso IsNumeric(hardwareCloser.itemLaborCost) Then
                                 ' Costs scale with the saved quantity. For example, material 12.50
                                 ' at quantity 3 shows 37.50. A quantity of zero or less shows the
                                 ' unit cost, which matches the default of 1 applied below.
