@@ -143,7 +143,9 @@ Public Class PairHardware
             Catch
                 MsgBox(Err.Number & " " & Err.Description)
             Finally
-                dr.Close()
+                If dr IsNot Nothing Then
+                    dr.Close()
+                End If
                 con.Close()
             End Try
         End If

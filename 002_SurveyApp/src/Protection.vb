@@ -137,7 +137,7 @@ Public Class Protection
     End Sub
 
     Private Sub protectionCompl_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles protectionCompl.SelectedIndexChanged
-        Dim laborCost, materialCost As Integer, query As String
+        Dim laborCost, materialCost As Decimal, query As String
 
         laborCost = 0
         materialCost = 0
@@ -163,7 +163,9 @@ Public Class Protection
             Catch ex As Exception
                 MsgBox(Err.Number & " " & Err.Description)
             Finally
-                dr.Close()
+                If dr IsNot Nothing Then
+                    dr.Close()
+                End If
                 con.Close()
             End Try
         End If
