@@ -145,6 +145,16 @@ Public Class MaintenanceTests
             End Sub)
         Assert.Equal({"N/A,US26D", "US26D", "Bronze,N/A,US10B", "Bronze,US10B"}, seen)
         Assert.Equal("Bronze US10B", Db("SELECT finishesDescr FROM tblFinishes WHERE finishesType=6 ORDER BY 1"))
+        ' Locks share the hinge finishes list, so a finish added there is listed there.
+        InDialog(Sub() Pick(m.cmbTables, "Locks Finishes"),
+            Sub(f)
+                InDialog(Sub() Ui.Click(CType(f, FinishesDetail_Edit).btnNew), Sub(x)
+                    CType(x, FinishesDetail).txtFinishes.Text = "Satin"
+                    Ui.Click(CType(x, FinishesDetail).btnSave)
+                End Sub)
+                seen.Add(Listed(CType(f, FinishesDetail_Edit).cboFinishes))
+            End Sub)
+        Assert.Contains("Satin", seen.Last.Split(","c))
     End Sub
 
     <Fact>
