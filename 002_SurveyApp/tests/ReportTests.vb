@@ -79,6 +79,23 @@ Public Class ReportTests
     End Sub
 
     <Fact>
+    Public Sub AnOpeningWithoutExcessiveMarginGetsNoPositionsFromTheOneBefore()
+        AddOpening("F1", 1) : AddOpening("F1", 2)
+        Dim id = New dalFacilityDA().FindDoor("F1", "1").FacilityId
+        dalConnectionHandler.ExecuteNonQuery("UPDATE tblDoor SET drExMargin = 'No'")
+        dalConnectionHandler.ExecuteNonQuery("UPDATE tblDoor SET drExMargin = 'Yes' WHERE FacilityId = " & id)
+        Call New dalExcessiveMarginPositionDA().Insert(New dalExcessiveMarginPosition With {.FacilityId = id, .Position2 = True, .AssosiacId = Guid.NewGuid.ToString})
+        Dim hub = ListHub("F1")
+        Ui.Click(hub.btnSelectAll)
+        Dim seen As New List(Of String)
+        For Each report In {hub.btnFacReport, hub.btnFacilityReport_All}
+            Ui.Run(Sub() Ui.Click(report))
+            seen.Add(Db("SELECT Door, drExcessiveMarginPosition, Position2 FROM tblFacilityReport ORDER BY Door"))
+        Next
+        Assert.Equal({"1:*  2:True 2::False", "1:*  2:True 2::False"}, seen)
+    End Sub
+
+    <Fact>
     Public Sub AllFacilityReportScoresEveryTickedOpening()
         AddOpening("F1", 1) : AddOpening("F1", 2, 1, "Yes")
         Dim hub = ListHub("F1")
