@@ -87,10 +87,12 @@ Public Class SyncTests
     Public Sub OneFacilityCodeCopiesOnlyItsOpenings()
         Surveyed("101", "12")
         Surveyed("102", "7")
+        ' An opening with no frame, door or hardware surveyed yet gets blank ones.
+        tblFacilityController.Insert(New tblFacility With {.Line = 2, .LPID = "L2", .Facility = "102", .FacilityName = "Sync Hospital", .CompanyName = "Acme", .Building = "B1", .Floor = "2", .Door = "8", .CreatedDate = Date.Today, .AssosiacId = Guid.NewGuid})
         Sync(False, "102")
         Dim rows = New dalFacilityDA().GetAll().Rows
-        Assert.Equal({"102"}, rows.Cast(Of DataRow).Select(Function(r) CStr(r("Facility"))).ToArray)
-        Assert.Equal(1, New dalFrameDA().GetAll().Rows.Count)
+        Assert.Equal({"102", "102"}, rows.Cast(Of DataRow).Select(Function(r) CStr(r("Facility"))).ToArray)
+        Assert.Equal({2, 2, 2}, {New dalFrameDA().GetAll().Rows.Count, New dalDoorDA().GetAll().Rows.Count, New dalHardwareDA().GetAll().Rows.Count})
     End Sub
 
     <Fact>
