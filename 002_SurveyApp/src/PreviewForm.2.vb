@@ -427,22 +427,6 @@ Partial Public Class PreviewForm
 
                                         facilityreportrecord.drExcessiveMarginPosition = ExcessiveMarginPosition
 
-                                    Else
-                                        ' No stored positions for this facility: all twelve flags
-                                        ' are cleared so none carry over from the previous
-                                        ' opening.
-                                        facilityreportrecord.Position1 = False
-                                        facilityreportrecord.Position2 = False
-                                        facilityreportrecord.Position3 = False
-                                        facilityreportrecord.Position4 = False
-                                        facilityreportrecord.Position5 = False
-                                        facilityreportrecord.Position6 = False
-                                        facilityreportrecord.Position7 = False
-                                        facilityreportrecord.Position8 = False
-                                        facilityreportrecord.Position9 = False
-                                        facilityreportrecord.Position10 = False
-                                        facilityreportrecord.Position11 = False
-                                        facilityreportrecord.Position12 = False
                                     End If
 
 

@@ -440,19 +440,6 @@ Partial Public Class PreviewForm
                                         End If
                                         drPosition = "* " + dalfr.frmType + " " + drPosition
                                         dalfr.drExcessiveMarginPosition = drPosition
-                                    Else
-                                        dalfr.Position1 = False
-                                        dalfr.Position2 = False
-                                        dalfr.Position3 = False
-                                        dalfr.Position4 = False
-                                        dalfr.Position5 = False
-                                        dalfr.Position6 = False
-                                        dalfr.Position7 = False
-                                        dalfr.Position8 = False
-                                        dalfr.Position9 = False
-                                        dalfr.Position10 = False
-                                        dalfr.Position11 = False
-                                        dalfr.Position12 = False
                                     End If
 
                                 End If
