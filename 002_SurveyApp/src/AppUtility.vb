@@ -318,4 +318,17 @@ Public Class AppUtility
             End If
         End If
     End Sub
+
+    ''' <summary>
+    ''' Takes the report document off a closing report form's viewer and releases it, so the engine
+    ''' holds no document for a form that is gone.
+    ''' </summary>
+    Public Shared Sub ReleaseReport(ByVal pViewer As CrystalDecisions.Windows.Forms.CrystalReportViewer)
+        Dim rpt As CrystalDecisions.CrystalReports.Engine.ReportDocument = TryCast(pViewer.ReportSource, CrystalDecisions.CrystalReports.Engine.ReportDocument)
+        If rpt IsNot Nothing Then
+            pViewer.ReportSource = Nothing
+            rpt.Close()
+            rpt.Dispose()
+        End If
+    End Sub
 End Class

@@ -31,12 +31,7 @@ Public Class Facility_Cost_Report
     End Sub
 
     Private Sub Facility_Cost_Report_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
-        Dim rpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-        If rpt IsNot Nothing Then
-            CrystalReportViewer1.ReportSource = Nothing
-            rpt.Close()
-            rpt.Dispose()
-        End If
+        AppUtility.ReleaseReport(CrystalReportViewer1)
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click

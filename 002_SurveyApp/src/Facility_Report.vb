@@ -130,12 +130,7 @@ Public Class Facility_Report
     End Sub
 
     Private Sub Facility_Report_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles MyBase.FormClosed
-        Dim rpt As ReportDocument = TryCast(Me.CrystalReportViewer1.ReportSource, ReportDocument)
-        If rpt IsNot Nothing Then
-            Me.CrystalReportViewer1.ReportSource = Nothing
-            rpt.Close()
-            rpt.Dispose()
-        End If
+        AppUtility.ReleaseReport(Me.CrystalReportViewer1)
     End Sub
 
     Private Sub btnClose_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClose.Click

@@ -123,12 +123,7 @@ Public Class Facility_Report_All
 
     Private Sub Facility_Report_All_FormClosed(sender As Object, e As FormClosedEventArgs) Handles MyBase.FormClosed
         Try
-            Dim rpt As ReportDocument = TryCast(CrystalReportViewer1.ReportSource, ReportDocument)
-            If rpt IsNot Nothing Then
-                CrystalReportViewer1.ReportSource = Nothing
-                rpt.Close()
-                rpt.Dispose()
-            End If
+            AppUtility.ReleaseReport(CrystalReportViewer1)
         Catch
             MsgBox(Err.Number & Err.Description)
         End Try

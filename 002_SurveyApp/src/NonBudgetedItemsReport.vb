@@ -65,12 +65,7 @@ Public Class NonBudgetedItemsReport
     End Sub
 
     Private Sub NonBudgetedItemsReport_FormClosed(ByVal sender As Object, ByVal e As FormClosedEventArgs) Handles Me.FormClosed
-        If report IsNot Nothing Then
-            CrystalReportViewer1.ReportSource = Nothing
-            report.Close()
-            report.Dispose()
-            report = Nothing
-        End If
+        AppUtility.ReleaseReport(CrystalReportViewer1)
     End Sub
 
     Private Sub CrystalReportViewer1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CrystalReportViewer1.Load
