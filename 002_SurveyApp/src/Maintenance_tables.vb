@@ -668,6 +668,8 @@ Public Class Maintenance_tables
                 InsertDoorDamageCost()
             ElseIf cmbTables.Text = "Door Vision Cost" Then
                 InsertDoorVisionCost()
+            ElseIf cmbTables.Text = "Door Signage" Then
+                InsertDoorSignage()
             ElseIf cmbTables.Text.ToLower() = "size" Then
                 InsertDoorSize()
             ElseIf cmbTables.Text = "Door Excessive Margin Size" Then
@@ -1390,6 +1392,19 @@ Public Class Maintenance_tables
         doorVisionCostObj.AssosiacId = assosiacId1
         Dim response As Integer = doorVisionCostObjDA.Insert(doorVisionCostObj)
         If response > 0 Then
+            Bind_Data(cmbTables.Text)
+            MsgBox("Data Successfully Inserted")
+        End If
+    End Sub
+    Private Sub InsertDoorSignage()
+        Dim doorSignage As New dalDoorSignage
+        Dim doorSignageDA As New dalDoorSignageDA
+        Dim i As Integer = dgvTableData.NewRowIndex
+        doorSignage.Description = dgvTableData.Rows(i - 1).Cells(1).FormattedValue.ToString
+        doorSignage.MaterialCost = dgvTableData.Rows(i - 1).Cells(3).FormattedValue.ToString
+        doorSignage.LaborCost = dgvTableData.Rows(i - 1).Cells(2).FormattedValue.ToString
+        doorSignage.AssosiacId = System.Guid.NewGuid.ToString
+        If doorSignageDA.Insert(doorSignage) > 0 Then
             Bind_Data(cmbTables.Text)
             MsgBox("Data Successfully Inserted")
         End If

@@ -93,6 +93,16 @@ Public Class MaintenanceTests
         Assert.Equal(2, grid.Rows.Count)
         Ui.Click(m.btnNew)
         Assert.True(grid.Rows(2).IsNewRow)
+        ' A Door table whose new row has its own insert helper.
+        m.rdbtnDoor.Checked = True
+        Pick(m.cmbTables, "Door Signage")
+        Ui.Click(m.btnNew)
+        ClickCell(grid, 1, 4)
+        TypeIn(grid, "60-90 min", Keys.Tab)
+        TypeIn(grid, "55", Keys.Tab)
+        TypeIn(grid, "45", Keys.Enter)
+        Press(m.btnSave)
+        Assert.Equal("55:45", Db("SELECT LaborCost,MaterialCost FROM tblDoorSignage WHERE Description='60-90 min'"))
     End Sub
 
     <Fact>
