@@ -2,9 +2,9 @@ Partial Public Class CreateTypicalDoor
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Fills the door form from the shared door record in dalDoorShared. Any exception is caught
-    ''' and ignored at the end, so a failing step leaves every later field as it was before the
-    ''' call.
+    ''' Fills the door form from the shared door record in dalDoorShared. Any exception is shown
+    ''' in a message box at the end, and a failing step leaves every later field as it was before
+    ''' the call.
     ''' </summary>
     Private Sub SetDoorValues()
         Try
@@ -172,10 +172,9 @@ Partial Public Class CreateTypicalDoor
                     ExcMrgndescription.SelectedValue = dalDoorShared.drExMarginDescr
                     ExcMrgnMaterialCost.Text = dalDoorShared.drExMarginMaterial
                     ExcMrgnLaborCost.Text = dalDoorShared.drExMarginLabor
-                    ' Integer.Parse needs both stored costs to be whole numbers, or the exception
-                    ' ends the fill here. The + is evaluated before the &, so material "40" and
-                    ' labor "25" show "Total :  65".
-                    ExcMrgnTotalCost.Text = "Total :  " & Integer.Parse(dalDoorShared.drExMarginMaterial) + Integer.Parse(dalDoorShared.drExMarginLabor)
+                    ' A non-numeric or empty stored cost counts as 0. The + is evaluated before
+                    ' the &, so material "40" and labor "25" show "Total :  65".
+                    ExcMrgnTotalCost.Text = "Total :  " & CDec(Val(dalDoorShared.drExMarginMaterial)) + CDec(Val(dalDoorShared.drExMarginLabor))
                 Else
                     pnlDoorRow4Cost.Visible = False
                     ExcMrgnTotalCost.Text = String.Empty
@@ -202,7 +201,7 @@ Partial Public Class CreateTypicalDoor
 
             ' The undercut flag is compared case-insensitively. Any other value is looked up
             ' directly as an item in the dropdown.
-            If dalDoorShared.drExUnderCut.ToLower = "yes" Then
+            If LCase(dalDoorShared.drExUnderCut) = "yes" Then
 
 
                 drUndercut.SelectedIndex = 0
@@ -220,7 +219,7 @@ Partial Public Class CreateTypicalDoor
 
             ' Yes, No and Replace map to items 0, 1 and 2. Any other value clears the dropdown and
             ' hides the damage panels.
-            If dalDoorShared.drDamageDescr.ToString.Equals("Yes") Then
+            If String.Equals(dalDoorShared.drDamageDescr, "Yes") Then
                 drDamage.SelectedIndex = 0
                 pnlDoorDamage.Visible = True
                 pnlDoorDamageCost.Visible = True
@@ -241,14 +240,14 @@ Partial Public Class CreateTypicalDoor
                     drDmgTotalCost.Text = String.Empty
                 End If
                 pnlDoorReplaceQty.Visible = False
-            ElseIf dalDoorShared.drDamageDescr.ToString.Equals("No") Then
+            ElseIf String.Equals(dalDoorShared.drDamageDescr, "No") Then
                 drDamage.SelectedIndex = 1
                 pnlDoorDamage.Visible = False
                 pnlDoorDamageCost.Visible = False
                 drDmgTotalCost.Text = String.Empty
                 pnlDoorReplaceQty.Visible = False
 
-            ElseIf dalDoorShared.drDamageDescr.ToString.Equals("Replace", StringComparison.OrdinalIgnoreCase) Then
+            ElseIf String.Equals(dalDoorShared.drDamageDescr, "Replace", StringComparison.OrdinalIgnoreCase) Then
 
                 ' Only Pair and Dual Egress doors offer a leaf quantity. Other types force the
                 ' first leaf item.
@@ -332,7 +331,7 @@ Partial Public Class CreateTypicalDoor
                 pnlSignageComp.Visible = True
                 ' "Comp" in any letter case hides the signage cost and description. Any other
                 ' value shows them and loads the catalog entry.
-                If dalDoorShared.drSignageComp.Equals("Comp", StringComparison.OrdinalIgnoreCase) Then
+                If String.Equals(dalDoorShared.drSignageComp, "Comp", StringComparison.OrdinalIgnoreCase) Then
                     pnlSignageCost.Visible = False
                     pnlSignageDescription.Visible = False
                     cmbSignageComp.SelectedIndex = 0
@@ -368,7 +367,7 @@ Partial Public Class CreateTypicalDoor
             ' The Replace branch already hid the undercut description and cost panels, so they are
             ' not reloaded here. The description handler is detached so that setting the stored
             ' description does not run its change logic.
-            If Not dalDoorShared.drDamageDescr.ToString.Equals("Replace", StringComparison.OrdinalIgnoreCase) Then
+            If Not String.Equals(dalDoorShared.drDamageDescr, "Replace", StringComparison.OrdinalIgnoreCase) Then
                 RemoveHandler DoorbtmDescription.SelectedIndexChanged, AddressOf DoorbtmDescription_SelectedIndexChanged
                 Try
                 If Not IsNothing(dalDoorShared.drExUnderCutDescr) And Not dalDoorShared.drExUnderCutDescr = String.Empty Then
@@ -394,12 +393,12 @@ Partial Public Class CreateTypicalDoor
                                 drBtmMaterialCost.Text = DoorBtmDM.MaterialCost * dalDoorShared.drExcessiveUndercutQty
                                 drBtmLaborCost.Text = DoorBtmDM.LaborCost * dalDoorShared.drExcessiveUndercutQty
 
-                                drBtmTotalCost.Text = "Total :  " & Integer.Parse(dalDoorShared.drExUnderCutMaterial) + Integer.Parse(dalDoorShared.drExUnderCutLabor)
+                                drBtmTotalCost.Text = "Total :  " & CDec(Val(dalDoorShared.drExUnderCutMaterial)) + CDec(Val(dalDoorShared.drExUnderCutLabor))
                             Else
                                 drBtmMaterialCost.Text = DoorBtmDM.MaterialCost
                                 drBtmLaborCost.Text = DoorBtmDM.LaborCost
 
-                                drBtmTotalCost.Text = "Total :  " & Integer.Parse(dalDoorShared.drExUnderCutMaterial) + Integer.Parse(dalDoorShared.drExUnderCutLabor)
+                                drBtmTotalCost.Text = "Total :  " & CDec(Val(dalDoorShared.drExUnderCutMaterial)) + CDec(Val(dalDoorShared.drExUnderCutLabor))
                             End If
 
                         Else
@@ -412,11 +411,10 @@ Partial Public Class CreateTypicalDoor
                         pnlDoorRow5Cost.Visible = False
                         DoorbtmDescription.SelectedIndex = -1
                         cmbExcessiveUndercutQty.Visible = False
-                        ' With no catalog entry, the stored costs are shown directly. They must
-                        ' still parse as whole numbers for the total.
+                        ' With no catalog entry, the stored costs are shown directly and totalled.
                         drBtmMaterialCost.Text = dalDoorShared.drExUnderCutMaterial
                         drBtmLaborCost.Text = dalDoorShared.drExUnderCutLabor
-                        drBtmTotalCost.Text = "Total :  " & Integer.Parse(dalDoorShared.drExUnderCutMaterial) + Integer.Parse(dalDoorShared.drExUnderCutLabor)
+                        drBtmTotalCost.Text = "Total :  " & CDec(Val(dalDoorShared.drExUnderCutMaterial)) + CDec(Val(dalDoorShared.drExUnderCutLabor))
                     End If
                 Else
                     drBtmTotalCost.Text = String.Empty
@@ -429,7 +427,7 @@ Partial Public Class CreateTypicalDoor
 
 
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 

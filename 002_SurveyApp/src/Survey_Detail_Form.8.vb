@@ -3,8 +3,8 @@ Partial Public Class Survey_Detail_Form
 
 #Region "SetValuesForDoor"
     Private Sub SetDoorValues()
-        ' Any exception jumps to the empty Catch and ends the method silently. Fields after the
-        ' failing step keep whatever state the earlier steps or the previous door left.
+        ' Any exception is shown in a message box and ends the method. Fields after the failing
+        ' step keep whatever state the earlier steps or the previous door left.
         Try
 
             ' Clear the selections first so combos that are only set conditionally below start
@@ -197,9 +197,9 @@ Partial Public Class Survey_Detail_Form
                     ExcMrgnMaterialCost.Text = dalDoorShared.drExMarginMaterial
                     ExcMrgnLaborCost.Text = dalDoorShared.drExMarginLabor
                     ' Uses the record's stored costs, not the catalog entry. For example, material
-                    ' "12" and labor "30" show "Total :  42". A non-numeric or empty value makes
-                    ' Integer.Parse throw, which ends the method.
-                    ExcMrgnTotalCost.Text = ("Total :  ") & ((Integer.Parse(dalDoorShared.drExMarginMaterial) + Integer.Parse(dalDoorShared.drExMarginLabor)).ToString)
+                    ' "12" and labor "30" show "Total :  42". A non-numeric or empty value counts
+                    ' as 0.
+                    ExcMrgnTotalCost.Text = ("Total :  ") & ((CDec(Val(dalDoorShared.drExMarginMaterial)) + CDec(Val(dalDoorShared.drExMarginLabor))).ToString)
                 Else
                     pnlDoorRow4Cost.Visible = False
                     ExcMrgnTotalCost.Text = String.Empty
@@ -224,7 +224,7 @@ Partial Public Class Survey_Detail_Form
             cmbExMarginSize.SelectedItem = dalDoorShared.drExMarginSize
             ' The comparison ignores case. A "yes" value shows the gap row, and any other value is
             ' selected as stored and hides the undercut rows.
-            If dalDoorShared.drExUnderCut.ToLower = "yes" Then
+            If LCase(dalDoorShared.drExUnderCut) = "yes" Then
                 drUndercut.SelectedIndex = 0
                 pnlDoorRow5GAP.Visible = True
             Else
@@ -240,7 +240,7 @@ Partial Public Class Survey_Detail_Form
 
             ' Damage has three stored states: "Yes" selects index 0, "No" index 1, and "Replace"
             ' (any case) index 2. Any other value clears the combo.
-            If dalDoorShared.drDamageDescr.ToString.Equals("Yes") Then
+            If String.Equals(dalDoorShared.drDamageDescr, "Yes") Then
                 drDamage.SelectedIndex = 0
                 pnlDoorDamage.Visible = True
                 pnlDoorDamageCost.Visible = True
@@ -260,14 +260,14 @@ Partial Public Class Survey_Detail_Form
                     drDmgTotalCost.Text = String.Empty
                 End If
                 pnlDoorReplaceQty.Visible = False
-            ElseIf dalDoorShared.drDamageDescr.ToString.Equals("No") Then
+            ElseIf String.Equals(dalDoorShared.drDamageDescr, "No") Then
                 drDamage.SelectedIndex = 1
                 pnlDoorDamage.Visible = False
                 pnlDoorDamageCost.Visible = False
                 drDmgTotalCost.Text = String.Empty
                 pnlDoorReplaceQty.Visible = False
 
-            ElseIf dalDoorShared.drDamageDescr.ToString.Equals("Replace", StringComparison.OrdinalIgnoreCase) Then
+            ElseIf String.Equals(dalDoorShared.drDamageDescr, "Replace", StringComparison.OrdinalIgnoreCase) Then
                 ' blCheck is reused below for a different test, whether a material is recorded.
                 Dim blCheck As Boolean = frmType.Text = "Pair" Or frmType.Text = "Dual Egress"
                 If blCheck Then
@@ -336,7 +336,7 @@ Partial Public Class Survey_Detail_Form
 
                 ' Compliant signage ("Comp", any case) needs no cost, so the cost and description
                 ' rows are hidden.
-                If dalDoorShared.drSignageComp.Equals("Comp", StringComparison.OrdinalIgnoreCase) Then
+                If String.Equals(dalDoorShared.drSignageComp, "Comp", StringComparison.OrdinalIgnoreCase) Then
                     pnlSignageCost.Visible = False
                     pnlSignageDescription.Visible = False
                     cmbSignageComp.SelectedIndex = 0
@@ -369,7 +369,7 @@ Partial Public Class Survey_Detail_Form
 
             ' When the damage is Replace, this whole block is skipped. The undercut description
             ' and cost rows stay hidden as set in the Replace branch.
-            If Not dalDoorShared.drDamageDescr.ToString.Equals("Replace", StringComparison.OrdinalIgnoreCase) Then
+            If Not String.Equals(dalDoorShared.drDamageDescr, "Replace", StringComparison.OrdinalIgnoreCase) Then
                 ' Detach the handler while the bottom description is filled from the record, so
                 ' its change logic does not run mid-load. The handler is reattached at the end of
                 ' this block.
@@ -396,11 +396,11 @@ Partial Public Class Survey_Detail_Form
                                 ' The total uses the record's stored material and labor, not the
                                 ' catalog costs shown in the two boxes above. For example, stored
                                 ' 20 and 10 with quantity 3 give "Total :  90".
-                                drBtmTotalCost.Text = ("Total :  ") & ((Integer.Parse(dalDoorShared.drExUnderCutMaterial) * dalDoorShared.drExcessiveUndercutQty) + (Integer.Parse(dalDoorShared.drExUnderCutLabor) * dalDoorShared.drExcessiveUndercutQty)).ToString
+                                drBtmTotalCost.Text = ("Total :  ") & ((CDec(Val(dalDoorShared.drExUnderCutMaterial)) * dalDoorShared.drExcessiveUndercutQty) + (CDec(Val(dalDoorShared.drExUnderCutLabor)) * dalDoorShared.drExcessiveUndercutQty)).ToString
                             Else
                                 drBtmMaterialCost.Text = (dalBtmDescription.MaterialCost).ToString
                                 drBtmLaborCost.Text = (dalBtmDescription.LaborCost).ToString
-                                drBtmTotalCost.Text = ("Total :  ") & ((Integer.Parse(dalDoorShared.drExUnderCutMaterial) + Integer.Parse(dalDoorShared.drExUnderCutLabor))).ToString
+                                drBtmTotalCost.Text = ("Total :  ") & ((CDec(Val(dalDoorShared.drExUnderCutMaterial)) + CDec(Val(dalDoorShared.drExUnderCutLabor)))).ToString
                             End If
                         Else
                             cmbExcessiveUndercutQty.Visible = False
@@ -413,7 +413,7 @@ Partial Public Class Survey_Detail_Form
                         cmbExcessiveUndercutQty.Visible = False
                         drBtmMaterialCost.Text = (dalDoorShared.drExUnderCutMaterial)
                         drBtmLaborCost.Text = (dalDoorShared.drExUnderCutLabor)
-                        drBtmTotalCost.Text = ("Total :  ") & ((Integer.Parse(dalDoorShared.drExUnderCutMaterial) + Integer.Parse(dalDoorShared.drExUnderCutLabor))).ToString
+                        drBtmTotalCost.Text = ("Total :  ") & ((CDec(Val(dalDoorShared.drExUnderCutMaterial)) + CDec(Val(dalDoorShared.drExUnderCutLabor)))).ToString
                     End If
                 Else
                     drBtmTotalCost.Text = String.Empty
@@ -428,6 +428,7 @@ Partial Public Class Survey_Detail_Form
             End If
 
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
     End Sub
 
