@@ -196,9 +196,9 @@ Partial Public Class PreviewForm
                 For r As Object = 0 To Me.dgvDetails.Rows.Count - 1
                     If Me.dgvDetails.Rows(r).Cells("Checkbox").Value = True Then
 
-                        ' Each checked opening is handled inside its own Try. An exception ends
-                        ' the remaining items for that opening, and the loop continues with the
-                        ' next row.
+                        ' Each checked opening is handled inside its own Try. An exception is
+                        ' shown and ends the remaining items for that opening, and the loop
+                        ' continues with the next row.
                         Try
                             Dim DTtemp1 As DataTable = New DataTable
 
@@ -1346,7 +1346,7 @@ Partial Public Class PreviewForm
 
                             End If
                         Catch ex As Exception
-
+                            MsgBox(Err.Number & Err.Description)
                         End Try
                     End If
 
