@@ -625,7 +625,7 @@ Public Class dalFacilityDA
 
 #Region " GetAllOpeningsbyFacilityBuildingCompany"
     ''' <summary>
-    ''' Regular doors of one facility. The Door column returned holds the number and suffix added
+    ''' Regular doors of one facility. The Door column returned holds the number and suffix joined
     ''' together, so callers see one display value under that name.
     ''' </summary>
     Public Function GetAllOpeningsbyFacilityBuildingCompany(ByVal pFacility As String, ByVal pBuilding As String, ByVal pCompany As String) As DataTable
@@ -641,7 +641,7 @@ Public Class dalFacilityDA
         End If
 
         Dim Sql As String = "SELECT tblFacility.CompanyName,tblFacility.FacilityName,tblFacility.BuildingName,tblFacility.Facility,tblFacility.PhaseId as Phase,tblFacility.Building," & _
-        " tblFacility.Floor,(tblFacility.Door + tblFacility.DoorAlpha) as Door ,tblFacility.Wing,tblFacility.FacilityId    FROM tblFacility   WHERE (tblFacility.Facility='" & mSqlText(pFacility) & "' ) " & _
+        " tblFacility.Floor,(tblFacility.Door & tblFacility.DoorAlpha) as Door ,tblFacility.Wing,tblFacility.FacilityId    FROM tblFacility   WHERE (tblFacility.Facility='" & mSqlText(pFacility) & "' ) " & _
         "AND " & _
         "((tblFacility.DoorName is null OR tblFacility.DoorName='') AND  tblFacility.Door<>'' ) "
 
