@@ -270,8 +270,8 @@ Public Class dalFacilityDA
 #Region " GetMostRecentId "
 
     ''' <summary>
-    ''' IDENT_CURRENT gives the last identity value generated for tblFacility in any session or
-    ''' scope. It is not tied to the insert just made on this connection. The result is 0 when the
+    ''' The highest FacilityId in tblFacility, whichever session inserted it. It is not tied to the
+    ''' insert just made on this connection. The result is 0 when the
     ''' table is Nothing, has no rows, or the value cannot convert; a conversion error is also
     ''' logged.
     ''' </summary>
@@ -279,7 +279,7 @@ Public Class dalFacilityDA
 
         Dim maxid As Integer = 0
         Dim dt As DataTable = Nothing
-        Dim Sql As String = "SELECT IDENT_CURRENT ('tblFacility')"
+        Dim Sql As String = "SELECT MAX(FacilityId) FROM tblFacility"
 
         Try
             dt = dalConnectionHandler.ExecuteFetch(Sql)

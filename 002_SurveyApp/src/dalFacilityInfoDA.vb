@@ -91,7 +91,7 @@ Public Class dalFacilityInfoDA
         Dim cId As Integer = 0
         Dim cTable As DataTable = Nothing
         Dim cSQl As String
-        cSQl = "SELECT IDENT_CURRENT ('tblFacilityInfo')"
+        cSQl = "SELECT MAX(Id) FROM tblFacilityInfo"
         Try
             cTable = dalConnectionHandler.ExecuteFetch(cSQl)
             If Not IsNothing(cTable) Then

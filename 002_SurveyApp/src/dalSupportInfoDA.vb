@@ -30,7 +30,7 @@ Public Class dalSupportInfoDA
     Public Function GetMostRecentId() As Integer
         Dim lId As Integer = Nothing
         Dim lTable As DataTable = Nothing
-        Dim lSql As String = "SELECT IDENT_CURRENT ('tblSupportInfo')"
+        Dim lSql As String = "SELECT MAX(Id) FROM tblSupportInfo"
         Try
             lTable = dalConnectionHandler.ExecuteFetch(lSql)
 

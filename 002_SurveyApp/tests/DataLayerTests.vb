@@ -27,4 +27,10 @@ Public Class DataLayerTests
         Assert.Equal("B", New dalFacilityDA().FindDoor("F300", "2B").DoorAlpha)
         Assert.Null(New dalFacilityDA().FindDoor("F300", "2C"))
     End Sub
+
+    <Fact>
+    Public Sub MostRecentIdIsTheLastOpeningAdded()
+        AddOpening("F400", 1, "", Date.Today)
+        Assert.Equal(AddOpening("F400", 2, "", Date.Today), New dalFacilityDA().GetMostRecentId())
+    End Sub
 End Class
